@@ -1,0 +1,269 @@
+Imports SolteVo.SolteVo
+Imports SIE_Translator
+
+Partial Class CustomerSearchForm
+    Public Enum TaxIdChoice
+        NewTaxID = 0
+        DifferentTaxID = 1
+        ExistingTaxID = 2
+    End Enum
+    Private Enum Columns
+        Custom = 1
+        Email = 2
+        Currency = 3
+        Language = 4
+        Address1 = 5
+        Address2 = 6
+        PostalCode = 7
+        City = 8
+        ProvinceState = 9
+        Nation = 10
+        FiscalCode = 11
+        TaxID = 12
+        PEC = 13
+        FECode = 14
+    End Enum
+
+    Dim DTCustomSercher As New DataTable
+    Dim DV As DataView
+    Dim _SearchColumn As Integer
+    Dim _SearchValue As String
+    Dim QuerySelezione As String = SQLCustomers
+    Dim flagNuovo As Boolean
+    Private _Custom As String
+    Private _Email As String
+    Private _Currency As String
+    Private _Language As String
+    Private _Address1 As String
+    Private _Address2 As String
+    Private _PostalCode As String
+    Private _City As String
+    Private _ProvinceState As String
+    Private _Nation As String
+    Private _FiscalCode As String
+    Private _TaxID As String
+    Private _PEC As String
+    Private _FECode As String
+    Private _CustomerID As String
+
+    ''' <summary>
+    ''' Order matters here: the translator must be built before any SIE_Lettura call, and DefGrid
+    ''' reads headings through it, so it has to run first.
+    ''' </summary>
+    Private Sub CustomerSeracher_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        ' Set the language file name before Traslation is created from it.
+        SIE_NomeFileLingua = _NomeFileLingua
+        Translation = New Traslation(_FolderApplicazione.GetObject(SIE_NomeFileLingua))
+        Translation.SIE_TraslationForm(Me)
+        DimMainMenu(Me)
+
+        Me.Text = Translation.SIE_Lettura("SIE_CustomerList")
+        ' Only values 1 and 2 change the label; any other value keeps the designer text.
+        If _SearchColumn = 1 Then
+            searchLabel.Text = Translation.SIE_Lettura("Custom")
+        ElseIf _SearchColumn = 2 Then
+            searchLabel.Text = Translation.SIE_Lettura("Email")
+        End If
+        DefGrid()
+        If gridCustomers.Rows.Count > 0 Then
+            ' Cells is indexed by grid column position, counted from 0 in the order DefGrid adds
+            ' them. Customer is at 0 and Email at 1.
+            Dim oCell As DataGridViewCell = gridCustomers.Rows(0).Cells(_SearchColumn)
+            gridCustomers.CurrentCell = oCell
+        End If
+        ' Starting the timer rebuilds the grid once more after load.
+        refreshTimer.Enabled = True
+        refreshTimer.Start()
+    End Sub
+    ''' <summary>
+    ''' Rebuilds the grid from a fresh database read. It runs from Load and again on the timer tick.
+    ''' </summary>
+    Private Sub DefGrid()
+        ' Columns are cleared first because DefGrid runs more than once; without this every call
+        ' would add the full column set again.
+        gridCustomers.Columns.Clear()
+        gridCustomers.SelectionMode = DataGridViewSelectionMode.FullRowSelect
+        DimNomiCampiDB(False)
+        DTCustomSercher = Database.SIE_LeggiTab(QuerySelezione, "")
+        DimMsgTrasl()
+        ' This loop requires the query result to have columns named C and D, or the row indexer
+        ' throws.
+        For Each r As DataRow In DTCustomSercher.Rows
+            r("C") = DimNomeCampoTbellData(r("Customer"), "")
+            r("D") = DimNomeCampoTbellData(r("Email"), "")
+        Next
+        Dim Custom As New DataGridViewTextBoxColumn
+        Dim Email As New DataGridViewTextBoxColumn
+        Dim Currency As New DataGridViewTextBoxColumn
+        Dim Language As New DataGridViewTextBoxColumn
+        Dim Address1 As New DataGridViewTextBoxColumn
+        Dim Address2 As New DataGridViewTextBoxColumn
+        Dim PostalCode As New DataGridViewTextBoxColumn
+        Dim City As New DataGridViewTextBoxColumn
+        Dim ProvinceState As New DataGridViewTextBoxColumn
+        Dim Nation As New DataGridViewTextBoxColumn
+        Dim FiscalCode As New DataGridViewTextBoxColumn
+        Dim TaxID As New DataGridViewTextBoxColumn
+        Dim PEC As New DataGridViewTextBoxColumn
+        Dim FECode As New DataGridViewTextBoxColumn
+        Dim CustomerID As New DataGridViewTextBoxColumn
+        ' This column stays bound while hidden, so each row still carries the customer value.
+        Custom.DataPropertyName = "Customer"       'nome della colonna inizializzata
+        Custom.HeaderText = "Customer"             'testata delle colonne
+        Custom.Name = "C"
+        Custom.AutoSizeMode = DataGridViewAutoSizeColumnMode.None
+        Custom.Width = 0
+        Custom.Visible = False
+        gridCustomers.Columns.Add(Custom)
+        '-------------------------------------------------------------------------
+        Email.DataPropertyName = "Email"
+        Email.HeaderText = Translation.SIE_Lettura("Email")
+        Email.Name = "D"
+        Email.AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
+        gridCustomers.Columns.Add(Email)
+        '-------------------------------------------------------------------------
+        Currency.DataPropertyName = Translation.SIE_Lettura("Currency")
+        Currency.HeaderText = "Cur."
+        Currency.Name = "E"
+        Currency.AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
+        gridCustomers.Columns.Add(Currency)
+        '-------------------------------------------------------------------------
+        Language.DataPropertyName = "Language"
+        Language.HeaderText = Translation.SIE_Lettura("Language")
+        Language.Name = "F"
+        Language.AutoSizeMode = DataGridViewAutoSizeColumnMode.AllCells
+        gridCustomers.Columns.Add(Language)
+        '-------------------------------------------------------------------------
+        Address1.DataPropertyName = "Address1"
+        Address1.HeaderText = Translation.SIE_Lettura("Address1")
+        Address1.Name = "G"
+        Address1.AutoSizeMode = DataGridViewAutoSizeColumnMode.AllCells
+        gridCustomers.Columns.Add(Address1)
+        '-------------------------------------------------------------------------
+        Address2.DataPropertyName = "Address2"
+        Address2.HeaderText = "Address2"
+        Address2.Name = "H"
+        Address2.AutoSizeMode = DataGridViewAutoSizeColumnMode.None
+        Address2.Visible = False
+        gridCustomers.Columns.Add(Address2)
+        '-------------------------------------------------------------------------------------
+        PostalCode.DataPropertyName = "PostalCode"
+        PostalCode.HeaderText = Translation.SIE_Lettura("PostalCode")
+        PostalCode.Name = "I"
+        PostalCode.AutoSizeMode = DataGridViewAutoSizeColumnMode.None
+        PostalCode.Visible = False
+        gridCustomers.Columns.Add(PostalCode)
+        '-------------------------------------------------------------------------
+        City.DataPropertyName = "City"
+        City.HeaderText = Translation.SIE_Lettura("City")
+        City.Name = "J"
+        City.AutoSizeMode = DataGridViewAutoSizeColumnMode.None
+        City.Visible = False
+        gridCustomers.Columns.Add(City)
+        '------------------------------------------------------------------------
+        ProvinceState.DataPropertyName = "ProvinceState"
+        ProvinceState.HeaderText = Translation.SIE_Lettura("ProvinceState")
+        ProvinceState.Name = "K"
+        ProvinceState.AutoSizeMode = DataGridViewAutoSizeColumnMode.None
+        ProvinceState.Visible = False
+        gridCustomers.Columns.Add(ProvinceState)
+        '-------------------------------------------------------------------------
+        Nation.DataPropertyName = "Nation"
+        Nation.HeaderText = "Nation"
+        Nation.Name = "L"
+        Nation.AutoSizeMode = DataGridViewAutoSizeColumnMode.None
+        Nation.Visible = False
+        gridCustomers.Columns.Add(Nation)
+        '-------------------------------------------------------------------------
+        FiscalCode.DataPropertyName = "FiscalCode"
+        FiscalCode.HeaderText = "FiscalCode"
+        FiscalCode.Name = "M"
+        FiscalCode.AutoSizeMode = DataGridViewAutoSizeColumnMode.None
+        FiscalCode.Visible = False
+        gridCustomers.Columns.Add(FiscalCode)
+        '-------------------------------------------------------------------------
+        TaxID.DataPropertyName = "TaxID"
+        TaxID.HeaderText = "TaxID"
+        TaxID.Name = "N"
+        TaxID.AutoSizeMode = DataGridViewAutoSizeColumnMode.None
+        TaxID.Visible = False
+        gridCustomers.Columns.Add(TaxID)
+        '-------------------------------------------------------------------------
+        PEC.DataPropertyName = "PEC"
+        PEC.HeaderText = "PEC"
+        PEC.Name = "O"
+        PEC.AutoSizeMode = DataGridViewAutoSizeColumnMode.None
+        PEC.Visible = False
+        gridCustomers.Columns.Add(PEC)
+        '-------------------------------------------------------------------------
+        FECode.DataPropertyName = "FECode"
+        FECode.HeaderText = "FECode"
+        FECode.Name = "P"
+        FECode.AutoSizeMode = DataGridViewAutoSizeColumnMode.None
+        FECode.Visible = False
+        gridCustomers.Columns.Add(FECode)
+
+        DV = New DataView(DTCustomSercher)
+        If _SearchColumn = 0 Then
+            DTCustomSercher.DefaultView.Sort = "[Customer] ASC"
+        ElseIf _SearchColumn = 1 Then
+            DTCustomSercher.DefaultView.Sort = "[Email] ASC"
+        End If
+
+        ' Rows with an empty Customer are left out of the view.
+        DV.RowFilter = "Customer <> ''"
+        gridCustomers.DataSource = DV
+        ' Sorting through the grid orders the bound view, so this column sets the order shown. The
+        ' index counts from 0, as in Load.
+        gridCustomers.Sort(gridCustomers.Columns(_SearchColumn), System.ComponentModel.ListSortDirection.Ascending)
+
+    End Sub
+    ''' <summary>
+    ''' Each keystroke filters the whole loaded table again, so deleting characters widens the
+    ''' results.
+    ''' </summary>
+    Private Sub SearchField_TextChanged(sender As Object, e As EventArgs)
+        DV = New DataView(DTCustomSercher)
+        Dim Rows() As DataRow = Nothing
+        ' Rows is filled only when _SearchColumn is 1 or 2.
+        If _SearchColumn = 1 Then
+            searchLabel.Text = Translation.SIE_Lettura("SIE_Customer")
+            ' Quotes are doubled so the typed text stays inside the quoted literal of the Select
+            ' expression. For example, O'Brien becomes O''Brien. Trim drops outer spaces, so they
+            ' never reach the pattern.
+            Rows = DTCustomSercher.Select("Email like '%" & searchTextBox.Text.Trim.Replace("'", "''") & "%'")
+        ElseIf _SearchColumn = 2 Then
+            searchLabel.Text = Translation.SIE_Lettura("SIE_eMail")
+            Rows = DTCustomSercher.Select("Customer like '%" & searchTextBox.Text.Trim.Replace("'", "''") & "%'")
+        End If
+        ' Copy then Clear keeps the column schema, which ImportRow needs to bring matching rows
+        ' across.
+        Dim NewTable As DataTable = DTCustomSercher.Copy
+        NewTable.Rows.Clear()
+        For Each Riga As DataRow In Rows
+            NewTable.ImportRow(Riga)
+        Next
+        ' The grid is bound to a separate copy, so it no longer reflects the original table until
+        ' DefGrid runs again.
+        gridCustomers.DataSource = NewTable
+    End Sub
+    Private Sub txtCSSearchField_KeyPress(sender As Object, e As KeyPressEventArgs)
+        ' A typed % would act as a wildcard inside the LIKE pattern, so the key is swallowed.
+        If e.KeyChar = "%" Then e.Handled = True
+    End Sub
+    Private Sub Timer1_Tick(sender As Object, e As EventArgs)
+        ' The timer is stopped before the rebuild so the grid reloads once per start, not on every
+        ' interval.
+        refreshTimer.Stop()
+        refreshTimer.Enabled = False
+        DefGrid()
+    End Sub
+    Private Sub dgCSCustomers_MouseDoubleClick(sender As Object, e As MouseEventArgs)
+        ' Only a data row counts. PerformClick raises the button's Click, and its DialogResult of
+        ' OK closes the dialog with OK.
+        If gridCustomers.CurrentCell.RowIndex > -1 Then
+            selectButton.PerformClick()
+        End If
+    End Sub
+
+End Class

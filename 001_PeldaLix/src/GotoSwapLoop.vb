@@ -1,0 +1,2 @@
+Partial Public Class GotoSwapLoop
+End Class

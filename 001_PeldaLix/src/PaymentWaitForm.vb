@@ -1,0 +1,30 @@
+Imports SolteVo.SolteVo
+
+Public Class PaymentWaitForm
+    Private Sub btnInterrompi_Click(sender As Object, e As EventArgs)
+        '
+        ' Risponde con il comando dall'esterno
+        '
+        Me.Close()
+        ' Closing comes first; hiding also covers the case where the form stays open.
+        Me.Visible = False
+    End Sub
+
+    Private Sub frmAttesaPagamento_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        '
+        ' Legge lingua
+        '
+        ZALVIRIO_NomeFileLingua = AppGlobals._NomeFileLingua
+        ' Language is reloaded on each load, replacing the shared translator.
+        AppGlobals.Translation = New ZALVIRIO_Translator.Traslation(ImageResources.Lingua.GetObject(ZALVIRIO_NomeFileLingua))
+        '
+        ' Traduzione della form
+        '
+        AppGlobals.Translation.ZALVIRIO_TraslationForm(Me)
+
+        Me.Text = AppGlobals.Translation.ZALVIRIO_Lettura(GotoSwapLoop.sf)
+
+        AppGlobals.CoctrolsAppereance(Me)
+
+    End Sub
+End Class
