@@ -532,9 +532,9 @@ SI:
         With Payment.SIE_PaymentParameters
             ' Only "it" selects Italian service messages; every other language code gets English.
             If LicenseCode = "it" Then
-                .SIE_Language = PaymentParameters.SIE_Languages.IT
+                .SIE_Language = PaymentParameters.SIE_Languages.Italiano
             Else
-                .SIE_Language = PaymentParameters.SIE_Languages.EN
+                .SIE_Language = PaymentParameters.SIE_Languages.English
             End If
         End With
         Dim xSuccess As String = Payment.SIE_Errors.SIE_Error

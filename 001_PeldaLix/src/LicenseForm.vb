@@ -695,9 +695,9 @@ Public Class LicenseForm
             .SIE_Description = textCompany.Text.Trim & Ct_trattino & textEmail.Text.Trim & Ct_spazio_trattino_spazio & CodiceLicenza
 
             If LicenseCode = Ct_TR_Lang_it_IT Then
-                .SIE_Language = StripePay.PaymentParameters.SIE_Languages.Italian
+                .SIE_Language = StripePay.PaymentParameters.SIE_Languages.Italiano
             Else
-                .SIE_Language = StripePay.PaymentParameters.SIE_Languages.Englisch
+                .SIE_Language = StripePay.PaymentParameters.SIE_Languages.English
             End If
             .SIE_PaymentID = PaymentID
             If textVat.Text.Trim <> textVat.Tag.Trim Then
@@ -705,7 +705,7 @@ Public Class LicenseForm
             Else
                 .SIE_CustomerID = IIf(CustomerID Is Nothing, "", CustomerID)
             End If
-            .SIE_TypePayment = StripePay.PaymentParameters.TypePayment.MonthlyPayments
+            .SIE_TypePayment = StripePay.PaymentParameters.TypePayment.Invoice
         End With
     End Sub
 

@@ -640,11 +640,11 @@ Public Class PaymentRequestForm
 
             ' Complete customer data takes precedence over Radar when both are configured.
             If _CompleteCustomerData Then
-                .SIE_TypePayment = StripePay.PaymentParameters.TypePayment.CompleteCustomerData
+                .SIE_TypePayment = StripePay.PaymentParameters.TypePayment.Invoice
             ElseIf _RadarSecurity Then
-                .SIE_TypePayment = StripePay.PaymentParameters.TypePayment.RadarSecurity
+                .SIE_TypePayment = StripePay.PaymentParameters.TypePayment.Radar
             Else
-                .SIE_TypePayment = StripePay.PaymentParameters.TypePayment.NoSecurity
+                .SIE_TypePayment = StripePay.PaymentParameters.TypePayment.Normal
             End If
 
 
