@@ -70,7 +70,7 @@ Partial Public Class SolteVo
         End Set
 
     End Property
-    Public Shared Property ZALVIRIO_AppPath As String
+    Public Shared Property SIE_AppPath As String
         Get
             Return _AppPAth
         End Get
@@ -90,7 +90,7 @@ Partial Public Class SolteVo
         End Set
     End Property
 
-    Public Shared Property ZALVIRIO_UserID As Int64
+    Public Shared Property SIE_UserID As Int64
         Get
             Return _UserID
         End Get
@@ -126,7 +126,7 @@ Partial Public Class SolteVo
             _Cognome = value
         End Set
     End Property
-    Public Shared Property ZALVIRIO_IsAdmin As Boolean
+    Public Shared Property SIE_IsAdmin As Boolean
         Get
             Return _IsAdmin
         End Get
@@ -153,7 +153,7 @@ Partial Public Class SolteVo
         End Set
     End Property
 
-    Public Shared Property ZALVIRIO_NomeFileLingua As String
+    Public Shared Property SIE_NomeFileLingua As String
         Get
             Return _NomeFileLingua
         End Get
@@ -208,16 +208,16 @@ Partial Public Class SolteVo
     Private Shared _IdAzienda As Int64
     Private Shared _NomeFileLingua As String
     Private Shared CFC As RenveZa.ConfigurazioneColori
-    Private Shared T As ZALVIRIO_Translator.Traslation
+    Private Shared T As SIE_Translator.Traslation
     Private Shared _ColoreInputGriglia As Color
     Private Shared _ColoreSfondoFinestra As Color
     Private Shared _TipoUsoConsentito As Integer
     Private Shared _FlagInibizione As Integer
-    Private Shared ConnectionType As ZalvirioDb.DB.ZALVIRIO_myConnDBType
+    Private Shared ConnectionType As SieDb.DB.SIE_myConnDBType
     Private Shared _SfondoButton As Color
     Private Shared _Smamma As Boolean = False
     Private Shared _Release As String
-    Public Shared Property ZALVIRIO_Release() As String
+    Public Shared Property SIE_Release() As String
         Set
             _Release = Value
         End Set
@@ -233,8 +233,8 @@ Partial Public Class SolteVo
     ' ############### IMPLEMENTAZIONE METODI     ##############################
     ' #########################################################################
 
-    Public WriteOnly Property ZALVIRIO_myConnType As ZalvirioDb.DB.ZALVIRIO_myConnDBType
-        Set(ByVal value As ZalvirioDb.DB.ZALVIRIO_myConnDBType)
+    Public WriteOnly Property ZALVIRIO_myConnType As SieDb.DB.SIE_myConnDBType
+        Set(ByVal value As SieDb.DB.SIE_myConnDBType)
             ' Set through an instance, but stored in a Shared field, so it applies to every later
             ' CaricaCfc.
             ConnectionType = value

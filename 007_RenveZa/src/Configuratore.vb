@@ -52,11 +52,11 @@ Public Class Configuratore
     Private Sub Configuratore_Load(sender As Object, e As EventArgs) Handles Me.Load
         ConfCol = New ConfigurazioneColori
         ' Set before SIE_Carica; if SIE_UserID was never assigned it is 0.
-        ConfCol.SIE_UserID = _UserID
-        ConfCol.SIE_Carica()
+        ConfCol.ZALVIRIO_UserID = _UserID
+        ConfCol.ZALVIRIO_Carica()
 
         ' colori form corrente
-        ConfCol.SIE_ColoraForm(Me)
+        ConfCol.ZALVIRIO_ColoraForm(Me)
 
         ' Istanzio oggetto Traslation con il file lingua indicato in SIE_NomeFileLingua
         Translation = New Traslation(CStr(AppResources.ResourceManager.GetObject(_NomeFileLingua)))
@@ -80,33 +80,33 @@ Public Class Configuratore
 
             Select Case DirectCast(sender, Button).Name
                 Case ("BtnSfondoMaschera")
-                    ConfCol.SIE_SfondoFinestra = TCol
+                    ConfCol.ZALVIRIO_SfondoFinestra = TCol
                 Case ("BtnTestoMaschera")
-                    ConfCol.SIE_TestoFinestra = TCol
+                    ConfCol.ZALVIRIO_TestoFinestra = TCol
                 Case ("BtnSfondoButton")
-                    ConfCol.SIE_SfondoButton = TCol
+                    ConfCol.ZALVIRIO_SfondoButton = TCol
                 Case ("btnTestoButton")
-                    ConfCol.SIE_TestoButton = TCol
+                    ConfCol.ZALVIRIO_TestoButton = TCol
                 Case "btnInputGriglia"
-                    ConfCol.SIE_SfondoInputGriglia = TCol
+                    ConfCol.ZALVIRIO_SfondoInputGriglia = TCol
                 Case "BtnIpertesti"
-                    ConfCol.SIE_TestoLinkLabel = TCol
+                    ConfCol.ZALVIRIO_TestoLinkLabel = TCol
             End Select
         End If
 
         ' Also runs when the color dialog is cancelled, reapplying the current colors.
-        ConfCol.SIE_ColoraForm(Me)
+        ConfCol.ZALVIRIO_ColoraForm(Me)
     End Sub
 
     Private Sub Conferma_Click(sender As Object, e As EventArgs) Handles Conferma.Click
         ' Conferma has DialogResult OK, so the form closes right after this save; Uscita closes
         ' without saving.
-        ConfCol.SIE_SalvaColori()
+        ConfCol.ZALVIRIO_SalvaColori()
     End Sub
 
     Private Sub CfgColori_Btn_Standard_Click(sender As Object, e As EventArgs) Handles CfgColori_Btn_Standard.Click
-        ConfCol.SIE_RipristinaColori()
-        ConfCol.SIE_ColoraForm(Me)
+        ConfCol.ZALVIRIO_RipristinaColori()
+        ConfCol.ZALVIRIO_ColoraForm(Me)
     End Sub
 
 End Class

@@ -1,6 +1,6 @@
 Imports ZALVIRIO_Translator.TY
 Imports EvvaTor.EX
-Imports ZalvirioDb.DB
+Imports SieDb.DB
 
 ''' <summary>
 ''' The palette lives twice: in the private fields and in PallettePersonale. ZALVIRIO_ColoraForm
@@ -56,8 +56,8 @@ Public Class ConfigurazioneColori
     End Property
 
     Dim ConnectionType
-    Public WriteOnly Property ZALVIRIO_myConnType As ZALVIRIO_myConnDBType
-        Set(ByVal value As ZALVIRIO_myConnDBType)
+    Public WriteOnly Property ZALVIRIO_myConnType As SIE_myConnDBType
+        Set(ByVal value As SIE_myConnDBType)
             ' ConnectionType has no declared type, so it is Nothing until this setter runs.
             ConnectionType = value
         End Set
@@ -70,8 +70,8 @@ Public Class ConfigurazioneColori
     Public WriteOnly Property ZALVIRIO_Connessione As Common.DbConnection
         Set(ByVal value As Common.DbConnection)
             AppState._mycon = value
-            AppState.Database.ZALVIRIO_myConnType = ConnectionType
-            AppState.Database.ZALVIRIO_Connection = AppState._mycon
+            AppState.Database.SIE_myConnType = ConnectionType
+            AppState.Database.SIE_Connection = AppState._mycon
         End Set
     End Property
 
@@ -90,7 +90,7 @@ Public Class ConfigurazioneColori
         'Apre la tabella dove sono memorizzati i colori dell'utente
         OpenConn()
         Dim SQL As String = UiStrings.SqlLeggiColori & CStr(_UserId)
-        RS = AppState.Database.ZALVIRIO_LeggiTab(SQL, "")
+        RS = AppState.Database.SIE_LeggiTab(SQL, "")
         ' A DataTable keeps its rows after the connection closes, so RS can be read below.
         CloseConn()
 
@@ -222,11 +222,11 @@ Public Class ConfigurazioneColori
     '**************************************************************************************************************************************************************************************
     Public Sub ZALVIRIO_ColoraForm(ByRef Contenitore As Control)
         'Lista delle sotto maschere MDI
-        Dim DontChange As Collection = AppState.EXPL.ZALVIRIO_CreaControlCollectionForType(Contenitore, 10)
+        Dim DontChange As Collection = AppState.EXPL.EsplodoControlli(Contenitore, EvvaTor.EsplodiControlli.TipoControllo.TipoContenitore)
         'Lista dei radiobutton, checkbox (cambiano in automatico)
-        Dim ListaAutoChange As Collection = AppState.EXPL.ZALVIRIO_CreaControlCollection(Contenitore)
+        Dim ListaAutoChange As Collection = AppState.EXPL.EsplodoControlli(Contenitore)
         'Lista delle label in frame (da differenziare)
-        Dim LabelForFrame As Collection = AppState.EXPL.ZALVIRIO_CreaControlCollectionForType(Contenitore, 6)
+        Dim LabelForFrame As Collection = AppState.EXPL.EsplodoControlli(Contenitore, EvvaTor.EsplodiControlli.TipoControllo.TipoButton)
         ' After the merge, the controls from both type lists are recoloured by the same rules
         ' as the rest.
         For Each c As Control In LabelForFrame
@@ -350,7 +350,7 @@ Public Class ConfigurazioneColori
         End If
 
         OpenConn()
-        AppState.Database.ZALVIRIO_EseguiQuery(SQL, "", Nothing, False)
+        AppState.Database.SIE_EseguiQuery(SQL, "", Nothing, False)
         CloseConn()
 
     End Sub
@@ -359,19 +359,19 @@ Public Class ConfigurazioneColori
     'Gestisce l'apertura e la chiusura della connessione al DB
     '**************************************************************************************************************************************************************************************
     Private Sub OpenConn()
-        ' Every load and save selects ZALVIRIO_SQLSERVER and opens from AppState._strConn. The
+        ' Every load and save selects SQL and opens from AppState._strConn. The
         ' type and connection given through ZALVIRIO_myConnType and ZALVIRIO_Connessione are
         ' replaced here and at the next line.
-        AppState.Database.ZALVIRIO_myConnType = ZALVIRIO_myConnDBType.ZALVIRIO_SQLSERVER
-        AppState.Database.ZALVIRIO_ConnectionString = AppState._strConn
-        AppState.Database.ZALVIRIO_OpenConn("", False)
-        AppState._mycon = AppState.Database.ZALVIRIO_Connection
+        AppState.Database.SIE_myConnType = SIE_myConnDBType.SQL
+        AppState.Database.SIE_ConnectionString = AppState._strConn
+        AppState.Database.SIE_OpenConn("", False)
+        AppState._mycon = AppState.Database.SIE_Connection
     End Sub
     ''' <summary>
     ''' Public so callers can close the shared connection.
     ''' </summary>
     Public Sub CloseConn()
-        AppState.Database.ZALVIRIO_closeConnection()
+        AppState.Database.SIE_closeConnection()
     End Sub
 
     '**************************************************************************************************************************************************************************************

@@ -217,7 +217,7 @@ Public Class InputSelGrid
 
         Dim errore As String = ""
 
-        xdb.SIE_myConnType = DB.SIE_myConnDBType.TsqlOleDb
+        xdb.SIE_myConnType = DB.SIE_myConnDBType.SQL
         xdb.SIE_ConnectionString = _strConn
         xdb.SIE_OpenConn(errore, Transaction)
         _mycon = xdb.SIE_Connection()
