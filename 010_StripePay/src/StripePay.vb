@@ -1,4 +1,4 @@
-Imports StripePayemnt
+Imports StripePayment
 
 ''' <summary>
 ''' Fill SIE_PaymentParameters, then call an operation. On True, read SIE_ParametersOutput; on

@@ -40,7 +40,7 @@ Public Class StripeReport
     Private stripe As StripePayment.StripeGateway
 
     Public Function SIE_GetReport() As Boolean
-        Dim report As New List(Of StripePayemnt.Payment)
+        Dim report As New List(Of StripePayment.Payment)
         StripeOn()
         stripe.Language = SIE_PaymentParameters.SIE_Language
 
