@@ -48,7 +48,7 @@ Public Class StripeReport
             If .SIE_Today Then
                 report = stripe.ExportPaymentToday
 
-                If stripe.Error = ExternalStrings.NoErrorValue Then
+                If stripe.Error <> ExternalStrings.NoErrorValue Then
                     SIE_Errors.SIE_GenericError = ExternalStrings.TodayError
                     Return False
                 End If
