@@ -2,7 +2,7 @@ Imports System.IO
 Imports System.Net
 Imports System.Text
 
-Public Class LicenseWebClient
+Public Class SieWS
     Private _CodiceLicenza As String
     Private _Cliente As String
     Private _Indirizzo As String
@@ -136,13 +136,13 @@ Public Class LicenseWebClient
     Private PrivacyTrattamento As Integer
     Private PrivacyNewsletter As Integer
 
-    Public WriteOnly Property ZALVIRIO_WebServiceUrl As String
+    Public WriteOnly Property SIE_WebServiceUrl As String
         Set(value As String)
             _WebServiceUrl = value
         End Set
     End Property
 
-    Public Property ZALVIRIO_P_A_Percorso As String
+    Public Property SIE_P_A_Percorso As String
         Get
             Return _Percorso
         End Get
@@ -150,7 +150,7 @@ Public Class LicenseWebClient
             _Percorso = value
         End Set
     End Property
-    Public Property ZALVIRIO_P_A_Release As String
+    Public Property SIE_P_A_Release As String
         Get
             Return _Release
         End Get
@@ -158,7 +158,7 @@ Public Class LicenseWebClient
             _Release = value
         End Set
     End Property
-    Public Property ZALVIRIO_P_A_NomeFileDownload As String
+    Public Property SIE_P_A_NomeFileDownload As String
         Get
             Return _NomeFileDownload
         End Get
@@ -176,7 +176,7 @@ Public Class LicenseWebClient
         End Set
     End Property
 
-    Public Property ZALVIRIO_P_A_IDProgramma As String
+    Public Property SIE_P_A_IDProgramma As String
         Get
             Return _IDProgramma
         End Get
@@ -185,7 +185,7 @@ Public Class LicenseWebClient
         End Set
     End Property
 
-    Public Property ZALVIRIO_P_A_Occupazione As Long
+    Public Property SIE_P_A_Occupazione As Long
         Get
             Return _Occupazione
         End Get
@@ -194,7 +194,7 @@ Public Class LicenseWebClient
         End Set
     End Property
 
-    Public Property ZALVIRIO_P_A_IDRecAggiornamento As Long
+    Public Property SIE_P_A_IDRecAggiornamento As Long
         Get
             Return _IDRecAggiornamento
         End Get
@@ -204,7 +204,7 @@ Public Class LicenseWebClient
     End Property
 
 
-    Public Property ZALVIRIO_P_L_CodiceLicenza As String
+    Public Property SIE_P_L_CodiceLicenza As String
         Get
             Return _CodiceLicenza
         End Get
@@ -213,7 +213,7 @@ Public Class LicenseWebClient
         End Set
     End Property
 
-    Public Property ZALVIRIO_P_C_Cliente As String
+    Public Property SIE_P_C_Cliente As String
         Get
             Return _Cliente
         End Get
@@ -230,7 +230,7 @@ Public Class LicenseWebClient
             _Indirizzo = value
         End Set
     End Property
-    Public Property ZALVIRIO_P_C_SIndirizzo1 As String
+    Public Property SIE_P_C_SIndirizzo1 As String
         Get
             Return _SIndirizzo1
         End Get
@@ -238,7 +238,7 @@ Public Class LicenseWebClient
             _SIndirizzo1 = value
         End Set
     End Property
-    Public Property ZALVIRIO_P_C_SIndirizzo2 As String
+    Public Property SIE_P_C_SIndirizzo2 As String
         Get
             Return _SIndirizzo2
         End Get
@@ -255,7 +255,7 @@ Public Class LicenseWebClient
             _Cap = value
         End Set
     End Property
-    Public Property ZALVIRIO_P_C_SPostalCode As String
+    Public Property SIE_P_C_SPostalCode As String
         Get
             Return _SPostalCode
         End Get
@@ -264,7 +264,7 @@ Public Class LicenseWebClient
         End Set
     End Property
 
-    Public Property ZALVIRIO_P_C_Localita As String
+    Public Property SIE_P_C_Localita As String
         Get
             Return _Localita
         End Get
@@ -280,7 +280,7 @@ Public Class LicenseWebClient
             _Provincia = value
         End Set
     End Property
-    Public Property ZALVIRIO_P_C_SProvinciaStato As String
+    Public Property SIE_P_C_SProvinciaStato As String
         Get
             Return _SProvinciaStato
         End Get
@@ -288,7 +288,7 @@ Public Class LicenseWebClient
             _SProvinciaStato = value
         End Set
     End Property
-    Public Property ZALVIRIO_P_C_SNazione As String
+    Public Property SIE_P_C_SNazione As String
         Get
             Return _SNazione
         End Get
@@ -297,7 +297,7 @@ Public Class LicenseWebClient
         End Set
     End Property
 
-    Public Property ZALVIRIO_P_C_SPEC As String
+    Public Property SIE_P_C_SPEC As String
         Get
             Return _SPEC
         End Get
@@ -305,7 +305,7 @@ Public Class LicenseWebClient
             _SPEC = value
         End Set
     End Property
-    Public Property ZALVIRIO_P_C_SSID As String
+    Public Property SIE_P_C_SSID As String
         Get
             Return _SSID
         End Get
@@ -313,7 +313,7 @@ Public Class LicenseWebClient
             _SSID = value
         End Set
     End Property
-    Public Property ZALVIRIO_P_SSTKey As String
+    Public Property SIE_P_SSTKey As String
         Get
             Return _SSTKey
         End Get
@@ -321,7 +321,7 @@ Public Class LicenseWebClient
             _SSTKey = value
         End Set
     End Property
-    Public Property ZALVIRIO_P_STestoEmail As String
+    Public Property SIE_P_STestoEmail As String
         Get
             Return _STestoEmail
         End Get
@@ -329,7 +329,7 @@ Public Class LicenseWebClient
             _STestoEmail = value
         End Set
     End Property
-    Public Property ZALVIRIO_P_SDataDisclaimer As String
+    Public Property SIE_P_SDataDisclaimer As String
         Get
             Return _SDataDiscalimer
         End Get
@@ -338,7 +338,7 @@ Public Class LicenseWebClient
         End Set
     End Property
 
-    Public Property ZALVIRIO_P_SDateLicenseView As String
+    Public Property SIE_P_SDateLicenseView As String
         Get
             Return _SDateLicenseView
         End Get
@@ -346,7 +346,7 @@ Public Class LicenseWebClient
             _SDateLicenseView = value
         End Set
     End Property
-    Public Property ZALVIRIO_P_SDateLicenseApproval As String
+    Public Property SIE_P_SDateLicenseApproval As String
         Get
             Return _SDateLicenseApproval
         End Get
@@ -354,7 +354,7 @@ Public Class LicenseWebClient
             _SDateLicenseApproval = value
         End Set
     End Property
-    Public Property ZALVIRIO_P_SDateUnfairClausesView As String
+    Public Property SIE_P_SDateUnfairClausesView As String
         Get
             Return _SDateUnfairClausesView
         End Get
@@ -362,7 +362,7 @@ Public Class LicenseWebClient
             _SDateUnfairClausesView = value
         End Set
     End Property
-    Public Property ZALVIRIO_P_SDateUnfairClausesApproval As String
+    Public Property SIE_P_SDateUnfairClausesApproval As String
         Get
             Return _SDateUnfairClausesApproval
         End Get
@@ -370,7 +370,7 @@ Public Class LicenseWebClient
             _SDateUnfairClausesApproval = value
         End Set
     End Property
-    Public Property ZALVIRIO_P_SIDPagamento As String
+    Public Property SIE_P_SIDPagamento As String
         Get
             Return _SIDPagamento
         End Get
@@ -378,7 +378,7 @@ Public Class LicenseWebClient
             _SIDPagamento = value
         End Set
     End Property
-    Public Property ZALVIRIO_P_C_SCustomerID As String
+    Public Property SIE_P_C_SCustomerID As String
         Get
             Return _SCustomerID
         End Get
@@ -394,7 +394,7 @@ Public Class LicenseWebClient
             _SMultiaziendale = value
         End Set
     End Property
-    Public Property ZALVIRIO_P_L_SPilota As Integer
+    Public Property SIE_P_L_SPilota As Integer
         Get
             Return _SPilota
         End Get
@@ -402,7 +402,7 @@ Public Class LicenseWebClient
             _SPilota = value
         End Set
     End Property
-    Public Property ZALVIRIO_P_L_STaglio As Integer
+    Public Property SIE_P_L_STaglio As Integer
         Get
             Return _STaglio
         End Get
@@ -410,7 +410,7 @@ Public Class LicenseWebClient
             _STaglio = value
         End Set
     End Property
-    Public Property ZALVIRIO_P_L_SConnInvoices As Boolean
+    Public Property SIE_P_L_SConnInvoices As Boolean
         Get
             Return _SFatturazione
         End Get
@@ -419,7 +419,7 @@ Public Class LicenseWebClient
         End Set
     End Property
 
-    Public Property ZALVIRIO_P_L_SMultiKey As Boolean
+    Public Property SIE_P_L_SMultiKey As Boolean
         Get
             Return _SMultiKey
         End Get
@@ -428,7 +428,7 @@ Public Class LicenseWebClient
         End Set
     End Property
 
-    Public Property ZALVIRIO_P_L_SPrezzo As Double
+    Public Property SIE_P_L_SPrezzo As Double
         Get
             Return _SPrezzo
         End Get
@@ -455,7 +455,7 @@ Public Class LicenseWebClient
         End Set
     End Property
 
-    Public Property ZALVIRIO_P_L_SDataUltimoPagamento As Date
+    Public Property SIE_P_L_SDataUltimoPagamento As Date
         Get
             Return _DataUltimoPagamento
         End Get
@@ -473,7 +473,7 @@ Public Class LicenseWebClient
         End Set
     End Property
 
-    Public Property ZALVIRIO_P_L_SRegistrato As Integer
+    Public Property SIE_P_L_SRegistrato As Integer
         Get
             Return _SRegistrato
         End Get
@@ -482,7 +482,7 @@ Public Class LicenseWebClient
         End Set
     End Property
 
-    Public Property ZALVIRIO_P_L_SValido As Boolean
+    Public Property SIE_P_L_SValido As Boolean
         Get
             Return _SValido
         End Get
@@ -491,7 +491,7 @@ Public Class LicenseWebClient
         End Set
     End Property
 
-    Public Property ZALVIRIO_LST_SprezzoTaglio1 As Double
+    Public Property SIE_LST_SprezzoTaglio1 As Double
         Get
             Return _SprezzoTaglio1
         End Get
@@ -500,7 +500,7 @@ Public Class LicenseWebClient
         End Set
     End Property
 
-    Public Property ZALVIRIO_LST_SprezzoTaglio2 As Double
+    Public Property SIE_LST_SprezzoTaglio2 As Double
         Get
             Return _SprezzoTaglio2
         End Get
@@ -509,7 +509,7 @@ Public Class LicenseWebClient
         End Set
     End Property
 
-    Public Property ZALVIRIO_LST_SprezzoTaglio3 As Double
+    Public Property SIE_LST_SprezzoTaglio3 As Double
         Get
             Return _SprezzoTaglio3
         End Get
@@ -518,7 +518,7 @@ Public Class LicenseWebClient
         End Set
     End Property
 
-    Public Property ZALVIRIO_LST_SIVA As Double
+    Public Property SIE_LST_SIVA As Double
         Get
             Return _SIVA
         End Get
@@ -528,7 +528,7 @@ Public Class LicenseWebClient
     End Property
 
 
-    Public Property ZALVIRIO_LST_SBollo As Double
+    Public Property SIE_LST_SBollo As Double
         Get
             Return _SBollo
         End Get
@@ -537,7 +537,7 @@ Public Class LicenseWebClient
         End Set
     End Property
 
-    Public Property ZALVIRIO_P_L_SParametroConvalida As String
+    Public Property SIE_P_L_SParametroConvalida As String
         Get
             Return _SParametroConvalida
         End Get
@@ -546,7 +546,7 @@ Public Class LicenseWebClient
         End Set
     End Property
 
-    Public Property ZALVIRIO_P_L_SGGProva As Integer
+    Public Property SIE_P_L_SGGProva As Integer
         Get
             Return _SGGProva
         End Get
@@ -555,7 +555,7 @@ Public Class LicenseWebClient
         End Set
     End Property
 
-    Public Property ZALVIRIO_P_L_SNuovo As Integer
+    Public Property SIE_P_L_SNuovo As Integer
         Get
             Return _SNuovo
         End Get
@@ -563,7 +563,7 @@ Public Class LicenseWebClient
             _SNuovo = value
         End Set
     End Property
-    Public Property ZALVIRIO_LST_SMAXTaglio1 As Integer
+    Public Property SIE_LST_SMAXTaglio1 As Integer
         Get
             Return _SMAXTaglio1
         End Get
@@ -571,7 +571,7 @@ Public Class LicenseWebClient
             _SMAXTaglio1 = value
         End Set
     End Property
-    Public Property ZALVIRIO_LST_SMAXTaglio2 As Integer
+    Public Property SIE_LST_SMAXTaglio2 As Integer
         Get
             Return _SMAXTaglio2
         End Get
@@ -579,7 +579,7 @@ Public Class LicenseWebClient
             _SMAXTaglio2 = value
         End Set
     End Property
-    Public Property ZALVIRIO_LST_SMAXTaglio3 As Integer
+    Public Property SIE_LST_SMAXTaglio3 As Integer
         Get
             Return _SMAXTaglio3
         End Get
@@ -589,7 +589,7 @@ Public Class LicenseWebClient
     End Property
 
 
-    Public Property ZALVIRIO_P_C_CodFisc As String
+    Public Property SIE_P_C_CodFisc As String
         Get
             Return _CodFisc
         End Get
@@ -598,7 +598,7 @@ Public Class LicenseWebClient
         End Set
     End Property
 
-    Public Property ZALVIRIO_P_C_PIVA As String
+    Public Property SIE_P_C_PIVA As String
         Get
             Return _PIVA
         End Get
@@ -625,7 +625,7 @@ Public Class LicenseWebClient
         End Set
     End Property
 
-    Public Property ZALVIRIO_P_C_Email As String
+    Public Property SIE_P_C_Email As String
         Get
             Return _Email
         End Get
@@ -673,7 +673,7 @@ Public Class LicenseWebClient
         End Set
     End Property
 
-    Public Property ZALVIRIO_P_L_IDHW As String
+    Public Property SIE_P_L_IDHW As String
         Get
             Return _IDHW
         End Get
@@ -699,7 +699,7 @@ Public Class LicenseWebClient
             _TipoOperazione = value
         End Set
     End Property
-    Public Property ZALVIRIO_P_P_PrivacyTrattamento As Integer
+    Public Property SIE_P_P_PrivacyTrattamento As Integer
         Get
             Return _PrivacyTrattamento
         End Get
@@ -707,7 +707,7 @@ Public Class LicenseWebClient
             _PrivacyTrattamento = value
         End Set
     End Property
-    Public Property ZALVIRIO_P_P_PrivacyNewsletter As Integer
+    Public Property SIE_P_P_PrivacyNewsletter As Integer
         Get
             Return _PrivacyNewsletter
         End Get
@@ -715,7 +715,7 @@ Public Class LicenseWebClient
             _PrivacyNewsletter = value
         End Set
     End Property
-    Public Property ZALVIRIO_P_P_PrivacyCommerciale As Integer
+    Public Property SIE_P_P_PrivacyCommerciale As Integer
         Get
             Return _PrivacyCommerciale
         End Get
@@ -770,7 +770,7 @@ Public Class LicenseWebClient
             Return _NumeroErrore
         End Get
     End Property
-    Public ReadOnly Property ZALVIRIO_P_MessaggioErrore As String
+    Public ReadOnly Property SIE_P_MessaggioErrore As String
         Get
             Return ResourceStrings.u & _NumeroErrore & ResourceStrings.w & _MessaggioErrore
         End Get
@@ -788,7 +788,7 @@ Public Class LicenseWebClient
         End Get
     End Property
 
-    Public Property ZALVIRIO_P_L_Multiaziendale As Integer
+    Public Property SIE_P_L_Multiaziendale As Integer
         Get
             Return _Multiaziendale
         End Get
@@ -933,7 +933,7 @@ Public Class LicenseWebClient
         End Get
     End Property
     '
-    Public ReadOnly Property ZALVIRIO_P_DataServe As Date
+    Public ReadOnly Property SIE_P_DataServe As Date
         Get
             Return _DataServer
         End Get
@@ -991,7 +991,7 @@ Public Class LicenseWebClient
         Return True
 
     End Function
-    Public Function ZALVIRIO_M_AbilitazioneProvvisoriaStripe() As Boolean
+    Public Function SIE_M_AbilitazioneProvvisoriaStripe() As Boolean
         Dim Cmd As String = CreaRiga(101, ResourceStrings.bl)
         Cmd = Cmd + CreaRiga(1, ResourceStrings.bn)
         Cmd = Cmd + CreaRiga(_Cliente, ResourceStrings.bp)
@@ -1033,7 +1033,7 @@ Public Class LicenseWebClient
         Return True
 
     End Function
-    Public Function ZALVIRIO_M_GetCaricaDatiLicenzaStripe() As Boolean
+    Public Function SIE_M_GetCaricaDatiLicenzaStripe() As Boolean
         Dim Cmd As String = CreaRiga(102, ResourceStrings.dv)
         Cmd = Cmd + CreaRiga(1, ResourceStrings.dx)
         Cmd = Cmd + CreaRiga(_CodiceLicenza, ResourceStrings.dz)
@@ -1066,7 +1066,7 @@ Public Class LicenseWebClient
     End Function
 
 
-    Public Function ZALVIRIO_M_GetCaricaTuttoStripe() As Boolean
+    Public Function SIE_M_GetCaricaTuttoStripe() As Boolean
         Dim Cmd As String = CreaRiga(103, ResourceStrings.ff)
         Cmd = Cmd + CreaRiga(1, ResourceStrings.fh)
         Cmd = Cmd + CreaRiga(_CodiceLicenza, ResourceStrings.fj)
@@ -1117,7 +1117,7 @@ Public Class LicenseWebClient
         Return True
 
     End Function
-    Public Function ZALVIRIO_M_ConvalidaOperazioni() As Boolean
+    Public Function SIE_M_ConvalidaOperazioni() As Boolean
         Dim Cmd As String = CreaRiga(104, ResourceStrings.ii)
         Cmd = Cmd + CreaRiga(1, ResourceStrings.ik)
         Cmd = Cmd + CreaRiga(_CodiceLicenza, ResourceStrings.im)
@@ -1140,7 +1140,7 @@ Public Class LicenseWebClient
 
     End Function
 
-    Public Function ZALVIRIO_M_CaricaListini() As Boolean
+    Public Function SIE_M_CaricaListini() As Boolean
         Dim Cmd As String = CreaRiga(105, ResourceStrings.iw)
         Cmd = Cmd + CreaRiga(1, ResourceStrings.iy)
 
@@ -1161,7 +1161,7 @@ Public Class LicenseWebClient
         Return True
 
     End Function
-    Public Function ZALVIRIO_M_EmailIDHW() As Boolean
+    Public Function SIE_M_EmailIDHW() As Boolean
         Dim Cmd As String = CreaRiga(106, ResourceStrings.js)
         Cmd = Cmd + CreaRiga(1, ResourceStrings.ju)
         Cmd = Cmd + CreaRiga(_STestoEmail, ResourceStrings.jw)
@@ -1175,7 +1175,7 @@ Public Class LicenseWebClient
 
         Return True
     End Function
-    Public Function ZALVIRIO_P_KEY() As Boolean
+    Public Function SIE_P_KEY() As Boolean
         Dim Cmd As String = CreaRiga(107, ResourceStrings.ka)
         Cmd = Cmd + CreaRiga(1, ResourceStrings.kc)
 
@@ -1187,7 +1187,7 @@ Public Class LicenseWebClient
         _SSTKey = DecodCampo(RispostaWS, ResourceStrings.ke)
         Return True
     End Function
-    Public Function ZALVIRIO_P_SPrezzo() As Boolean
+    Public Function SIE_P_SPrezzo() As Boolean
         Dim Cmd As String = CreaRiga(108, ResourceStrings.kg)
         Cmd = Cmd + CreaRiga(1, ResourceStrings.ki)
         Cmd = Cmd + CreaRiga(_STaglio, ResourceStrings.kk)
@@ -1203,7 +1203,7 @@ Public Class LicenseWebClient
         Return True
     End Function
 
-    Public Function ZALVIRIO_P_SVendita() As Boolean
+    Public Function SIE_P_SVendita() As Boolean
         Dim Cmd As String = CreaRiga(109, ResourceStrings.ko)
         Cmd = Cmd + CreaRiga(1, ResourceStrings.kq)
         Cmd = Cmd + CreaRiga(_CodiceLicenza, ResourceStrings.ks)
@@ -1518,7 +1518,7 @@ Public Class LicenseWebClient
 
     End Function
 
-    Public Function ZALVIRIO_M_Aggiornamento()
+    Public Function SIE_M_Aggiornamento()
         Dim Cmd As String = CreaRiga(13, ResourceStrings.wa)
         Cmd = Cmd + CreaRiga(1, ResourceStrings.wc)
         Cmd = Cmd + CreaRiga(_IDProgramma, ResourceStrings.we)
@@ -1707,7 +1707,7 @@ Public Class LicenseWebClient
 
             VV = VV.Substring(1, VV.Length - 2)
 
-            Return New ValvaDor.Crypto().ZALVIRIO_DecryptText(VV, 1)
+            Return (New ValvaDor.Crypto With {.Tipo = 1}).SIE_DecryptText(VV)
 
         Catch ex As Exception
             ris = ResourceStrings.aay
@@ -1731,7 +1731,7 @@ Public Class LicenseWebClient
 
         Dim requestStreamWriter As StreamWriter = New StreamWriter(request.GetRequestStream())
 
-        daInviare = New ValvaDor.Crypto().ZALVIRIO_EncryptText(daInviare, 1)
+        daInviare = (New ValvaDor.Crypto With {.Tipo = 1}).SIE_EncryptText(daInviare)
 
         Try
             requestStreamWriter.Write(daInviare)

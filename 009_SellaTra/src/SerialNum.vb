@@ -3,7 +3,7 @@ Imports InternetConnection
 Imports System.Runtime.InteropServices.Marshal
 Imports System.Threading.Thread
 Public Class SerialNum
-  Private sConn As SellaTra.OleDbConnection
+  Private sConn As System.Data.OleDb.OleDbConnection
   Private sTipoUtente As Integer
 
   Public Sub Inizializza()
@@ -18,8 +18,8 @@ Public Class SerialNum
   End Property
 
 
-  WriteOnly Property Conn() As SellaTra.OleDbConnection
-    Set(ByVal value As SellaTra.OleDbConnection)
+  WriteOnly Property Conn() As System.Data.OleDb.OleDbConnection
+    Set(ByVal value As System.Data.OleDb.OleDbConnection)
       sConn = value
     End Set
   End Property
