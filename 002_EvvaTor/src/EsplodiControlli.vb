@@ -32,6 +32,8 @@ Public Class EsplodiControlli
         TipoForm = 21
         TipoMenuStrip = 22
         TipoToolStripMenuItem = 23
+        Bit = 24
+        DateControl = 25
     End Enum
     ''' <summary>
     ''' Leaving Tipo at -1, which is not an enum member, takes the unfiltered branch further down.

@@ -6,7 +6,7 @@ Imports System.Windows.Forms
 
 Public Class DB
     Private _myConn As DbConnection
-    Private CollDA As IDictionary
+    Private CollDA As IDictionary = New Hashtable
     Private _myConnType As SIE_myConnDBType
     Private _IDAzienda As Long = 0
     Private _IDUtente As Long = 0
@@ -261,7 +261,7 @@ Public Class DB
             Return Nothing
 
         End Try
-        Return DT
+        Return dt1
 
     End Function
     ''' <summary>
@@ -353,7 +353,7 @@ Public Class DB
             Dim cmd As DbCommand = provider.CreateCommand()
             cmd.CommandText = TestoQuery
             cmd.Connection = _myConn
-            If Not Trans Is Nothing Then
+            If Not Trans Is Nothing AndAlso Trans.Connection Is _myConn Then
                 cmd.Transaction = Trans
 
             End If
@@ -443,7 +443,7 @@ Public Class DB
         With New SieFormLib.FormLib
             .CaricaValoriCampidInDataTable(DT, CntrlGen, FlagNuovo)
             With econtrl
-                .EsplodoControlli(CntrlGen, EsplodiControlli.TipoControllo.Checkbox)
+                .EsplodoControlli(CntrlGen, EsplodiControlli.TipoControllo.TipoCheckBox)
                 .EsplodoControlli(CntrlGen, EsplodiControlli.TipoControllo.Bit)
 
 
@@ -462,7 +462,6 @@ Public Class DB
                 _DA.InsertCommand = cmb.GetInsertCommand()
             Else
                 _DA.UpdateCommand = cmb.GetUpdateCommand()
-                rw.AcceptChanges()
             End If
             Try
                 _trans = _myConn.BeginTransaction
@@ -655,10 +654,10 @@ Public Class DB
         Get
             If _myConnType = Access Then
 
-                Return "#" & Year(Data) & "/" & Right("0" & Month(Data), 2) & "/" & Right("0" & Day(Data), 2) & "#"
+                Return "#" & Year(Data) & "/" & Right("0" & Month(Data), 2) & "/" & Right("0" & DateAndTime.Day(Data), 2) & "#"
             ElseIf _myConnType = SQL Then
 
-                Return "'" & Year(Data) & Right("0" & Month(Data), 2) & Right("0" & Day(Data), 2) & "'"
+                Return "'" & Year(Data) & Right("0" & Month(Data), 2) & Right("0" & DateAndTime.Day(Data), 2) & "'"
             End If
         End Get
     End Property
