@@ -53,7 +53,7 @@ Partial Class CustomerSearchForm
     Private Sub CustomerSeracher_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' Set the language file name before Traslation is created from it.
         SIE_NomeFileLingua = _NomeFileLingua
-        Translation = New Traslation(_FolderApplicazione.GetObject(SIE_NomeFileLingua))
+        Translation = New Traslation(ImageResources.ResourceManager.GetObject(SIE_NomeFileLingua))
         Translation.SIE_TraslationForm(Me)
         DimMainMenu(Me)
 

@@ -25,15 +25,15 @@ Public Class DisclaimersForm
         ' Legge lingua
         '
         ZALVIRIO_NomeFileLingua = AppGlobals._NomeFileLingua
-        AppGlobals.Translation = New ZALVIRIO_Translator.Traslation(ImageResources.Lingua.GetObject(ZALVIRIO_NomeFileLingua))
+        AppGlobals.Translation = New SIE_Translator.Traslation(ImageResources.ResourceManager.GetObject(SIE_NomeFileLingua))
         '
         ' Traduzione della form
         '
-        AppGlobals.Translation.ZALVIRIO_TraslationForm(Me)
+        AppGlobals.Translation.SIE_TraslationForm(Me)
         '
         ' Titolo form
         '
-        Me.Text = AppGlobals.Translation.ZALVIRIO_Lettura(GotoSwapLoop.bez)
+        Me.Text = AppGlobals.Translation.SIE_Lettura(GotoSwapLoop.bez)
         DefGrid()
         btnEnabled()
         '
@@ -103,13 +103,13 @@ Public Class DisclaimersForm
         Me.dgDCDisclaimer.Columns.Add(Col0)
         '
         Col1.DataPropertyName = GotoSwapLoop.bfv
-        Col1.HeaderText = AppGlobals.Translation.ZALVIRIO_Lettura(GotoSwapLoop.bfx)
+        Col1.HeaderText = AppGlobals.Translation.SIE_Lettura(GotoSwapLoop.bfx)
         Col1.Name = GotoSwapLoop.bfz
         Col1.AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
         Me.dgDCDisclaimer.Columns.Add(Col1)
         '
         Col2.DataPropertyName = GotoSwapLoop.bgb
-        Col2.HeaderText = AppGlobals.Translation.ZALVIRIO_Lettura(GotoSwapLoop.bgd)
+        Col2.HeaderText = AppGlobals.Translation.SIE_Lettura(GotoSwapLoop.bgd)
         Col2.Name = GotoSwapLoop.bgf
         Col2.AutoSizeMode = DataGridViewAutoSizeColumnMode.AllCells
         Me.dgDCDisclaimer.Columns.Add(Col2)
@@ -123,7 +123,7 @@ Public Class DisclaimersForm
         Me.dgDCDisclaimer.Columns.Add(ColNH)
         '
         ColDS.DataPropertyName = GotoSwapLoop.bgn
-        ColDS.HeaderText = AppGlobals.Translation.ZALVIRIO_Lettura(GotoSwapLoop.bgp)
+        ColDS.HeaderText = AppGlobals.Translation.SIE_Lettura(GotoSwapLoop.bgp)
         ColDS.Name = GotoSwapLoop.bgr
         ColDS.AutoSizeMode = DataGridViewAutoSizeColumnMode.AllCells
         Me.dgDCDisclaimer.Columns.Add(ColDS)
@@ -230,7 +230,7 @@ Public Class DisclaimersForm
         '
         ' chiede conferma
         '
-        If MessageBox.Show(AppGlobals.Translation.ZALVIRIO_Lettura(GotoSwapLoop.bgt), "", MessageBoxButtons.YesNo,
+        If MessageBox.Show(AppGlobals.Translation.SIE_Lettura(GotoSwapLoop.bgt), "", MessageBoxButtons.YesNo,
                        MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = DialogResult.Yes Then
 
             ' Maps the sorted grid row to its table row through the key column.

@@ -54,7 +54,7 @@ Public Class LicenseForm
     Private Sub frmGestioneLicenza_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Call SIE_ValorizzaCombo(comboCountry)
         SolteVo.SolteVo.SIE_NomeFileLingua = _NomeFileLingua
-        Translation = New SIE_Translator.Traslation(CStr(ImageResources._RisLang.GetObject(SolteVo.SolteVo.SIE_NomeFileLingua)))
+        Translation = New SIE_Translator.Traslation(CStr(ImageResources.ResourceManager.GetObject(SolteVo.SolteVo.SIE_NomeFileLingua)))
         Translation.SIE_TraslationForm(Me)
         If IDHW = "" And License.SistemaDemo = False Then
             IDHW = License.IdHw

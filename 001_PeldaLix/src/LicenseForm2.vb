@@ -72,7 +72,7 @@ Public Class LicenseForm2
         ' TRADUZIONE
         '
         SIE_NomeFileLingua = AppGlobals._NomeFileLingua
-        AppGlobals.Translation = New Traslation(CStr(ImageResources.elp.GetObject(SIE_NomeFileLingua)))
+        AppGlobals.Translation = New Traslation(CStr(ImageResources.ResourceManager.GetObject(SIE_NomeFileLingua)))
         AppGlobals.Translation.SIE_TraslationForm(Me)
         Me.Text = CStr(AppGlobals.Translation.SIE_Lettura(GotoSwapLoop.bkb))
 

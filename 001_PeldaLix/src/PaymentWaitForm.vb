@@ -16,13 +16,13 @@ Public Class PaymentWaitForm
         '
         ZALVIRIO_NomeFileLingua = AppGlobals._NomeFileLingua
         ' Language is reloaded on each load, replacing the shared translator.
-        AppGlobals.Translation = New ZALVIRIO_Translator.Traslation(ImageResources.Lingua.GetObject(ZALVIRIO_NomeFileLingua))
+        AppGlobals.Translation = New SIE_Translator.Traslation(ImageResources.ResourceManager.GetObject(SIE_NomeFileLingua))
         '
         ' Traduzione della form
         '
-        AppGlobals.Translation.ZALVIRIO_TraslationForm(Me)
+        AppGlobals.Translation.SIE_TraslationForm(Me)
 
-        Me.Text = AppGlobals.Translation.ZALVIRIO_Lettura(GotoSwapLoop.sf)
+        Me.Text = AppGlobals.Translation.SIE_Lettura(GotoSwapLoop.sf)
 
         AppGlobals.CoctrolsAppereance(Me)
 

@@ -5,7 +5,7 @@ Partial Public Class UnlockCodeForm
     Private Sub frmUnlockCode_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Must run before the next line, which reads this value to pick the language resource.
         SolteVo.SolteVo.SIE_NomeFileLingua = AppGlobals._NomeFileLingua
-        AppGlobals.Translation = New SIE_Translator.Traslation(CStr(ImageResources.elp.GetObject(SolteVo.SolteVo.SIE_NomeFileLingua)))
+        AppGlobals.Translation = New SIE_Translator.Traslation(CStr(ImageResources.ResourceManager.GetObject(SolteVo.SolteVo.SIE_NomeFileLingua)))
         AppGlobals.Translation.SIE_TraslationForm(Me)
         ' Runs after translating the form, so that step cannot overwrite this title.
         Me.Text = CStr(AppGlobals.Translation.SIE_Lettura(GotoSwapLoop.cmh))
