@@ -1,11 +1,17 @@
-Imports System.IO
 Imports SIE_Translator
 Imports Xunit
 
 Public Class TraslationTests
+    ' The language file as the program reads it: PeldaLix.Dr1's entry named by the language setting.
     Private Shared Function Lingua(ByVal Nome As String) As Traslation
-        Return New Traslation(File.ReadAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Languages", Nome & ".txt")))
+        Return New Traslation(CStr(ImageResources.ResourceManager.GetObject(Nome)))
     End Function
+
+    ' Under Mono the resource's placeholder images come back as bitmaps.
+    <Fact>
+    Public Sub ImageResources_GivesItsImages()
+        Assert.Equal(32, ImageResources.Accetto32.Width)
+    End Sub
 
     ' ReportForm's names: the title and the controls, nested ones included, take the language file's
     ' text; a control without an entry keeps what it holds.
