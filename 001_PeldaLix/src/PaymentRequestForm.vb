@@ -36,12 +36,12 @@ Public Class PaymentRequestForm
 
             Dim PosPath As Integer
             For x As Integer = 1 To 2
-                PosPath = InStrRev(ABasePath, "")
+                PosPath = InStrRev(ABasePath, GotoSwapLoop.PathSeparator)
                 ABasePath = ABasePath.Substring(0, PosPath - 1)
             Next
 
-            SolteVo.SolteVo.SIE_AppPath = ABasePath + ""
-            SolteVo.SolteVo.SIE_AppPath = SolteVo.SolteVo.SIE_AppPath.Replace("", "")
+            SolteVo.SolteVo.SIE_AppPath = ABasePath + GotoSwapLoop.AppFolderName
+            SolteVo.SolteVo.SIE_AppPath = SolteVo.SolteVo.SIE_AppPath.Replace(GotoSwapLoop.DoublePathSeparator, GotoSwapLoop.PathSeparator)
 
 2:
             ' directory object
@@ -71,24 +71,24 @@ Public Class PaymentRequestForm
             Translation.SIE_TraslationForm(Me)
 
             'Traduzione Menu
-            Me.OptionsMenuItem.Text = Translation.SIE_Lettura("")
-            Me.ConfigurationMenuItem.Text = Translation.SIE_Lettura("")
-            Me.LanguageMenuItem.Text = Translation.SIE_Lettura("")
-            Me.UsersMenuItem.Text = Translation.SIE_Lettura("")
-            Me.ReportMenuItem.Text = Translation.SIE_Lettura("")
-            Me.OpenTransactionsReportMenuItem.Text = Translation.SIE_Lettura("")
-            Me.HtmlTransactionsReportMenuItem.Text = Translation.SIE_Lettura("")
-            Me.ReconciliationMenuItem.Text = Translation.SIE_Lettura("")
-            Me.DocumentationMenuItem.Text = Translation.SIE_Lettura("")
-            Me.ActivationMenuItem.Text = Translation.SIE_Lettura("")
-            Me.PasswordMenuItem.Text = Translation.SIE_Lettura("")
-            Me.DisclaimerMenuItem.Text = Translation.SIE_Lettura("")
+            Me.OptionsMenuItem.Text = Translation.SIE_Lettura(GotoSwapLoop.MenuOptionsKey)
+            Me.ConfigurationMenuItem.Text = Translation.SIE_Lettura(GotoSwapLoop.MenuConfigurationKey)
+            Me.LanguageMenuItem.Text = Translation.SIE_Lettura(GotoSwapLoop.MenuLicenseKey)
+            Me.UsersMenuItem.Text = Translation.SIE_Lettura(GotoSwapLoop.MenuStatisticsKey)
+            Me.ReportMenuItem.Text = Translation.SIE_Lettura(GotoSwapLoop.MenuReportKey)
+            Me.OpenTransactionsReportMenuItem.Text = Translation.SIE_Lettura(GotoSwapLoop.MenuTransactionsReportKey)
+            Me.HtmlTransactionsReportMenuItem.Text = Translation.SIE_Lettura(GotoSwapLoop.MenuHtmlReportKey)
+            Me.ReconciliationMenuItem.Text = Translation.SIE_Lettura(GotoSwapLoop.MenuReconciliationKey)
+            Me.DocumentationMenuItem.Text = Translation.SIE_Lettura(GotoSwapLoop.MenuDocumentationKey)
+            Me.ActivationMenuItem.Text = Translation.SIE_Lettura(GotoSwapLoop.MenuColoursKey)
+            Me.PasswordMenuItem.Text = Translation.SIE_Lettura(GotoSwapLoop.MenuUsersKey)
+            Me.DisclaimerMenuItem.Text = Translation.SIE_Lettura(GotoSwapLoop.MenuPasswordKey)
 
 5:
             Definitions()
 
             SIE_OpenConnection(False)
-            Dim dt As DataTable = Database.SIE_LeggiTab("", "")
+            Dim dt As DataTable = Database.SIE_LeggiTab(GotoSwapLoop.ahe, "")
             SIE_CloseConnection()
             LicenseCode = ""
 
@@ -151,13 +151,13 @@ Public Class PaymentRequestForm
             ' The counter check applies only once a trial date or a control date has been
             ' recorded.
             If Not (License.DataProva = DefaultDate And License.DataControllo = DefaultDate) Then
-                Dim StrFilePDB11 As String = SolteVo.SolteVo.SIE_AppPath & ""
+                Dim StrFilePDB11 As String = SolteVo.SolteVo.SIE_AppPath & GotoSwapLoop.CounterFileName
 
                 Dim PDB11 As New FormLib
 
                 ' Without the counter file the program sends a notice and ends.
                 If Not IO.File.Exists(StrFilePDB11) Then
-                    MessageBox.Show(Translation.SIE_Lettura(""), "", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    MessageBox.Show(Translation.SIE_Lettura(GotoSwapLoop.CounterFileMissingKey), "", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
                     SIE_SendMessageEmail("" + "" + License.AdminEmail + "" + "" + "" + Now.Date.ToString)
                     End
@@ -198,7 +198,7 @@ Public Class PaymentRequestForm
     Private Sub DefWindowsTitle()
 
         ' The title shows the remaining transactions and the database release.
-        Me.Text = Translation.SIE_Lettura("") & "" & Translation.SIE_Lettura("") & Str(License.NumeroTransazioni) & "" & Translation.SIE_Lettura("") & " " & SolteVo.SolteVo.SIE_Release
+        Me.Text = Translation.SIE_Lettura(GotoSwapLoop.TitleKey) & GotoSwapLoop.TitleSeparator & Translation.SIE_Lettura(GotoSwapLoop.TitleTransactionsKey) & Str(License.NumeroTransazioni) & GotoSwapLoop.TitleSeparator & Translation.SIE_Lettura(GotoSwapLoop.TitleReleaseKey) & " " & SolteVo.SolteVo.SIE_Release
 
         License.SalvaConfig()
 
@@ -404,7 +404,7 @@ Public Class PaymentRequestForm
 
         UrlCharger()
 
-        DefaultDatabasePath = ""
+        DefaultDatabasePath = GotoSwapLoop.DatabaseConnectionString
         SolteVo.SolteVo.SIE_ConnectionString = DefaultDatabasePath
 
         License = New LicenseInfo
@@ -508,7 +508,7 @@ Public Class PaymentRequestForm
         End If
 
         If Not MexChkStripeKey() Then
-            MessageBox.Show(Translation.SIE_Lettura(""), "", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(Translation.SIE_Lettura(GotoSwapLoop.StripeKeyMissingKey), "", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End If
 
@@ -550,7 +550,7 @@ Public Class PaymentRequestForm
 
                     DefWindowsTitle()
 
-                    Dim StrFilePDB11 As String = SolteVo.SolteVo.SIE_AppPath & ""
+                    Dim StrFilePDB11 As String = SolteVo.SolteVo.SIE_AppPath & GotoSwapLoop.CounterFileName
 
                     Dim PDB11 As New FormLib
                     ' Persist the new count; Form1_Load compares it with the license on the next
@@ -558,7 +558,7 @@ Public Class PaymentRequestForm
                     PDB11.SIE_ScriviFile(StrFilePDB11, SIE_EnCrypter(CStr(License.NumeroTransazioni), ""), True)
 
                     ' Yes clears the fields; No is the default.
-                    If MessageBox.Show(Translation.SIE_Lettura(""), "", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = DialogResult.Yes Then
+                    If MessageBox.Show(Translation.SIE_Lettura(GotoSwapLoop.ClearFieldsKey), "", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = DialogResult.Yes Then
                         ClearFields()
                     End If
 
@@ -596,7 +596,7 @@ Public Class PaymentRequestForm
 
     Private Sub CheckPayed_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If Not MexChkStripeKey() Then
-            MessageBox.Show(Translation.SIE_Lettura(""), "", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(Translation.SIE_Lettura(GotoSwapLoop.StripeKeyMissingKey), "", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End If
 
@@ -604,9 +604,9 @@ Public Class PaymentRequestForm
         bPaid = SIE_PaymentCheck(Me.PaymentID, StripeKey)
 
         If bPaid Then
-            MessageBox.Show(Translation.SIE_Lettura(""), "", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show(Translation.SIE_Lettura(GotoSwapLoop.PaymentPaidKey), "", MessageBoxButtons.OK, MessageBoxIcon.Information)
         Else
-            MessageBox.Show(Translation.SIE_Lettura(""), "", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(Translation.SIE_Lettura(GotoSwapLoop.PaymentNotPaidKey), "", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End If
 
     End Sub
@@ -621,7 +621,7 @@ Public Class PaymentRequestForm
             .SIE_Description = DescriptionTextBox.Text
             .SIE_sk_live_Key = StripeKey
 
-            If LicenseCode = "" Then
+            If LicenseCode = traITA Then
                 .SIE_Language = StripePay.PaymentParameters.SIE_Languages.Italiano
             Else
                 .SIE_Language = StripePay.PaymentParameters.SIE_Languages.English
@@ -635,7 +635,7 @@ Public Class PaymentRequestForm
             .SIE_CustomerPec = PecTextBox.Text.Trim
             .SIE_CustomerFeCode = FeCodeTextBox.Text.Trim
             .SIE_CustomerFiscalID = FiscalCodeTextBox.Text.Trim
-            .SIE_CustomerTaxIdType = ""
+            .SIE_CustomerTaxIdType = Ct_Taxid_Type
             .SIE_CustomerTaxIdValue = VatTextBox.Text.Trim
 
             ' Complete customer data takes precedence over Radar when both are configured.
@@ -827,7 +827,7 @@ Public Class PaymentRequestForm
     End Sub
 
     Private Sub MsgNoAdmin()
-        MessageBox.Show(Translation.SIE_Lettura(""), "", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        MessageBox.Show(Translation.SIE_Lettura(GotoSwapLoop.NotAdminKey), "", MessageBoxButtons.OK, MessageBoxIcon.Error)
     End Sub
 
     Private Sub CfgStart()
@@ -842,7 +842,7 @@ Public Class PaymentRequestForm
         Dim dt As New DataTable
 
         SIE_OpenConnection(False)
-        dt = Database.SIE_LeggiTab("", "")
+        dt = Database.SIE_LeggiTab(GotoSwapLoop.ahe, "")
         SIE_CloseConnection()
 
 
@@ -850,20 +850,20 @@ Public Class PaymentRequestForm
             ' Settings are applied only from exactly one configuration row; otherwise the previous
             ' values stay.
             If .Rows.Count = 1 Then
-                CustomerDescriptionCheckBox.Checked = .Rows(0).Item("")
-                EmailDescriptionCheckBox.Checked = .Rows(0).Item("")
+                CustomerDescriptionCheckBox.Checked = .Rows(0).Item(GotoSwapLoop.apj)
+                EmailDescriptionCheckBox.Checked = .Rows(0).Item(GotoSwapLoop.apl)
                 ' A null value turns rapid input on.
-                chkMNDescriptionRapidIn.Checked = IIf(.Rows(0).Item("") Is DBNull.Value, True, .Rows(0).Item(""))
+                chkMNDescriptionRapidIn.Checked = IIf(.Rows(0).Item(GotoSwapLoop.aof) Is DBNull.Value, True, .Rows(0).Item(GotoSwapLoop.aof))
                 CustomersSave = .Rows(0).Item("CustomersSave")
-                SIE_DeCrypter(.Rows(0).Item(""), "")
+                SIE_DeCrypter(.Rows(0).Item(GotoSwapLoop.apn), "")
 
                 ' A null value means -1, so nothing is stored.
-                If .Rows(0).Item("") Is DBNull.Value Then
+                If .Rows(0).Item(GotoSwapLoop.aqb) Is DBNull.Value Then
                     MemoDescription = -1
                 Else
-                    MemoDescription = .Rows(0).Item("")
+                    MemoDescription = .Rows(0).Item(GotoSwapLoop.aqd)
                 End If
-                LicenseCode = .Rows(0).Item("")
+                LicenseCode = .Rows(0).Item(GotoSwapLoop.app)
                 PrevalentCurrency = dt.Rows(0).Item("PrevalentCurrency")
                 DisableDisclaimers = .Rows(0).Item("DisableDisclaimer")
                 _CompleteCustomerData = .Rows(0).Item("CompleteCustomerData")
@@ -1124,7 +1124,7 @@ Public Class PaymentRequestForm
                 'EXCEL
 
                 Try
-                    Dim ReportPath As String = IO.Path.GetTempPath + ""
+                    Dim ReportPath As String = IO.Path.GetTempPath + ExternalStrings.CsvFileName
                     Dim reportTEXT As String = My.Computer.FileSystem.ReadAllText(ReportPath)
                     ' Chr(254) separators become commas.
                     reportTEXT = reportTEXT.Replace(Chr(254), ",")
@@ -1134,9 +1134,9 @@ Public Class PaymentRequestForm
                     Translation.SIE_ParametriAdd = StripeKeyComboBox.Text
                     Translation.SIE_ParametriAdd = Now.Date.ToString.Substring(0, 10)
 
-                    Dim MexTile As String = Translation.SIE_Lettura("")
+                    Dim MexTile As String = Translation.SIE_Lettura(GotoSwapLoop.ReportTitleKey)
 
-                    ReportPath = IO.Path.GetTempPath + ""
+                    ReportPath = IO.Path.GetTempPath + GotoSwapLoop.ReportTitleFile
                     If IO.File.Exists(ReportPath) Then
                         Kill(ReportPath)
                     End If
@@ -1174,7 +1174,7 @@ Public Class PaymentRequestForm
                     Translation.SIE_ParametriAdd = StripeKeyComboBox.Text
                     Translation.SIE_ParametriAdd = Now.Date.ToString.Substring(0, 10)
 
-                    .Tile = Translation.SIE_Lettura("")
+                    .Tile = Translation.SIE_Lettura(GotoSwapLoop.ReportTitleKey)
 
                     .CreaTransationsReport()
                 End With
@@ -1192,7 +1192,7 @@ Public Class PaymentRequestForm
 
         Try
             ' A report file from an earlier run that cannot be deleted stops the report here.
-            ReportPath = IO.Path.GetTempPath + ""
+            ReportPath = IO.Path.GetTempPath + ExternalStrings.CsvFileName
             If IO.File.Exists(ReportPath) Then
                 Kill(ReportPath)
             End If
@@ -1204,7 +1204,7 @@ Public Class PaymentRequestForm
         WinR.StripeKey = StripeKey
         If _ReportType = ReportType.Reconciliation Then
 
-            WinR.Titolo = Translation.SIE_Lettura("")
+            WinR.Titolo = Translation.SIE_Lettura(GotoSwapLoop.ReconciliationTitleKey)
 
         ElseIf _ReportType = ReportType.TotalReport Then
 
@@ -1342,7 +1342,7 @@ Public Class PaymentRequestForm
     Private Sub UrlCharger()
 
         Dim remoteUri As String = ""
-        Dim myFile As String = IO.Path.GetTempPath + ""
+        Dim myFile As String = IO.Path.GetTempPath + GotoSwapLoop.WebServiceFile
 
         Try
             ' The first line of the downloaded file is decrypted into WebServiceUrl. Any failure
@@ -1410,7 +1410,7 @@ Public Class PaymentRequestForm
     End Sub
 
     Private Sub DocumentazioneGeneraleToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DocumentationMenuItem.Click
-        Process.Start("")
+        Process.Start(GotoSwapLoop.DocumentationUrl)
     End Sub
 
     Private Sub ConfiguratoreColoriToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ActivationMenuItem.Click
@@ -1496,7 +1496,7 @@ Public Class PaymentRequestForm
     Private Sub CambioPasswordToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DisclaimerMenuItem.Click
 
         Dim WindPWD As New PasswordChangeForm
-        Dim Query As String = "" & SolteVo.SolteVo.SIE_UserID
+        Dim Query As String = GotoSwapLoop.UserPasswordQuery & SolteVo.SolteVo.SIE_UserID
         Dim ErrMsg As String = ""
 
         SIE_OpenConnection(False)
@@ -1519,7 +1519,7 @@ Public Class PaymentRequestForm
         If VatIDValidating() = CustomerSearchForm.TaxIdChoice.ExistingTaxID Then
 
             ' Yes lets focus leave with a VAT ID already on file; No keeps the user in the field.
-            If MessageBox.Show(Translation.SIE_Lettura(""), "", MessageBoxButtons.YesNo, MessageBoxIcon.Error) = DialogResult.Yes Then
+            If MessageBox.Show(Translation.SIE_Lettura(GotoSwapLoop.VatExistsKey), "", MessageBoxButtons.YesNo, MessageBoxIcon.Error) = DialogResult.Yes Then
                 e.Cancel = False
             Else
                 e.Cancel = True
