@@ -218,7 +218,7 @@ char *nx(void) { return strdup("btnConferma"); }
 char *nz(void) { return strdup("CONFERMA"); }
 char *ob(void) { return strdup("btnChiuso1"); }
 char *od(void) { return strdup("btnAperto1"); }
-char *of(void) { return strdup("La password deve avere almeno 8 caratteri e non puo' essere quella iniziale."); }
+char *of(void) { return strdup("La password deve avere almeno 8 caratteri."); }
 char *oh(void) { return strdup("12345678"); } /* first-run password */
 char *oj(void) { return strdup("UPDATE USERS SET "); }
 char *ol(void) { return strdup("PasswordCrittata = "); }
