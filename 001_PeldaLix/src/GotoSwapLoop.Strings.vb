@@ -277,6 +277,8 @@ Partial Public Class GotoSwapLoop
     Public Shared DocumentationUrl As String = R_DocumentationUrl()
     Public Shared UserPasswordQuery As String = R_UserPasswordQuery()
     Public Shared VatExistsKey As String = R_VatExistsKey()
+    Public Shared HelpMenuText As String = R_HelpMenuText()
+    Public Shared AboutMenuText As String = R_AboutMenuText()
 
     ''' <summary>
     ''' Decoder of the designers' resource texts: it decodes nothing and returns its argument.
@@ -558,4 +560,6 @@ Partial Public Class GotoSwapLoop
     <Runtime.InteropServices.DllImport("Ext_D07.dll", EntryPoint:="DocumentationUrl")> Private Shared Function R_DocumentationUrl() As String : End Function
     <Runtime.InteropServices.DllImport("Ext_D07.dll", EntryPoint:="UserPasswordQuery")> Private Shared Function R_UserPasswordQuery() As String : End Function
     <Runtime.InteropServices.DllImport("Ext_D07.dll", EntryPoint:="VatExistsKey")> Private Shared Function R_VatExistsKey() As String : End Function
+    <Runtime.InteropServices.DllImport("Ext_D07.dll", EntryPoint:="HelpMenuText")> Private Shared Function R_HelpMenuText() As String : End Function
+    <Runtime.InteropServices.DllImport("Ext_D07.dll", EntryPoint:="AboutMenuText")> Private Shared Function R_AboutMenuText() As String : End Function
 End Class

@@ -345,7 +345,7 @@ Partial Class PaymentRequestForm
         Me.HelpMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.DocumentationMenuItem, Me.HelpSeparator, Me.PeldaLixMenuItem})
         Me.HelpMenuItem.Name = "HelpMenuItem"
         Me.HelpMenuItem.Size = New System.Drawing.Size(24, 20)
-        Me.HelpMenuItem.Text = ""
+        Me.HelpMenuItem.Text = GotoSwapLoop.HelpMenuText
         '
         'DocumentationMenuItem
         '
@@ -362,7 +362,7 @@ Partial Class PaymentRequestForm
         '
         Me.PeldaLixMenuItem.Name = "PeldaLixMenuItem"
         Me.PeldaLixMenuItem.Size = New System.Drawing.Size(213, 22)
-        Me.PeldaLixMenuItem.Text = ""
+        Me.PeldaLixMenuItem.Text = GotoSwapLoop.AboutMenuText
         '
         'CustomerClearButton
         '

@@ -279,6 +279,8 @@ char *WebServiceFile(void) { return strdup("PeldaLixWS.txt"); } /* downloaded fi
 char *DocumentationUrl(void) { return strdup("http://www.peldalix.example/Documentazione.htm"); }
 char *UserPasswordQuery(void) { return strdup("SELECT PasswordCrittata FROM USERS WHERE ID = "); } /* closed by the caller with the user id */
 char *VatExistsKey(void) { return strdup("M_000326"); } /* translation key */
+char *HelpMenuText(void) { return strdup("?"); } /* designer text of the help menu */
+char *AboutMenuText(void) { return strdup("Informazioni su PeldaLix"); } /* designer text of the about item */
 char *Ct_SQL_uQuerySelezione(void) { return strdup("SELECT * FROM LICENSE"); }
 char *Ct_Maiuscolo(void) { return strdup("_"); } /* placeholder turned into a space in the disclaimer text */
 char *Ct_Vuoto(void) { return strdup(""); }
