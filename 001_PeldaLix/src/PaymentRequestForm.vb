@@ -1341,7 +1341,7 @@ Public Class PaymentRequestForm
 
     Private Sub UrlCharger()
 
-        Dim remoteUri As String = ""
+        Dim remoteUri As String = My.Settings.WebServiceAddressFile
         Dim myFile As String = IO.Path.GetTempPath + GotoSwapLoop.WebServiceFile
 
         Try

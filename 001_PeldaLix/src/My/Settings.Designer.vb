@@ -43,6 +43,14 @@ Namespace My
                 Return defaultInstance
             End Get
         End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:8765/webservice.txt")>  _
+        Public ReadOnly Property WebServiceAddressFile() As String
+            Get
+                Return CType(Me("WebServiceAddressFile"),String)
+            End Get
+        End Property
     End Class
 End Namespace
 
