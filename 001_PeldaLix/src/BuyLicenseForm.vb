@@ -16,7 +16,7 @@ Public Class BuyLicenseForm
         ' Translation must already be set before this form loads.
         Translation.SIE_TraslationForm(Me)
         Me.Text = Translation.SIE_Lettura(176)
-        drk(Me)
+        _Common.ZALVIRIO_ColoraForm(Me)
     End Sub
 
     Private Sub btnLBBuyNow_Click(sender As Object, e As System.EventArgs)

@@ -44,18 +44,18 @@ Public Class ConfiguratorForm
         End If
 
         Read()
-        DefCombo(cbCFLanguage)
-        Dim Lista As Collection = DefComboCurrency()
+        SIE_DefCbo_Languages(cbCFLanguage)
+        Dim Lista As Collection = SIE_Currency()
         For Each p As String In Lista
             cbCFCurrency_.Items.Add(p)
         Next
 
-        emptySIE_UserReportSave(Me)
+        _Common.ZALVIRIO_ColoraForm(Me)
         EnableButtons()
 
         ' Runs after Read, so the license always overrides the saved CompleteCustomerData value: 0
         ' forces it off and locked, anything else forces it on.
-        If AppGlobals.License.SIE_CustomerData = 0 Then
+        If AppGlobals.License.ConnInvoices = 0 Then
             ckCFCompleteCustomerData.Checked = False
             ckCFCompleteCustomerData.Enabled = False
         Else
@@ -173,7 +173,7 @@ SI:
         LicenseCode = defValue(cbCFLanguage.Text)
         DisableDisclaimers = ckCFDisableDisclaimer.Checked
         '  Scrittura configurazione
-        definizioneDB(False)
+        SIE_OpenConnection(False)
         ' Re-read just before writing. An empty result gets a new row; otherwise row 0 is updated.
         Configuration = Database.SIE_LeggiTab(QuerySelezione, xstMsg)
 
@@ -223,10 +223,10 @@ SI:
 
         Database.SIE_ScriviTab(QuerySelezioneAz, Companies, xstMsg)
 
-        ' Same pairing as in Read: definizioneDB(False) before the table access, definizioneDB()
+        ' Same pairing as in Read: SIE_OpenConnection(False) before the table access, SIE_CloseConnection()
         ' after it.
-        Call definizioneDB()
-        Call AppGlobals.License.SIE_definizioneTabDepository()
+        Call SIE_CloseConnection()
+        Call AppGlobals.License.UpdateKeyColl()
         ' Updated only after both tables have been written.
         PrevalentCurrency = cbCFCurrency_.Text
 
@@ -295,16 +295,16 @@ SI:
     ''' </summary>
     Private Sub Read()
         'Legge la configurazione
-        definizioneDB(False)
+        SIE_OpenConnection(False)
         Configuration = Database.SIE_LeggiTab(QuerySelezione, "")
         Companies = Database.SIE_LeggiTab(QuerySelezioneAz, "")
 
-        Call definizioneDB()
+        Call SIE_CloseConnection()
 
         For riga = 0 To Companies.Rows.Count - 1
             ' skKey1 gets the decrypted key; when GotoSwapLoop.apb is DBNull it keeps the empty
             ' string from the query.
-            If Companies.Rows(riga)(GotoSwapLoop.apb) IsNot DBNull.Value Then Companies.Rows(riga)("skKey1") = definizioneDescryptazione(definizionedoppiaDescryptazione(CStr(Companies.Rows(riga)(GotoSwapLoop.apd))), "")
+            If Companies.Rows(riga)(GotoSwapLoop.apb) IsNot DBNull.Value Then Companies.Rows(riga)("skKey1") = SIE_DeCrypter(definizionedoppiaDescryptazione(CStr(Companies.Rows(riga)(GotoSwapLoop.apd))), "")
             Companies.Rows(riga)(GotoSwapLoop.apf) = Companies.Rows(riga)(GotoSwapLoop.aph)
         Next
 
@@ -312,7 +312,7 @@ SI:
             ckCFCustomer2Description.Checked = CBool(Configuration.Rows(0)(GotoSwapLoop.apj))
             ckCFEmail2Description.Checked = CBool(Configuration.Rows(0)(GotoSwapLoop.apl))
             ckCFCustomersSave.Checked = CBool(Configuration.Rows(0)("CustomersSave"))
-            Pwd = definizioneDescryptazione(CStr(Configuration.Rows(0)(GotoSwapLoop.apn)), "")
+            Pwd = SIE_DeCrypter(CStr(Configuration.Rows(0)(GotoSwapLoop.apn)), "")
             LicenseCode = CStr(Configuration.Rows(0)(GotoSwapLoop.app))
             cbCFLanguage.Text = CStr(Configuration.Rows(0)(GotoSwapLoop.apr))
             cbCFCurrency_.Text = CStr(Configuration.Rows(0)(GotoSwapLoop.apt))
@@ -470,7 +470,7 @@ SI:
         dgCFCompanies.ClearSelection()
         Try
             ' Any exception from the search or the row lookup is ignored, leaving no row selected.
-            Dim newRow As Integer = SIE_SearchDataCoreDataGrid(dgCFCompanies, 1, _Description)
+            Dim newRow As Integer = dsg(dgCFCompanies, 1, _Description)
             dgCFCompanies.Rows(newRow).Selected = True
         Catch ex As Exception
         End Try
@@ -580,9 +580,9 @@ SI:
     Private Sub btnCFDelete_Click(sender As Object, e As EventArgs)
         Dim ris As DialogResult = MessageBox.Show(Translation.SIE_Lettura(GotoSwapLoop.arx), "", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2)
         If ris = DialogResult.Yes Then
-            Dim riga As Integer = GetIDGridSelCellRowIndex(dgCFCompanies, Rig, 1)
+            Dim riga As Integer = dsf(dgCFCompanies, Rig, 1)
             If riga = -1 Then
-                If AppGlobals.License.SIE_Companies = 1 Then
+                If AppGlobals.License.NumeroChiavi = 1 Then
                     riga = 0
                 Else
                     MessageBox.Show(Translation.SIE_Lettura(GotoSwapLoop.arz), "", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -620,7 +620,7 @@ SI:
                     btnCFDelete.Enabled = True
                     btnCFModify.Enabled = True
                 End If
-                If AppGlobals.License.SIE_AddSet = 1 Then
+                If AppGlobals.License.MultiAzienda = 1 Then
                     btnCFNew.Enabled = True
                 Else
                     If dgCFCompanies.Rows.Count = 0 Then

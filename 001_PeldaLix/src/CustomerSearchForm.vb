@@ -55,7 +55,7 @@ Partial Class CustomerSearchForm
         SIE_NomeFileLingua = _NomeFileLingua
         Translation = New Traslation(ImageResources.ResourceManager.GetObject(SIE_NomeFileLingua))
         Translation.SIE_TraslationForm(Me)
-        DimMainMenu(Me)
+        _Common.ZALVIRIO_ColoraForm(Me)
 
         Me.Text = Translation.SIE_Lettura("SIE_CustomerList")
         ' Only values 1 and 2 change the label; any other value keeps the designer text.
@@ -83,14 +83,14 @@ Partial Class CustomerSearchForm
         ' would add the full column set again.
         gridCustomers.Columns.Clear()
         gridCustomers.SelectionMode = DataGridViewSelectionMode.FullRowSelect
-        DimNomiCampiDB(False)
+        SIE_OpenConnection(False)
         DTCustomSercher = Database.SIE_LeggiTab(QuerySelezione, "")
-        DimMsgTrasl()
+        SIE_CloseConnection()
         ' This loop requires the query result to have columns named C and D, or the row indexer
         ' throws.
         For Each r As DataRow In DTCustomSercher.Rows
-            r("C") = DimNomeCampoTbellData(r("Customer"), "")
-            r("D") = DimNomeCampoTbellData(r("Email"), "")
+            r("C") = SIE_DeCrypter(r("Customer"), "")
+            r("D") = SIE_DeCrypter(r("Email"), "")
         Next
         Dim Custom As New DataGridViewTextBoxColumn
         Dim Email As New DataGridViewTextBoxColumn

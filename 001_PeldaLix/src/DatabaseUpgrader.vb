@@ -7,6 +7,35 @@ Public Class DatabaseUpgrader
     Dim sSql As String
     Dim _Release As String
 
+    ''' <summary>
+    ''' The database's release: set it before Convert, which leaves the upgraded one here.
+    ''' </summary>
+    Public Property dbRelease As String
+        Get
+            Return _rel
+        End Get
+        Set(value As String)
+            _rel = value
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' Runs, in one transaction, every step newer than dbRelease, then reads the release back.
+    ''' </summary>
+    Public Sub Convert()
+        SIE_OpenConnection(True)
+        If _rel < GotoSwapLoop.UpgradeRelease010001 Then Convert01_00_01()
+        If _rel < "01.00.02" Then Convert01_00_02()
+        If _rel < "01.00.03" Then Convert01_00_03()
+        If _rel < "01.00.04" Then Convert01_00_04()
+        If _rel < "01.00.05" Then Convert01_00_05()
+        If _rel < "01.00.06" Then Convert01_00_06()
+        If _rel < "01.00.07" Then Convert01_00_07()
+        Database.SIE_Commit()
+        SIE_CloseConnection()
+        _rel = RelDB()
+    End Sub
+
     Private Function Convert01_00_01() As String
         _Release = GotoSwapLoop.UpgradeRelease010001
 
@@ -81,9 +110,9 @@ Public Class DatabaseUpgrader
         Dim Ret As String = ""
         Dim sSql As String = "SELECT MAX(Rel) FROM RELEASE_PRG"
 
-        SleepGo(False)
+        SIE_OpenConnection(False)
         Dim Versione As String = CStr(Database.SIE_LeggiCampo(sSql, Ret))
-        WakeUp()
+        SIE_CloseConnection()
 
         Return Versione
     End Function

@@ -111,7 +111,7 @@ Public Class DescriptionsForm
             btnDSNew.PerformClick()
         End If
 
-        addHandlerControl(Me)
+        _Common.ZALVIRIO_ColoraForm(Me)
         ' The timer fires once after 10 ms and rebuilds the grid after load has finished.
         Timer1.Enabled = True
         Timer1.Start()
@@ -123,15 +123,15 @@ Public Class DescriptionsForm
         dgDSDescriptions.DefaultCellStyle.WrapMode = DataGridViewTriState.True
         dgDSDescriptions.SelectionMode = DataGridViewSelectionMode.FullRowSelect
 
-        ' Both reads run between DB_remoto(False) and DB_Remoto_cloud(), the same pairing Save
+        ' Both reads run between SIE_OpenConnection(False) and SIE_CloseConnection(), the same pairing Save
         ' uses; keep them paired.
-        DB_remoto(False)
+        SIE_OpenConnection(False)
         Descriptions.Rows.Clear()
         Descriptions = Database.SIE_LeggiTab(QuerySelezione, "")
 
         Dim dta_s As DataTable = Database.SIE_LeggiTab("SELECT ID, Description FROM SKEYS ORDER BY ID", "")
 
-        DB_Remoto_cloud()
+        SIE_CloseConnection()
         For Each r As DataRow In Descriptions.Rows
             ' Rows with selection type 0 get the none marker; the others take the key description
             ' from SKEYS by matching stripeKeyID, keeping their value if none matches.
@@ -229,10 +229,10 @@ Public Class DescriptionsForm
     Private Sub Save()
         ' rendo sempre prioritaria la modifica della banca DATI REMOTA
         ' almeno che non ci sia un errore bloccante di ACCESSO alla banca stessa
-        DB_remoto(False)
+        SIE_OpenConnection(False)
         ' eseguo eventualmente il ricnd. oppure l'aggiunta della riga
         Call Database.SIE_ScriviTab(QuerySelezione, Descriptions, "")
-        DB_Remoto_cloud()
+        SIE_CloseConnection()
     End Sub
 
     Private Sub btnNuovo_Click(sender As Object, e As EventArgs) Handles btnDSNew.Click
@@ -298,7 +298,7 @@ Public Class DescriptionsForm
         dgDSDescriptions.ClearSelection()
         ' The row is found again by ID, not by index, because sorting may have moved it; with idD
         ' at -1 nothing is selected.
-        Dim rowToSelect As Integer = SIE_GetRowFromID(dgDSDescriptions, 0, idD)
+        Dim rowToSelect As Integer = dsg(dgDSDescriptions, 0, idD)
         If rowToSelect > -1 Then
             dgDSDescriptions.Rows(rowToSelect).Selected = True
         End If
@@ -328,7 +328,7 @@ Public Class DescriptionsForm
             End If
 
             ' Converts the sorted grid index into the matching DataTable row before deleting.
-            Dim row As Integer = SIE_GetRowFromRowIndex(dgDSDescriptions, rig, 0)
+            Dim row As Integer = dsf(dgDSDescriptions, rig, 0)
 
             Descriptions.Rows(row).Delete()
             Call Save()

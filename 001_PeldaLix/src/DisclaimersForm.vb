@@ -41,7 +41,7 @@ Public Class DisclaimersForm
             btnDCNew.PerformClick()
         End If
 
-        AppGlobals.CoctrolsAppereance(Me)
+        AppGlobals._Common.ZALVIRIO_ColoraForm(Me)
         Timer1.Enabled = True
         Timer1.Start()
     End Sub
@@ -56,11 +56,11 @@ Public Class DisclaimersForm
         '
         ' Leggo codici contabili
         '
-        AppGlobals.DBDisableLog(False)
+        AppGlobals.SIE_OpenConnection(False)
         Disclaimers = AppGlobals.Database.ZALVIRIO_LeggiTab(QuerySelezione)
         ' Descriptions for every key, read in the same unlogged block as the disclaimers.
         Dim Descriptons As DataTable = AppGlobals.Database.ZALVIRIO_LeggiTab("SELECT ID, Description FROM SKEYS ORDER BY ID")
-        AppGlobals.DBEnableLog()
+        AppGlobals.SIE_CloseConnection()
 
         For i = 0 To Disclaimers.Rows.Count - 1
             If Disclaimers.Rows(i)(GotoSwapLoop.bfb) = 0 Then
@@ -140,10 +140,10 @@ Public Class DisclaimersForm
         '
         ' Scrive tabella
         '
-        AppGlobals.DBDisableLog(False)
+        AppGlobals.SIE_OpenConnection(False)
         Dim MSg As String = ""
         AppGlobals.Database.ZALVIRIO_ScriviTab(QuerySelezione, Disclaimers, MSg)
-        AppGlobals.DBEnableLog()
+        AppGlobals.SIE_CloseConnection()
     End Sub
     Private Sub btnNuovo_Click(sender As Object, e As EventArgs)
         RowGestion(True)
@@ -207,7 +207,7 @@ Public Class DisclaimersForm
         '
         dgDCDisclaimer.ClearSelection()
         '
-        Dim N_Row As Integer = AppGlobals.SelectRow(dgDCDisclaimer, 0, ID)
+        Dim N_Row As Integer = AppGlobals.dsg(dgDCDisclaimer, 0, ID)
         If N_Row > -1 Then
             dgDCDisclaimer.Rows(N_Row).Selected = True
         End If
@@ -234,7 +234,7 @@ Public Class DisclaimersForm
                        MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = DialogResult.Yes Then
 
             ' Maps the sorted grid row to its table row through the key column.
-            Dim n_row As Integer = AppGlobals.SelectRowGridObject(dgDCDisclaimer, rig, 0)
+            Dim n_row As Integer = AppGlobals.dsf(dgDCDisclaimer, rig, 0)
             Disclaimers.Rows(n_row).Delete()
             Save()
             ' Keeps the selection within range after a row is removed.

@@ -36,7 +36,7 @@ Public Class LanguageSelectForm
             ' Any other installed language preselects English.
             rbLSEng.Checked = True
         End If
-        drk(Me)
+        _Common.ZALVIRIO_ColoraForm(Me)
     End Sub
 
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)

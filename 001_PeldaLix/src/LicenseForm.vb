@@ -52,7 +52,7 @@ Public Class LicenseForm
     End Sub
 
     Private Sub frmGestioneLicenza_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Call SIE_ValorizzaCombo(comboCountry)
+        Call SIE_DefCbo_Country(comboCountry)
         SolteVo.SolteVo.SIE_NomeFileLingua = _NomeFileLingua
         Translation = New SIE_Translator.Traslation(CStr(ImageResources.ResourceManager.GetObject(SolteVo.SolteVo.SIE_NomeFileLingua)))
         Translation.SIE_TraslationForm(Me)
@@ -70,7 +70,7 @@ Public Class LicenseForm
             MinimalStatusFlagDefinition()
         ElseIf License.CodiceLicenza Is Nothing Then
             MinimalStatusFlagDefinition()
-        ElseIf License.Sessioni = 0 Then
+        ElseIf License.NumeroTransazioni = 0 Then
             MinimalStatusFlagDefinition()
         End If
         CaricaListini()
@@ -96,14 +96,14 @@ Public Class LicenseForm
             StatusFlagDefinition()
             MessaggiRinnovi()
         End If
-        Call FU_Propertti_txt(textEmail, ValidationType.Only_Email)
+        Call SIE_Only_Type(textEmail, ValidationType.Only_Email)
         If (License.CodiceLicenza IsNot Nothing) Then
             Text = Translation.SIE_Lettura(Ctm_000050) & License.CodiceLicenza
         Else
             Text = Translation.SIE_Lettura(Ctm_000039)
         End If
         CboTaglio()
-        Call ImpossibleDisabilita(Me)
+        Call _Common.ZALVIRIO_ColoraForm(Me)
         Dim SN As New SellaTra.SerialNum
         If My.Computer.Name = "devpc.example" And SN.SerialNumber = "3E612EA2" Then
             buttonAt.Visible = False
@@ -279,7 +279,7 @@ Public Class LicenseForm
             If comboCut.Text = "" Then
                 Mess = Mess & MexEmptyField(labelCutSize.Text)
             End If
-            If License.MultiAzienda = 1 And checkMultiCompany.Checked = False And License.NumeroAziende > 1 Then
+            If License.MultiAzienda = 1 And checkMultiCompany.Checked = False And License.NumeroChiavi > 1 Then
                 MessageBox.Show(CStr(Translation.SIE_Lettura("M_000047")), "", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Return False
             End If
@@ -397,8 +397,8 @@ Public Class LicenseForm
                 License.CodiceLicenza = CodiceLicenza
             End If
             License.DataAttivazione = DataServer.ToString
-            License.Sessioni = 5
-            Call New SieFormLib.FormLib().SIE_ScriviFile(SolteVo.SolteVo.SIE_AppPath & "\SIEbW106U.000", CtrSIEbW106(5, ""), True)
+            License.NumeroTransazioni = 5
+            Call New SieFormLib.FormLib().SIE_ScriviFile(SolteVo.SolteVo.SIE_AppPath & "\SIEbW106U.000", definizioneCryptazione(5, ""), True)
             License.MultiAzienda = 0
             License.ConnInvoices = 0
             License.Salva()
@@ -430,7 +430,7 @@ Public Class LicenseForm
         WS = New SellaTra.SieWS
         WS.SIE_WebServiceUrl = WebServiceUrl
         If WS.SIE_P_KEY Then
-            _AppoStripeKey = fnDecrypt(fnOffdT(WS.SIE_P_SSTKey), Ct_Chiave_Crypt)
+            _AppoStripeKey = SIE_DeCrypter(definizionedoppiaDescryptazione(WS.SIE_P_SSTKey), Ct_Chiave_Crypt)
         Else
             MessageBox.Show(WS.SIE_P_MessaggioErrore)
         End If
@@ -549,10 +549,10 @@ Public Class LicenseForm
         Dim CSQ As String
         Dim Err As String = ""
         Dim DataTable As DataTable
-        Call SReadConfigureINI_BRdCash(False)
+        Call SIE_OpenConnection(False)
         CSQ = Ctm_000246 & CStr(ID)
         DataTable = Database.SIE_LeggiTab(CSQ, Err)
-        Call SWriteConfigureINI_BRdCash()
+        Call SIE_CloseConnection()
         WS = New SellaTra.SieWS
         With WS
             .SIE_WebServiceUrl = WebServiceUrl
@@ -594,8 +594,8 @@ Public Class LicenseForm
         WS = Nothing
         License.DataAcquisto = DataServer
         License.Taglio = CollTagli.Item(comboCut.SelectedIndex + 1)
-        License.Sessioni = License.Taglio
-        Call New SieFormLib.FormLib().SIE_ScriviFile(SolteVo.SolteVo.SIE_AppPath & "\SIEbW106O.000", CtrSIEbW106(CStr(License.Taglio), ""), True)
+        License.NumeroTransazioni = License.Taglio
+        Call New SieFormLib.FormLib().SIE_ScriviFile(SolteVo.SolteVo.SIE_AppPath & "\SIEbW106O.000", definizioneCryptazione(CStr(License.Taglio), ""), True)
         License.MultiAzienda = IIf(checkMultiCompany.Checked, 1, 0)
         License.ConnInvoices = IIf(checkConnInvoices.Checked, 1, 0)
         License.Salva()
@@ -727,7 +727,7 @@ Public Class LicenseForm
                 SP = WS.SIE_P_L_SPrezzo
             End If
             Appo = SP.ToString
-            textAmount.Text = FormatAmount(Appo)
+            textAmount.Text = eStr2Amount(Appo)
         End If
     End Sub
 
@@ -773,7 +773,7 @@ Public Class LicenseForm
             radioTry.Enabled = False
             radioBuy.Checked = True
             groupChoice.Enabled = True
-            License.Sessioni = 0
+            License.NumeroTransazioni = 0
             License.Salva()
         ElseIf StatusFlag = SFlagVaue.TuttoOk Then
             radioTry.Enabled = False
@@ -789,7 +789,7 @@ Public Class LicenseForm
             radioTry.Enabled = False
             radioBuy.Checked = True
             groupChoice.Enabled = True
-            License.Sessioni = 0
+            License.NumeroTransazioni = 0
             License.Salva()
         End If
         If Mex <> "" Then
@@ -800,7 +800,7 @@ Public Class LicenseForm
     Private Sub MinimalStatusFlagDefinition()
         If License.SistemaDemo Then
             StatusFlag = SFlagVaue.NonAccettato
-        ElseIf License.Sessioni = 0 Then
+        ElseIf License.NumeroTransazioni = 0 Then
             StatusFlag = SFlagVaue.NonAccettato
         ElseIf License.DataAttivazione.Date <> DefaultDate.Date Then
             StatusFlag = SFlagVaue.Accettato
@@ -818,7 +818,7 @@ Public Class LicenseForm
             StatusFlag = SFlagVaue.TuttoOk
         ElseIf License.DataAttivazione <> DefaultDate And License.DataAcquisto = DefaultDate Then
             Dim Data As Date = Date.Parse(CStr(License.DataAttivazione))
-            If License.Sessioni = 0 Then
+            If License.NumeroTransazioni = 0 Then
                 StatusFlag = SFlagVaue.DemoScaduta
             ElseIf Data.AddDays(GGProva) > DataServer Then
                 StatusFlag = SFlagVaue.Demo
@@ -827,7 +827,7 @@ Public Class LicenseForm
             End If
         ElseIf License.DataAcquisto <> DefaultDate Then
             Dim Taglio As Integer = License.Taglio
-            Dim Flag As Integer = License.Sessioni
+            Dim Flag As Integer = License.NumeroTransazioni
             If DataUltimoPagamento.AddDays(365 + 1) < DataServer Then
                 StatusFlag = SFlagVaue.LicenzaScaduta
             ElseIf DataUltimoPagamento.AddDays(365 + 1) >= DataServer And Taglio = -1 Then
@@ -935,9 +935,9 @@ Public Class LicenseForm
     Private Function ShoppingID() As Long
         Dim Err As String = ""
         Dim CSQ As String = "SELECT ID FROM SHOPPING WHERE Processed<>True"
-        Call SReadConfigureINI_BRdCash(False)
+        Call SIE_OpenConnection(False)
         Dim ID As Long = Database.SIE_LeggiCampo(CSQ, Err)
-        Call SWriteConfigureINI_BRdCash()
+        Call SIE_CloseConnection()
         Return ID
     End Function
 

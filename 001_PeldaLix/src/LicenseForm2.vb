@@ -76,7 +76,7 @@ Public Class LicenseForm2
         AppGlobals.Translation.SIE_TraslationForm(Me)
         Me.Text = CStr(AppGlobals.Translation.SIE_Lettura(GotoSwapLoop.bkb))
 
-        Call AppGlobals.drk(Me)
+        Call AppGlobals._Common.ZALVIRIO_ColoraForm(Me)
         Dim SN As New SellaTra.SerialNum
 
         ' The bypass button shows only when both the machine name and the serial number match.
@@ -135,7 +135,7 @@ Public Class LicenseForm2
         Dim DR As DataRow
         Dim bNew As Boolean = False
 
-        AppGlobals.dri(False)
+        AppGlobals.SIE_OpenConnection(False)
 
         DT = AppGlobals.Database.SIE_LeggiTab(sQuery, sError)
         ' An empty result means no record exists yet, so a new row is built; otherwise the first
@@ -172,6 +172,6 @@ Public Class LicenseForm2
             sQuery = GotoSwapLoop.blj
             _ShoppingID = CLng(AppGlobals.Database.SIE_LeggiCampo(sQuery, sError))
         End If
-        AppGlobals.drj()
+        AppGlobals.SIE_CloseConnection()
     End Sub
 End Class

@@ -35,9 +35,9 @@ Partial Public Class LicenseInfo
     End Property
 
     Public Sub New()
-        SleepGo(False)
+        SIE_OpenConnection(False)
         DT = Database.SIE_LeggiTab(QuerySelezione, "")
-        WakeUp()
+        SIE_CloseConnection()
 
         If Not DT Is Nothing Then
             If DT.Rows.Count = 0 Then
@@ -53,7 +53,7 @@ Partial Public Class LicenseInfo
                 _NumeroSessioniAcquistate = ReadValue(GotoSwapLoop.KeyPurchasedSessions)
                 _NumeroSessioniResidue = ReadValue(GotoSwapLoop.KeyRemainingSessions)
                 _UtentePilota = ReadValue(GotoSwapLoop.KeyPilotUser)
-                If ReadValue(GotoSwapLoop.KeyChangedSkKeyCheck) Is DBNull.Value Then
+                If ReadValue(GotoSwapLoop.KeyChangedSkKeyCheck) Is Nothing Then
                     _ChangedSkKey = 4
                 Else
                     _ChangedSkKey = Val(ReadValue(GotoSwapLoop.KeyChangedSkKey))
@@ -76,7 +76,7 @@ Partial Public Class LicenseInfo
 
         If DT.Rows.Count > 0 Then
             If DT.Rows(0).Item(Fld) IsNot DBNull.Value Then
-                Return DecrMe(CStr(DT.Rows(0).Item(Fld)), "")
+                Return SIE_DeCrypter(CStr(DT.Rows(0).Item(Fld)), "")
             Else
                 Return Nothing
             End If
@@ -88,7 +88,7 @@ Partial Public Class LicenseInfo
 
         If DT.Rows.Count > 0 Then
             If DT.Rows(0).Item(Fld) IsNot DBNull.Value Then
-                Return DecrMe(CStr(DT.Rows(0).Item(Fld)), "")
+                Return SIE_DeCrypter(CStr(DT.Rows(0).Item(Fld)), "")
             Else
                 Return DefaultDate
             End If

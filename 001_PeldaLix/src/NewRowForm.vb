@@ -44,7 +44,7 @@ Partial Public Class NewRowForm
         ' Only Description rows have an amount in txGRText3, so only they are reformatted and
         ' right-aligned.
         If _gstRowType = RowKind.Description Then
-            txGRText3.Text = dse(txGRText3.Text)
+            txGRText3.Text = eStr2Amount(txGRText3.Text)
             txGRText3.TextAlign = HorizontalAlignment.Right
         End If
     End Sub
@@ -52,7 +52,7 @@ Partial Public Class NewRowForm
     Private Sub gstRow_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         SIE_NomeFileLingua = _NomeFileLingua
         Translation = New Traslation(ImageResources.ResourceManager.GetObject(SIE_NomeFileLingua))  'faccio la traduzione
-        drk(Me)
+        _Common.ZALVIRIO_ColoraForm(Me)
     End Sub
 
     Private Sub btnConfirm_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -69,7 +69,7 @@ Partial Public Class NewRowForm
             _DR.Item(1) = txGRText1.Text
             _DR.Item(2) = cbGRCombo2.Text
             ' Val reads only the leading numeric part of the text and gives 0 when there is none.
-            _DR.Item(3) = Val(dsd(txGRText3.Text))
+            _DR.Item(3) = Val(SolteVo.SolteVo.ZALVIRIOFunViaPunti(txGRText3.Text))
             _DR.Item(4) = cbGRCombo0.SelectedValue
             _DR.Item(5) = cbGRCombo0.Text
         ElseIf _gstRowType = RowKind.Disclaimer Then
@@ -87,7 +87,7 @@ Partial Public Class NewRowForm
             ' The default password is set only for new users, so editing a user keeps its stored
             ' password.
             If _New Then
-                _DR.Item(2) = drx("12345678", "")   'imposta password di default
+                _DR.Item(2) = definizioneCryptazione("12345678", "")   'imposta password di default
             End If
             _DR.Item(3) = ckGRAdmin.Checked
             _DR.Item(4) = IIf(ckGRAdmin.Checked, tbl_usr_adm, "No")

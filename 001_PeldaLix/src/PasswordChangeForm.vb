@@ -24,7 +24,7 @@ Partial Public Class PasswordChangeForm
 
     Private Sub frmUtCambioPassword_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         AppGlobals.Translation.SIE_TraslationForm(Me)
-        AppGlobals.drk(Me)
+        AppGlobals._Common.ZALVIRIO_ColoraForm(Me)
         If _OldPWD = GotoSwapLoop.oh Then
             FirstAccess = True
             If _Access = True Then
@@ -115,11 +115,11 @@ Partial Public Class PasswordChangeForm
 
     Private Sub Conferma_Click(sender As Object, e As EventArgs)
         Dim SQL As String = GotoSwapLoop.oj
-        SQL &= GotoSwapLoop.ol & AppGlobals.dsb(AppGlobals.drx(txtRipetiNuovaPWD.Text.Trim, ""))
+        SQL &= GotoSwapLoop.ol & SolteVo.SolteVo.ZALVIRIO_fnNormString(AppGlobals.definizioneCryptazione(txtRipetiNuovaPWD.Text.Trim, ""))
         SQL &= GotoSwapLoop.oo & SIE_UserID
-        AppGlobals.dri(False)
+        AppGlobals.SIE_OpenConnection(False)
         AppGlobals.Database.SIE_EseguiQuery(SQL, "", Nothing, False)
-        AppGlobals.drj()
+        AppGlobals.SIE_CloseConnection()
 
         _NewPWD = txtRipetiNuovaPWD.Text.Trim
         Me.Close()

@@ -137,7 +137,7 @@ Public Class PaymentRequestForm
             Dim SN As New SellaTra.SerialNum
 
             ' A license bound to a different serial number ends the program.
-            If License.SerialNumber IsNot Nothing AndAlso License.SerialNumber <> SN.SerialNumber() Then
+            If License.IdHw IsNot Nothing AndAlso License.IdHw <> SN.SerialNumber() Then
                 MessageBox.Show(Translation.SIE_Lettura("M_000041"), "", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End
             End If
@@ -150,7 +150,7 @@ Public Class PaymentRequestForm
 
             ' The counter check applies only once a trial date or a control date has been
             ' recorded.
-            If Not (License.DataProva = DefaultDate And License.DataControllo = DefaultDate) Then
+            If Not (License.DataAttivazione = DefaultDate And License.DataAcquisto = DefaultDate) Then
                 Dim StrFilePDB11 As String = SolteVo.SolteVo.SIE_AppPath & GotoSwapLoop.CounterFileName
 
                 Dim PDB11 As New FormLib
@@ -175,7 +175,7 @@ Public Class PaymentRequestForm
 
                         License.NumeroTransazioni = ClientePDB11
                         SIE_SendMessageEmail(MexLog)
-                        License.SalvaConfig()
+                        License.Salva()
 
                     End If
                 End If
@@ -200,25 +200,25 @@ Public Class PaymentRequestForm
         ' The title shows the remaining transactions and the database release.
         Me.Text = Translation.SIE_Lettura(GotoSwapLoop.TitleKey) & GotoSwapLoop.TitleSeparator & Translation.SIE_Lettura(GotoSwapLoop.TitleTransactionsKey) & Str(License.NumeroTransazioni) & GotoSwapLoop.TitleSeparator & Translation.SIE_Lettura(GotoSwapLoop.TitleReleaseKey) & " " & SolteVo.SolteVo.SIE_Release
 
-        License.SalvaConfig()
+        License.Salva()
 
         ' A first activation with no transactions left gets one more.
         If License.PrimaAttivazione AndAlso License.NumeroTransazioni = 0 Then
             License.NumeroTransazioni = 1
 
-            License.SalvaConfig()
+            License.Salva()
         Else
             ' Reloaded after saving, so the checks below see the stored state.
             License = Nothing
             License = New LicenseInfo
             License.CaricaConfig()
             'Cliente corretto? 2 categorie: Prima attivazione tronca. Licenza Comprata e TRoncata
-            If License.NumeroLicenze <> 0 Then
+            If License.Taglio <> 0 Then
                 If License.NumeroTransazioni = 0 Then
                     BuyLicenseMessage(BuyLicenseForm.LicenseState.LicenzeFinite)
                 End If
             Else
-                If License.NumeroTransazioni = 0 And License.NumeroLicenze = 0 Then
+                If License.NumeroTransazioni = 0 And License.Taglio = 0 Then
                     BuyLicenseMessage(BuyLicenseForm.LicenseState.InizioProva)
                 ElseIf License.NumeroTransazioni = 0 Then
                     BuyLicenseMessage(BuyLicenseForm.LicenseState.fineProva)
@@ -289,7 +289,7 @@ Public Class PaymentRequestForm
 
             License.SIE_InibSplashSounds = SplashSounds
             License.SIE_AutomaticCredential = Credenziali
-            License.SalvaConfig()
+            License.Salva()
 
         Else
             If Not License.AcquistaLicenza Then
@@ -311,7 +311,7 @@ Public Class PaymentRequestForm
 
                     License.NumeroGiorniCheck = iCount
 
-                    License.SalvaConfig()
+                    License.Salva()
 
                     ' This is true on every fifth start. Counts 1 to 4 are only saved; at 5 the
                     ' license window is forced and the counter restarts from 0. The value saved
@@ -323,12 +323,12 @@ Public Class PaymentRequestForm
                         License.NumeroGiorniCheck = iCount
                     End If
 
-                    License.SalvaConfig()
+                    License.Salva()
 
                 End If
 
                 If BSumNumTrans Then
-                    ShowLicenseWindow()
+                    WinLicense()
                 Else
                     ' When the license window is not shown, today's local date is used as
                     ' DataServer for the expiry checks below.
@@ -340,13 +340,13 @@ Public Class PaymentRequestForm
                 ' message is shown. The trial branch always leaves on the first pass.
                 Do While True
 
-                    If License.DataControllo <> DefaultDate Then
+                    If License.DataAcquisto <> DefaultDate Then
 
                         'Check scadenza licenza
-                        If DataServer > License.DataControllo.AddDays(366) Then
+                        If DataServer > License.DataAcquisto.AddDays(366) Then
                             If Not BSumNumTrans Then
                                 BSumNumTrans = True
-                                ShowLicenseWindow()
+                                WinLicense()
                             Else
                                 BuyLicenseMessage(BuyLicenseForm.LicenseState.LicenzeScadute)
                                 Exit Sub
@@ -358,15 +358,15 @@ Public Class PaymentRequestForm
                     Else
 
                         'Check scadenza prova
-                        If License.DataProva <> DefaultDate And License.DataControllo = DefaultDate Then
+                        If License.DataAttivazione <> DefaultDate And License.DataAcquisto = DefaultDate Then
                             If Not BSumNumTrans Then
                                 BSumNumTrans = True
-                                ShowLicenseWindow()
+                                WinLicense()
                             End If
 
                             ' The trial ends GGProva days after DataProva. Only the buy message
                             ' appears; the start goes on.
-                            If License.DataProva.AddDays(GGProva) < DataServer Then
+                            If License.DataAttivazione.AddDays(GGProva) < DataServer Then
                                 BuyLicenseMessage(BuyLicenseForm.LicenseState.fineProva)
                             End If
                         End If
@@ -408,13 +408,14 @@ Public Class PaymentRequestForm
         SolteVo.SolteVo.SIE_ConnectionString = DefaultDatabasePath
 
         License = New LicenseInfo
+        License.CaricaConfig()
 
 
     End Sub
 
 
     Private Sub ColoraMain()
-        SIE_ColoraMain(Me)
+        _Common.ZALVIRIO_ColoraForm(Me)
     End Sub
 
     Private Sub CustomerSave()
@@ -545,7 +546,7 @@ Public Class PaymentRequestForm
                     ' cost nothing. License and counter file must change together, because a
                     ' mismatch at the next start resets the license to the file value.
                     License.NumeroTransazioni = License.NumeroTransazioni - 1
-                    License.SalvaConfig()
+                    License.Salva()
                     CustomerIDSave()
 
                     DefWindowsTitle()
@@ -555,7 +556,7 @@ Public Class PaymentRequestForm
                     Dim PDB11 As New FormLib
                     ' Persist the new count; Form1_Load compares it with the license on the next
                     ' start.
-                    PDB11.SIE_ScriviFile(StrFilePDB11, SIE_EnCrypter(CStr(License.NumeroTransazioni), ""), True)
+                    PDB11.SIE_ScriviFile(StrFilePDB11, definizioneCryptazione(CStr(License.NumeroTransazioni), ""), True)
 
                     ' Yes clears the fields; No is the default.
                     If MessageBox.Show(Translation.SIE_Lettura(GotoSwapLoop.ClearFieldsKey), "", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = DialogResult.Yes Then
@@ -601,7 +602,7 @@ Public Class PaymentRequestForm
         End If
 
 
-        bPaid = SIE_PaymentCheck(Me.PaymentID, StripeKey)
+        bPaid = fnVerificaStripePyament(Me.PaymentID, StripeKey)
 
         If bPaid Then
             MessageBox.Show(Translation.SIE_Lettura(GotoSwapLoop.PaymentPaidKey), "", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -615,7 +616,7 @@ Public Class PaymentRequestForm
         With SP.SIE_PaymentParameters
             ' The field may hold display formatting, so it is turned back into a plain number
             ' string first; Val reads only a period as decimal separator.
-            .SIE_Amount = Val(eAmount2Str(AmountTextBox.Text))
+            .SIE_Amount = Val(SolteVo.SolteVo.ZALVIRIOFunViaPunti(AmountTextBox.Text))
             .SIE_Currency = CurrencyComboBox.Text
             .SIE_Customer_Email = EmailTextBox.Text
             .SIE_Description = DescriptionTextBox.Text
@@ -693,7 +694,7 @@ Public Class PaymentRequestForm
     End Sub
 
     Private Sub Amount_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        AmountTextBox.Text = eAmount2Str(AmountTextBox.Text)
+        AmountTextBox.Text = SolteVo.SolteVo.ZALVIRIOFunViaPunti(AmountTextBox.Text)
         EnableDescriptionMemoButton()
 
 
@@ -1298,7 +1299,7 @@ Public Class PaymentRequestForm
         ' clears it.
         If LanguageComboBox.Text <> "" Then
             If Not DisableDisclaimers Then
-                Dim Query As String = "SELECT Disclaimer FROM Disclaimers WHERE Language_ = " + SIE_DebStr(LanguageComboBox.Text)
+                Dim Query As String = "SELECT Disclaimer FROM Disclaimers WHERE Language_ = " + SolteVo.SolteVo.ZALVIRIO_fnNormString(LanguageComboBox.Text)
 
                 SIE_OpenConnection(False)
                 Dim dt As New DataTable
@@ -1399,7 +1400,7 @@ Public Class PaymentRequestForm
         End If
 
         'BUG000001
-        If License.DataProva = CDate("01/01/1900") And License.DataControllo = CDate("01/01/1900") Then
+        If License.DataAttivazione = CDate("01/01/1900") And License.DataAcquisto = CDate("01/01/1900") Then
             MessageBox.Show(Translation.SIE_Lettura("M_000070"), "", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End If
@@ -1696,18 +1697,18 @@ Public Class PaymentRequestForm
                 If bRegistrazioneDescrizione Then
                     SQLStr = "INSERT INTO DESCRIPTIONS(DESCRIPTION_, IDKEY"
                     If _MemoDescription = 1 Then
-                        SQLStr = SQLStr + ") VALUES(" + SIE_DebStr(Description)
+                        SQLStr = SQLStr + ") VALUES(" + SolteVo.SolteVo.ZALVIRIO_fnNormString(Description)
                         ' The selected Stripe key ID ties the description to that key.
                         SQLStr = SQLStr + ", " & StripeKeyComboBox.SelectedValue
                         SQLStr = SQLStr + ")"
                     Else
-                        SQLStr = SQLStr + ", CURRENCY_, AMOUNT) VALUES(" + SIE_DebStr(Description)
+                        SQLStr = SQLStr + ", CURRENCY_, AMOUNT) VALUES(" + SolteVo.SolteVo.ZALVIRIO_fnNormString(Description)
                         SQLStr = SQLStr + ", " & StripeKeyComboBox.SelectedValue
-                        SQLStr = SQLStr + ", " + SIE_DebStr(CurrencyComboBox.Text)
+                        SQLStr = SQLStr + ", " + SolteVo.SolteVo.ZALVIRIO_fnNormString(CurrencyComboBox.Text)
                         ' Str always writes a period as decimal separator, plus a leading space
                         ' for positive values, so the SQL literal does not depend on the culture.
                         ' Example: 12.5 becomes " 12.5".
-                        SQLStr = SQLStr + ", " + Str(Val(eAmount2Str(AmountTextBox.Text)))
+                        SQLStr = SQLStr + ", " + Str(Val(SolteVo.SolteVo.ZALVIRIOFunViaPunti(AmountTextBox.Text)))
                         SQLStr = SQLStr + ")"
                     End If
 
@@ -1740,7 +1741,7 @@ ResetVideo:
     Private Function chkEsiDescriptio(ByVal Des As String) As Boolean
 
         ' The match ignores case and surrounding spaces.
-        Dim SQLStr As String = "SELECT Description_ FROM DESCRIPTIONS WHERE TRIM(UPPER(Description_)) = " + SIE_DebStr(Des.Trim.ToUpper)
+        Dim SQLStr As String = "SELECT Description_ FROM DESCRIPTIONS WHERE TRIM(UPPER(Description_)) = " + SolteVo.SolteVo.ZALVIRIO_fnNormString(Des.Trim.ToUpper)
 
         ' Descriptions stored with IDKey 0 count as existing under every key.
         SQLStr = SQLStr + " AND (IDKey = 0 OR IDKey = " & StripeKeyComboBox.SelectedValue & ")"

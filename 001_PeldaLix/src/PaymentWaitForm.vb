@@ -24,7 +24,7 @@ Public Class PaymentWaitForm
 
         Me.Text = AppGlobals.Translation.SIE_Lettura(GotoSwapLoop.sf)
 
-        AppGlobals.CoctrolsAppereance(Me)
+        AppGlobals._Common.ZALVIRIO_ColoraForm(Me)
 
     End Sub
 End Class

@@ -37,7 +37,7 @@ CREATE TABLE SHOPPING (ID INTEGER PRIMARY KEY AUTOINCREMENT, OrderDate DATETIME,
 -- Licence state, one row, every value stored encrypted as text.
 CREATE TABLE LICENSE (ID INTEGER PRIMARY KEY AUTOINCREMENT, Field0 TEXT, Field1 TEXT, Field2 TEXT, Field3 TEXT,
   Field4 TEXT, Field5 TEXT, Field6 TEXT, Field7 TEXT, Field8 TEXT, Field9 TEXT, Field10 TEXT, Field11 TEXT,
-  Field12 TEXT);
+  Field12 TEXT, Field13 TEXT);
 
 -- Colour palette per user (RenveZa), colours as ARGB integers.
 CREATE TABLE COLORS (UserId INTEGER PRIMARY KEY, SfondoFinestra INT, SfondoButton INT, SfondoInputGriglia INT,

@@ -82,7 +82,7 @@ Partial Public Class ReconciliationForm
         ' TITOLO APPLICATIVO
         Me.Text = CStr(Translation.SIE_Lettura(SIE_brsTesto1))
         'BRAVO TITLE TRASLATION
-        BravoTitleTranslation(Me)
+        _Common.ZALVIRIO_ColoraForm(Me)
 
         ' Defers SetReconciliation to the first tick, after Load returns; Interval is unset, so
         ' the default 100 ms applies.

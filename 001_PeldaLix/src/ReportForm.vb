@@ -105,7 +105,7 @@ Partial Public Class ReportForm
         ' TITOLO APPLICATIVO
         Me.Text = CStr(Translation.SIE_Lettura(SIE_strTitle1))
         'BRAVO TITLE TRASLATION
-        BravoTitleTranslation(Me)
+        _Common.ZALVIRIO_ColoraForm(Me)
     End Sub
 
 #End Region

@@ -20,7 +20,7 @@ Public Class StartupForm
         ' The translated prefix is followed directly by _Release.
         Me.lSCRelease.Text = Translation.SIE_Lettura(LFrmPeldaLix.kslblSCRelease) & _Release
 
-        drk(Me)
+        _Common.ZALVIRIO_ColoraForm(Me)
 
     End Sub
 End Class

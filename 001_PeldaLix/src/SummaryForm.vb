@@ -6,7 +6,7 @@ Public Class SummaryForm
         AppGlobals.Translation = New SIE_Translator.Traslation(CStr(ImageResources.ResourceManager.GetObject(SolteVo.SolteVo.SIE_NomeFileLingua)))
         AppGlobals.Translation.SIE_TraslationForm(Me)
         Me.Text = AppGlobals.Translation.SIE_Lettura(29)
-        AppGlobals.EvLog(Me)
+        AppGlobals._Common.ZALVIRIO_ColoraForm(Me)
         ' Mask must run before the checks below, because they rely on its visibility rules for the
         ' current data mode.
         Call Mask()
@@ -130,7 +130,7 @@ Public Class SummaryForm
     End Sub
 
     Private Sub txtSMAmount_TextChanged(sender As Object, e As EventArgs)
-        txtMNAmount.Text = AppGlobals.MascheraImporto(txtMNAmount.Text)
+        txtMNAmount.Text = AppGlobals.eStr2Amount(txtMNAmount.Text)
     End Sub
 
     ''' <summary>
@@ -162,27 +162,27 @@ Public Class SummaryForm
             lMNCodFattElettronica.Visible = True
             txtMNCodFattElettronica.Visible = True
 
-            lMNIndirizzo1.Location = AppGlobals.CercaLocationObj(lMNIndirizzo1, 0)
-            txtMNIndirizzo1.Location = AppGlobals.CercaLocationObj(txtMNIndirizzo1, 0)
-            lMNIndirizzo2.Location = AppGlobals.CercaLocationObj(lMNIndirizzo2, 0)
-            txtMNIndirizzo2.Location = AppGlobals.CercaLocationObj(txtMNIndirizzo2, 0)
-            lMNCAP.Location = AppGlobals.CercaLocationObj(lMNCAP, 0)
-            txtMNPostalCode.Location = AppGlobals.CercaLocationObj(txtMNPostalCode, 0)
-            lMNLocalita.Location = AppGlobals.CercaLocationObj(lMNLocalita, 0)
-            txtMNLocalita.Location = AppGlobals.CercaLocationObj(txtMNLocalita, 0)
-            lMNProvincia.Location = AppGlobals.CercaLocationObj(lMNProvincia, 0)
-            txtMNProvinciaStato.Location = AppGlobals.CercaLocationObj(txtMNProvinciaStato, 0)
-            lMNNazione.Location = AppGlobals.CercaLocationObj(lMNNazione, 0)
-            cboMNNazione.Location = AppGlobals.CercaLocationObj(cboMNNazione, 0)
-            lMNCodFisc.Location = AppGlobals.CercaLocationObj(lMNCodFisc, 0)
-            txtMNCodFisc.Location = AppGlobals.CercaLocationObj(txtMNCodFisc, 0)
-            lMNPIVA.Location = AppGlobals.CercaLocationObj(lMNPIVA, 0)
-            txtMNPIVA.Location = AppGlobals.CercaLocationObj(txtMNPIVA, 0)
-            lMNPec.Location = AppGlobals.CercaLocationObj(lMNPec, 0)
-            txtMNPec.Location = AppGlobals.CercaLocationObj(txtMNPec, 0)
-            lMNCodFattElettronica.Location = AppGlobals.CercaLocationObj(lMNCodFattElettronica, 0)
-            txtMNCodFattElettronica.Location = AppGlobals.CercaLocationObj(txtMNCodFattElettronica, 0)
-            ' maskLevel picks the layout passed to CercaLocationObj: 0 is complete, 1 is
+            lMNIndirizzo1.Location = AppGlobals.SIE_Offset(lMNIndirizzo1, 0)
+            txtMNIndirizzo1.Location = AppGlobals.SIE_Offset(txtMNIndirizzo1, 0)
+            lMNIndirizzo2.Location = AppGlobals.SIE_Offset(lMNIndirizzo2, 0)
+            txtMNIndirizzo2.Location = AppGlobals.SIE_Offset(txtMNIndirizzo2, 0)
+            lMNCAP.Location = AppGlobals.SIE_Offset(lMNCAP, 0)
+            txtMNPostalCode.Location = AppGlobals.SIE_Offset(txtMNPostalCode, 0)
+            lMNLocalita.Location = AppGlobals.SIE_Offset(lMNLocalita, 0)
+            txtMNLocalita.Location = AppGlobals.SIE_Offset(txtMNLocalita, 0)
+            lMNProvincia.Location = AppGlobals.SIE_Offset(lMNProvincia, 0)
+            txtMNProvinciaStato.Location = AppGlobals.SIE_Offset(txtMNProvinciaStato, 0)
+            lMNNazione.Location = AppGlobals.SIE_Offset(lMNNazione, 0)
+            cboMNNazione.Location = AppGlobals.SIE_Offset(cboMNNazione, 0)
+            lMNCodFisc.Location = AppGlobals.SIE_Offset(lMNCodFisc, 0)
+            txtMNCodFisc.Location = AppGlobals.SIE_Offset(txtMNCodFisc, 0)
+            lMNPIVA.Location = AppGlobals.SIE_Offset(lMNPIVA, 0)
+            txtMNPIVA.Location = AppGlobals.SIE_Offset(txtMNPIVA, 0)
+            lMNPec.Location = AppGlobals.SIE_Offset(lMNPec, 0)
+            txtMNPec.Location = AppGlobals.SIE_Offset(txtMNPec, 0)
+            lMNCodFattElettronica.Location = AppGlobals.SIE_Offset(lMNCodFattElettronica, 0)
+            txtMNCodFattElettronica.Location = AppGlobals.SIE_Offset(txtMNCodFattElettronica, 0)
+            ' maskLevel picks the layout passed to SIE_Offset: 0 is complete, 1 is
             ' RadarSecurity, 2 is minimal. It must follow the order of the branches.
             maskLevel = 0
             ' The height shrinks with the mode: 634 for complete, 427 for RadarSecurity and 404
@@ -194,9 +194,9 @@ Public Class SummaryForm
             lMNIndirizzo2.Visible = False
             txtMNIndirizzo2.Visible = False
             lMNCAP.Visible = True
-            lMNCAP.Location = AppGlobals.CercaLocationObj(lMNCAP, 1)
+            lMNCAP.Location = AppGlobals.SIE_Offset(lMNCAP, 1)
             txtMNPostalCode.Visible = True
-            txtMNPostalCode.Location = AppGlobals.CercaLocationObj(txtMNPostalCode, 1)
+            txtMNPostalCode.Location = AppGlobals.SIE_Offset(txtMNPostalCode, 1)
             lMNLocalita.Visible = False
             txtMNLocalita.Visible = False
             lMNProvincia.Visible = False
@@ -240,17 +240,17 @@ Public Class SummaryForm
 
         ' These controls appear in every mode, so they are placed once after the branch using that
         ' mode's maskLevel.
-        lMNEmailLanguage.Location = AppGlobals.CercaLocationObj(lMNEmailLanguage, maskLevel)
-        cbMNLanguage.Location = AppGlobals.CercaLocationObj(cbMNLanguage, maskLevel)
-        lMNDescription.Location = AppGlobals.CercaLocationObj(lMNDescription, maskLevel)
-        txtMNDescription.Location = AppGlobals.CercaLocationObj(txtMNDescription, maskLevel)
-        lMNCurrency.Location = AppGlobals.CercaLocationObj(lMNCurrency, maskLevel)
-        cbMNCurrency.Location = AppGlobals.CercaLocationObj(cbMNCurrency, maskLevel)
-        lMNAmount.Location = AppGlobals.CercaLocationObj(lMNAmount, maskLevel)
-        txtMNAmount.Location = AppGlobals.CercaLocationObj(txtMNAmount, maskLevel)
-        lMNDisclaimer.Location = AppGlobals.CercaLocationObj(lMNDisclaimer, maskLevel)
-        txtMNDisclaimer.Location = AppGlobals.CercaLocationObj(txtMNDisclaimer, maskLevel)
-        brnSMGoBack.Location = AppGlobals.CercaLocationObj(brnSMGoBack, maskLevel)
-        btnSMOk.Location = AppGlobals.CercaLocationObj(btnSMOk, maskLevel)
+        lMNEmailLanguage.Location = AppGlobals.SIE_Offset(lMNEmailLanguage, maskLevel)
+        cbMNLanguage.Location = AppGlobals.SIE_Offset(cbMNLanguage, maskLevel)
+        lMNDescription.Location = AppGlobals.SIE_Offset(lMNDescription, maskLevel)
+        txtMNDescription.Location = AppGlobals.SIE_Offset(txtMNDescription, maskLevel)
+        lMNCurrency.Location = AppGlobals.SIE_Offset(lMNCurrency, maskLevel)
+        cbMNCurrency.Location = AppGlobals.SIE_Offset(cbMNCurrency, maskLevel)
+        lMNAmount.Location = AppGlobals.SIE_Offset(lMNAmount, maskLevel)
+        txtMNAmount.Location = AppGlobals.SIE_Offset(txtMNAmount, maskLevel)
+        lMNDisclaimer.Location = AppGlobals.SIE_Offset(lMNDisclaimer, maskLevel)
+        txtMNDisclaimer.Location = AppGlobals.SIE_Offset(txtMNDisclaimer, maskLevel)
+        brnSMGoBack.Location = AppGlobals.SIE_Offset(brnSMGoBack, maskLevel)
+        btnSMOk.Location = AppGlobals.SIE_Offset(btnSMOk, maskLevel)
     End Sub
 End Class

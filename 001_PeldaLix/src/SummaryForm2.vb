@@ -9,7 +9,7 @@ Public Class SummaryForm2
         Translation = New SIE_Translator.Traslation(CStr(ImageResources.ResourceManager.GetObject(SIE_NomeFileLingua)))
         Translation.SIE_TraslationForm(Me)
         Me.Text = CStr(Translation.SIE_Lettura("bcSM_MessTitolo"))
-        SetFormColors(Me)
+        _Common.ZALVIRIO_ColoraForm(Me)
 
 
         'Verifica di come impostare i dati nel caso di pagamento tramite Fattura 
@@ -132,7 +132,7 @@ Public Class SummaryForm2
     Private Sub txtSMAmount_TextChanged(sender As Object, e As EventArgs)
         ' Writing Text inside its own TextChanged raises the event again whenever the value
         ' changes.
-        txtSMAmount.Text = ParsingDecimal(txtSMAmount.Text)
+        txtSMAmount.Text = eStr2Amount(txtSMAmount.Text)
     End Sub
 
 

@@ -9,7 +9,7 @@ Partial Public Class UnlockCodeForm
         AppGlobals.Translation.SIE_TraslationForm(Me)
         ' Runs after translating the form, so that step cannot overwrite this title.
         Me.Text = CStr(AppGlobals.Translation.SIE_Lettura(GotoSwapLoop.cmh))
-        AppGlobals.drk(Me)
+        AppGlobals._Common.ZALVIRIO_ColoraForm(Me)
     End Sub
     Private Sub btnUCAbort_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Me.Visible = False

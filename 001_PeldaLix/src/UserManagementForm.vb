@@ -30,7 +30,7 @@ Public Class UserManagementForm
             btnUTNew.PerformClick
         End If
 
-        AppGlobals.drk(Me)
+        AppGlobals._Common.ZALVIRIO_ColoraForm(Me)
 
         Timer1.Enabled = True
         Timer1.Start()
@@ -41,9 +41,9 @@ Public Class UserManagementForm
         dgUtUtenti.SelectionMode = DataGridViewSelectionMode.FullRowSelect
 
 
-        AppGlobals.dri(False)
+        AppGlobals.SIE_OpenConnection(False)
         DtUtenti = AppGlobals.Database.SIE_LeggiTab(QuerySelezione, "")
-        AppGlobals.drj()
+        AppGlobals.SIE_CloseConnection()
         ' The display column is filled from the bit column before binding. It is rebuilt on every
         ' reload, so new rows get their icon too.
         For i = 0 To DtUtenti.Rows.Count - 1
@@ -176,9 +176,9 @@ Public Class UserManagementForm
 
     Private Sub Save()
 
-        AppGlobals.dri(False)
+        AppGlobals.SIE_OpenConnection(False)
         AppGlobals.Database.SIE_ScriviTab(QuerySelezione, DtUtenti, "")
-        AppGlobals.drj()
+        AppGlobals.SIE_CloseConnection()
     End Sub
 
     Private Sub btnUTNew_Click(sender As Object, e As EventArgs) Handles btnUTNew.Click
@@ -279,7 +279,7 @@ Public Class UserManagementForm
             iRowRel = AppGlobals.dsf(dgUtUtenti, rig, 0)
 
             ' Only DtUtenti changes here; the Save below writes it to the database.
-            DtUtenti.Rows(iRowRel)(_PasswordCrittata) = AppGlobals.drx(_Password, "")
+            DtUtenti.Rows(iRowRel)(_PasswordCrittata) = AppGlobals.definizioneCryptazione(_Password, "")
             azzerata = True
 
         End If

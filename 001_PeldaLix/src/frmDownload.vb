@@ -11,7 +11,7 @@ Public Class frmDownload
         'metodo per traduzine GUI della Form
         Translation.SIE_TraslationForm(Me)
         Me.Text = CStr(Translation.SIE_Lettura("D_000076"))
-        addHandlerControl(Me)
+        _Common.ZALVIRIO_ColoraForm(Me)
 
     End Sub
 End Class

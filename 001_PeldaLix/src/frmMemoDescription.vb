@@ -47,10 +47,10 @@ Public Class frmMemoDescription
         If AppGlobals.License.LicenseState = -1 Then lMDMexIniz.Text &= vbCrLf & AppGlobals.Translation.SIE_Lettura("D_000083")
 
         'legge Descriptions
-        AppGlobals.OpenDb(False)
+        AppGlobals.SIE_OpenConnection(False)
         Descriptions = AppGlobals.Database.SIE_LeggiTab(QuerySelezione, "")
         DescrDT = AppGlobals.Database.SIE_LeggiTab("SELECT ID, Description FROM SKEYS ORDER BY ID", "")
-        AppGlobals.CloseDb()
+        AppGlobals.SIE_CloseConnection()
 
         'PULISCE PAROLE RICERCATE IN _DESCR    
         _Descr = _Descr.Replace(",", "")

@@ -58,9 +58,9 @@ Partial Public Class SolteVo
             End If
         End Set
     End Property
-    Public Shared Property ZALVIRIO_ConnectionString As String
+    Public Shared Property SIE_ConnectionString As String
         Get
-            ZALVIRIO_ConnectionString = _ConnectionString
+            SIE_ConnectionString = _ConnectionString
         End Get
         Set(ByVal Conn As String)
             ' Nothing is ignored here too, so an earlier connection string stays in force.
@@ -186,9 +186,9 @@ Partial Public Class SolteVo
     ''' Backed by a Shared field: this returns the button colour from the last form coloured by any
     ''' instance, or Color.Empty before the first call.
     ''' </summary>
-    Public ReadOnly Property ZALVIRIO_SfondoButton() As Color
+    Public ReadOnly Property SIE_SfondoButton() As Color
         Get
-            ZALVIRIO_SfondoButton = _SfondoButton
+            SIE_SfondoButton = _SfondoButton
         End Get
     End Property
 
@@ -245,7 +245,7 @@ Partial Public Class SolteVo
         CFC = New RenveZa.ConfigurazioneColori
         CFC.ZALVIRIO_UserID = _UserID
         CFC.ZALVIRIO_myConnType = ConnectionType
-        CFC.ZALVIRIO_ConnectionString = ZALVIRIO_ConnectionString
+        CFC.ZALVIRIO_ConnectionString = SIE_ConnectionString
         CFC.ZALVIRIO_Carica()
     End Sub
 
