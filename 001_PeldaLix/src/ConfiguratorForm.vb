@@ -608,7 +608,7 @@ SI:
 
     ''' <summary>
     ''' Company buttons are enabled only while the typed password is non-empty and equals Pwd.
-    ''' Adding is allowed when SIE_AddSet is 1, otherwise only while the grid has no rows.
+    ''' Adding is allowed when MultiAzienda is 1, otherwise only while the grid has no rows.
     ''' </summary>
     Private Sub EnableButtons()
         If txCFPassw.Text <> "" Then

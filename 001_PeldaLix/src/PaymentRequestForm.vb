@@ -315,7 +315,7 @@ Public Class PaymentRequestForm
 
                     ' This is true on every fifth start. Counts 1 to 4 are only saved; at 5 the
                     ' license window is forced and the counter restarts from 0. The value saved
-                    ' just above still holds 5 until the next SalvaConfig overwrites it.
+                    ' just above still holds 5 until the next Salva overwrites it.
                     If iCount / 5 = Int(iCount / 5) Then
                         BSumNumTrans = True
                         License.NumeroGiorniCheck = 0
@@ -364,7 +364,7 @@ Public Class PaymentRequestForm
                                 WinLicense()
                             End If
 
-                            ' The trial ends GGProva days after DataProva. Only the buy message
+                            ' The trial ends GGProva days after DataAttivazione. Only the buy message
                             ' appears; the start goes on.
                             If License.DataAttivazione.AddDays(GGProva) < DataServer Then
                                 BuyLicenseMessage(BuyLicenseForm.LicenseState.fineProva)
