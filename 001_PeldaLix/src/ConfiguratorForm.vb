@@ -22,7 +22,7 @@ Public Class ConfiguratorForm
     ''' Hides the form rather than closing it, and only after Save succeeds; while Pwd equals
     ''' GotoSwapLoop.alu it shows a message and stays open.
     ''' </summary>
-    Private Sub btnExit_Click(sender As Object, e As EventArgs)
+    Private Sub btnExit_Click(sender As Object, e As EventArgs) Handles btnCFExit.Click
         If Pwd = GotoSwapLoop.alu Then
             MessageBox.Show(CStr(Translation.SIE_Lettura(GotoSwapLoop.alw)))
             Exit Sub
@@ -117,7 +117,7 @@ SI:
     ''' The current password must be typed first. Both boxes receive the new password, so the grid
     ''' and buttons stay unlocked.
     ''' </summary>
-    Private Sub btnChangePwd_Click(sender As Object, e As EventArgs)
+    Private Sub btnChangePwd_Click(sender As Object, e As EventArgs) Handles btnChangePwd.Click
         If txCFPassw.Text = Pwd Then
             Dim xPassword As New PasswordChangeForm
             xPassword.SIE_PasswEl = Pwd
@@ -441,14 +441,14 @@ SI:
 
         Dim frmDescriptions As New NewRowForm
         With frmDescriptions
-            .IsNew = _New
-            .Modale = NewRowForm.RowKind.Configuration
-            .OldDescription = dgCFCompanies
-            .SIE_Rig = Rig
-            .cFormEdit()
+            .Newitem = _New
+            .modality = NewRowForm.RowKind.Configuration
+            .DtGrid = dgCFCompanies
+            .rowid = Rig
+            .FormLoad()
             If .ShowDialog = DialogResult.OK Then
                 ' Companies is re-pointed to whatever table the grid is bound to after the dialog.
-                Companies = .OldDescription.DataSource
+                Companies = .DtGrid.DataSource
                 Dim FlagNewRow As Integer = -1
                 If _New Then
                     ' Only a last row still in the Added state counts as the new one; its
@@ -477,28 +477,28 @@ SI:
 
     End Sub
 
-    Private Sub DGDescriptions_CellClick(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub DGDescriptions_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgCFCompanies.CellClick
         Rig = e.RowIndex
     End Sub
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs)
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         My.Computer.Clipboard.SetText(GotoSwapLoop.arh)
     End Sub
 
-    Private Sub cbCurrency__SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub cbCurrency__SelectedIndexChanged(sender As Object, e As EventArgs) Handles cbCFCurrency_.SelectedIndexChanged
     End Sub
 
     ''' <summary>
     ''' Currency codes are kept in upper case.
     ''' </summary>
-    Private Sub cbCurrency__Validating(sender As Object, e As CancelEventArgs)
+    Private Sub cbCurrency__Validating(sender As Object, e As CancelEventArgs) Handles cbCFCurrency_.Validating
         cbCFCurrency_.Text = cbCFCurrency_.Text.ToUpper()
     End Sub
 
     ''' <summary>
     ''' Only enabling asks; No unchecks the box, re-entering with Checked False and no prompt.
     ''' </summary>
-    Private Sub DisableDisclaimer_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub DisableDisclaimer_CheckedChanged(sender As Object, e As EventArgs) Handles ckCFDisableDisclaimer.CheckedChanged
         If InitialCharge Then Exit Sub
         If ckCFDisableDisclaimer.Checked Then
             If MessageBox.Show(Translation.SIE_Lettura(GotoSwapLoop.arj), "", MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation) = DialogResult.No Then
@@ -559,7 +559,7 @@ SI:
 
     End Function
 
-    Private Sub btnNuovo_Click(sender As Object, e As EventArgs)
+    Private Sub btnNuovo_Click(sender As Object, e As EventArgs) Handles btnCFNew.Click
         RowGestion(True)
         EnableButtons()
     End Sub
@@ -567,7 +567,7 @@ SI:
     ''' <summary>
     ''' One-shot: stops itself on the first tick, then rebuilds the grid once.
     ''' </summary>
-    Private Sub Timer1_Tick(sender As Object, e As EventArgs)
+    Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
         Timer1.Stop()
         Timer1.Enabled = False
         DefGrid()
@@ -577,7 +577,7 @@ SI:
     ''' If the selected row cannot be resolved, row 0 is used only when the license allows a single
     ''' company.
     ''' </summary>
-    Private Sub btnCFDelete_Click(sender As Object, e As EventArgs)
+    Private Sub btnCFDelete_Click(sender As Object, e As EventArgs) Handles btnCFDelete.Click
         Dim ris As DialogResult = MessageBox.Show(Translation.SIE_Lettura(GotoSwapLoop.arx), "", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2)
         If ris = DialogResult.Yes Then
             Dim riga As Integer = dsf(dgCFCompanies, Rig, 1)
@@ -601,7 +601,7 @@ SI:
 
     End Sub
 
-    Private Sub btnCFModify_Click(sender As Object, e As EventArgs)
+    Private Sub btnCFModify_Click(sender As Object, e As EventArgs) Handles btnCFModify.Click
         RowGestion(False)
         EnableButtons()
     End Sub
@@ -645,7 +645,7 @@ SI:
     ''' Unchecking asks for confirmation; answering No re-checks the box, which re-enters this
     ''' handler with Checked True and no prompt.
     ''' </summary>
-    Private Sub ckCFCompleteCustomerData_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub ckCFCompleteCustomerData_CheckedChanged(sender As Object, e As EventArgs) Handles ckCFCompleteCustomerData.CheckedChanged
         If Not InitialCharge Then
             If Not ckCFCompleteCustomerData.Checked Then
                 If MessageBox.Show(Translation.SIE_Lettura(GotoSwapLoop.asb), "", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.No Then
@@ -671,23 +671,23 @@ SI:
     ''' <summary>
     ''' Hides without saving; the stored settings are those of the last successful Save.
     ''' </summary>
-    Private Sub btnDSAbort_Click(sender As Object, e As EventArgs)
+    Private Sub btnDSAbort_Click(sender As Object, e As EventArgs) Handles btnDSAbort.Click
         Me.Visible = False
     End Sub
 
-    Private Sub cbCFLanguage_MouseEnter(sender As Object, e As EventArgs)
+    Private Sub cbCFLanguage_MouseEnter(sender As Object, e As EventArgs) Handles cbCFLanguage.MouseEnter
         lCFDocLingua.Visible = True
     End Sub
 
-    Private Sub cbCFLanguage_MouseLeave(sender As Object, e As EventArgs)
+    Private Sub cbCFLanguage_MouseLeave(sender As Object, e As EventArgs) Handles cbCFLanguage.MouseLeave
         lCFDocLingua.Visible = False
     End Sub
 
-    Private Sub cbCFCurrency__MouseLeave(sender As Object, e As EventArgs)
+    Private Sub cbCFCurrency__MouseLeave(sender As Object, e As EventArgs) Handles cbCFCurrency_.MouseLeave
         lCFDocDivisa.Visible = False
     End Sub
 
-    Private Sub cbCFCurrency__MouseEnter(sender As Object, e As EventArgs)
+    Private Sub cbCFCurrency__MouseEnter(sender As Object, e As EventArgs) Handles cbCFCurrency_.MouseEnter
         lCFDocDivisa.Visible = True
     End Sub
 
@@ -695,67 +695,67 @@ SI:
 
     End Sub
 
-    Private Sub ckCFCustomer2Description_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub ckCFCustomer2Description_CheckedChanged(sender As Object, e As EventArgs) Handles ckCFCustomer2Description.CheckedChanged
 
     End Sub
 
-    Private Sub ckCFCustomer2Description_MouseEnter(sender As Object, e As EventArgs)
+    Private Sub ckCFCustomer2Description_MouseEnter(sender As Object, e As EventArgs) Handles ckCFCustomer2Description.MouseEnter
         lCFDocClienteDescrizione.Visible = True
     End Sub
 
-    Private Sub ckCFCustomer2Description_MouseLeave(sender As Object, e As EventArgs)
+    Private Sub ckCFCustomer2Description_MouseLeave(sender As Object, e As EventArgs) Handles ckCFCustomer2Description.MouseLeave
         lCFDocClienteDescrizione.Visible = False
     End Sub
 
-    Private Sub ckCFEmail2Description_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub ckCFEmail2Description_CheckedChanged(sender As Object, e As EventArgs) Handles ckCFEmail2Description.CheckedChanged
 
     End Sub
 
-    Private Sub ckCFEmail2Description_MouseEnter(sender As Object, e As EventArgs)
+    Private Sub ckCFEmail2Description_MouseEnter(sender As Object, e As EventArgs) Handles ckCFEmail2Description.MouseEnter
         lCFDocClienteEmail.Visible = True
     End Sub
 
-    Private Sub ckCFEmail2Description_MouseLeave(sender As Object, e As EventArgs)
+    Private Sub ckCFEmail2Description_MouseLeave(sender As Object, e As EventArgs) Handles ckCFEmail2Description.MouseLeave
         lCFDocClienteEmail.Visible = False
     End Sub
 
-    Private Sub ckCFCustomersSave_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub ckCFCustomersSave_CheckedChanged(sender As Object, e As EventArgs) Handles ckCFCustomersSave.CheckedChanged
 
     End Sub
 
-    Private Sub ckCFCustomersSave_MouseEnter(sender As Object, e As EventArgs)
+    Private Sub ckCFCustomersSave_MouseEnter(sender As Object, e As EventArgs) Handles ckCFCustomersSave.MouseEnter
         lCFDocMemoClienti.Visible = True
     End Sub
 
-    Private Sub ckCFCustomersSave_MouseLeave(sender As Object, e As EventArgs)
+    Private Sub ckCFCustomersSave_MouseLeave(sender As Object, e As EventArgs) Handles ckCFCustomersSave.MouseLeave
         lCFDocMemoClienti.Visible = False
     End Sub
 
-    Private Sub ckCFCompleteCustomerData_MouseEnter(sender As Object, e As EventArgs)
+    Private Sub ckCFCompleteCustomerData_MouseEnter(sender As Object, e As EventArgs) Handles ckCFCompleteCustomerData.MouseEnter
         lCFDocDatiCompleti.Visible = True
     End Sub
 
-    Private Sub ckCFCompleteCustomerData_MouseLeave(sender As Object, e As EventArgs)
+    Private Sub ckCFCompleteCustomerData_MouseLeave(sender As Object, e As EventArgs) Handles ckCFCompleteCustomerData.MouseLeave
         lCFDocDatiCompleti.Visible = False
     End Sub
 
-    Private Sub ckCFDisableDisclaimer_MouseEnter(sender As Object, e As EventArgs)
+    Private Sub ckCFDisableDisclaimer_MouseEnter(sender As Object, e As EventArgs) Handles ckCFDisableDisclaimer.MouseEnter
         lCFDocInibDisclaimer.Visible = True
     End Sub
 
-    Private Sub ckCFDisableDisclaimer_MouseLeave(sender As Object, e As EventArgs)
+    Private Sub ckCFDisableDisclaimer_MouseLeave(sender As Object, e As EventArgs) Handles ckCFDisableDisclaimer.MouseLeave
         lCFDocInibDisclaimer.Visible = False
     End Sub
 
-    Private Sub ckRadarSecurity_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub ckRadarSecurity_CheckedChanged(sender As Object, e As EventArgs) Handles ckRadarSecurity.CheckedChanged
 
     End Sub
 
-    Private Sub ckRadarSecurity_MouseEnter(sender As Object, e As EventArgs)
+    Private Sub ckRadarSecurity_MouseEnter(sender As Object, e As EventArgs) Handles ckRadarSecurity.MouseEnter
         lCFDocRadar.Visible = True
     End Sub
 
-    Private Sub ckRadarSecurity_MouseLeave(sender As Object, e As EventArgs)
+    Private Sub ckRadarSecurity_MouseLeave(sender As Object, e As EventArgs) Handles ckRadarSecurity.MouseLeave
         lCFDocRadar.Visible = False
     End Sub
 
@@ -767,7 +767,7 @@ SI:
     ''' The grid is rebuilt on a match so the key column appears; the buttons are re-evaluated on
     ''' every keystroke.
     ''' </summary>
-    Private Sub txCFPassw_TextChanged(sender As Object, e As EventArgs)
+    Private Sub txCFPassw_TextChanged(sender As Object, e As EventArgs) Handles txCFPassw.TextChanged
         If txCFPassw.Text = Pwd Then
             DefGrid()
         End If

@@ -46,6 +46,236 @@ Partial Class CustomerSearchForm
     Private _FECode As String
     Private _CustomerID As String
 
+    Public Property Nome As String
+        Get
+            Return _Custom
+        End Get
+        Set(value As String)
+            _Custom = value
+        End Set
+    End Property
+    Public Property Email As String
+        Get
+            Return _Email
+        End Get
+        Set(value As String)
+            _Email = value
+        End Set
+    End Property
+    ''' <summary>
+    ''' The customer's currency (column Currency).
+    ''' </summary>
+    Public Property MacroRegione As String
+        Get
+            Return _Currency
+        End Get
+        Set(value As String)
+            _Currency = value
+        End Set
+    End Property
+    Public Property Lingua As String
+        Get
+            Return _Language
+        End Get
+        Set(value As String)
+            _Language = value
+        End Set
+    End Property
+    Public Property Indirizzo1 As String
+        Get
+            Return _Address1
+        End Get
+        Set(value As String)
+            _Address1 = value
+        End Set
+    End Property
+    Public Property Indirizzo2 As String
+        Get
+            Return _Address2
+        End Get
+        Set(value As String)
+            _Address2 = value
+        End Set
+    End Property
+    Public Property PostalCode As String
+        Get
+            Return _PostalCode
+        End Get
+        Set(value As String)
+            _PostalCode = value
+        End Set
+    End Property
+    Public Property Localita As String
+        Get
+            Return _City
+        End Get
+        Set(value As String)
+            _City = value
+        End Set
+    End Property
+    Public Property Prov_State As String
+        Get
+            Return _ProvinceState
+        End Get
+        Set(value As String)
+            _ProvinceState = value
+        End Set
+    End Property
+    Public Property Nazione As String
+        Get
+            Return _Nation
+        End Get
+        Set(value As String)
+            _Nation = value
+        End Set
+    End Property
+    Public Property CodFiscale As String
+        Get
+            Return _FiscalCode
+        End Get
+        Set(value As String)
+            _FiscalCode = value
+        End Set
+    End Property
+    Public Property PIVA As String
+        Get
+            Return _TaxID
+        End Get
+        Set(value As String)
+            _TaxID = value
+        End Set
+    End Property
+    Public Property PEC As String
+        Get
+            Return _PEC
+        End Get
+        Set(value As String)
+            _PEC = value
+        End Set
+    End Property
+    Public Property CodFattElet As String
+        Get
+            Return _FECode
+        End Get
+        Set(value As String)
+            _FECode = value
+        End Set
+    End Property
+    ''' <summary>
+    ''' The customer's Stripe customer ID (column CustomerID).
+    ''' </summary>
+    Public Property ID As String
+        Get
+            Return _CustomerID
+        End Get
+        Set(value As String)
+            _CustomerID = value
+        End Set
+    End Property
+    ''' <summary>
+    ''' 1 searches by name, 2 by e-mail.
+    ''' </summary>
+    Public WriteOnly Property SearcherType As Integer
+        Set(value As Integer)
+            _SearchColumn = value
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' Reads CUSTOMERS and returns the row of the customer with this name and e-mail, Nothing when
+    ''' there is none; the table is returned in DT for SIE_ScriviTab.
+    ''' </summary>
+    Private Function RigaCliente(ByRef DT As DataTable) As DataRow
+        SIE_OpenConnection(False)
+        DT = Database.SIE_LeggiTab(QuerySelezione, "")
+        SIE_CloseConnection()
+        For Each Riga As DataRow In DT.Rows
+            If Riga("Customer") & "" = _Custom And Riga("Email") & "" = _Email Then Return Riga
+        Next
+        Return Nothing
+    End Function
+
+    ''' <summary>
+    ''' Stores the customer's data in CUSTOMERS: the row with the same name and e-mail is updated,
+    ''' otherwise a row is added.
+    ''' </summary>
+    Public Sub InsertCustomer()
+        Dim DT As DataTable = Nothing
+        Dim Riga As DataRow = RigaCliente(DT)
+        If Riga Is Nothing Then
+            Riga = DT.NewRow
+            DT.Rows.Add(Riga)
+        End If
+        Riga("Customer") = _Custom
+        Riga("Email") = _Email
+        Riga("Currency") = _Currency
+        Riga("Language") = _Language
+        Riga("Address1") = _Address1
+        Riga("Address2") = _Address2
+        Riga("PostalCode") = _PostalCode
+        Riga("City") = _City
+        Riga("ProvinceState") = _ProvinceState
+        Riga("Nation") = _Nation
+        Riga("FiscalCode") = _FiscalCode
+        Riga("TaxID") = _TaxID
+        Riga("PEC") = _PEC
+        Riga("FECode") = _FECode
+        Salva(DT)
+    End Sub
+
+    ''' <summary>
+    ''' Stores the Stripe customer ID on the customer with this name and e-mail, if saved.
+    ''' </summary>
+    Public Sub InsertCustomerID()
+        Dim DT As DataTable = Nothing
+        Dim Riga As DataRow = RigaCliente(DT)
+        If Riga IsNot Nothing Then
+            Riga("CustomerID") = _CustomerID
+            Salva(DT)
+        End If
+    End Sub
+
+    Private Sub Salva(DT As DataTable)
+        SIE_OpenConnection(False)
+        Database.SIE_ScriviTab(QuerySelezione, DT, "")
+        SIE_CloseConnection()
+    End Sub
+
+    ''' <summary>
+    ''' Compares the VAT ID with the one stored for the customer with this name and e-mail: none
+    ''' stored for them gives NewTaxID, the same one ExistingTaxID, another one DifferentTaxID.
+    ''' </summary>
+    Public Function ChkVatId() As TaxIdChoice
+        Dim DT As DataTable = Nothing
+        Dim Riga As DataRow = RigaCliente(DT)
+        If Riga Is Nothing OrElse Riga("TaxID") & "" = "" Then Return TaxIdChoice.NewTaxID
+        If CStr(Riga("TaxID")).Trim.ToUpper = (_TaxID & "").Trim.ToUpper Then Return TaxIdChoice.ExistingTaxID
+        Return TaxIdChoice.DifferentTaxID
+    End Function
+
+    ''' <summary>
+    ''' The chosen customer (the grid's current row) becomes the data the caller reads.
+    ''' </summary>
+    Private Sub selectButton_Click(sender As Object, e As EventArgs) Handles selectButton.Click
+        If gridCustomers.CurrentRow Is Nothing Then Exit Sub
+        Dim Riga As DataRowView = gridCustomers.CurrentRow.DataBoundItem
+        _Custom = Riga("Customer") & ""
+        _Email = Riga("Email") & ""
+        _Currency = Riga("Currency") & ""
+        _Language = Riga("Language") & ""
+        _Address1 = Riga("Address1") & ""
+        _Address2 = Riga("Address2") & ""
+        _PostalCode = Riga("PostalCode") & ""
+        _City = Riga("City") & ""
+        _ProvinceState = Riga("ProvinceState") & ""
+        _Nation = Riga("Nation") & ""
+        _FiscalCode = Riga("FiscalCode") & ""
+        _TaxID = Riga("TaxID") & ""
+        _PEC = Riga("PEC") & ""
+        _FECode = Riga("FECode") & ""
+        _CustomerID = Riga("CustomerID") & ""
+    End Sub
+
     ''' <summary>
     ''' Order matters here: the translator must be built before any SIE_Lettura call, and DefGrid
     ''' reads headings through it, so it has to run first.
@@ -222,7 +452,7 @@ Partial Class CustomerSearchForm
     ''' Each keystroke filters the whole loaded table again, so deleting characters widens the
     ''' results.
     ''' </summary>
-    Private Sub SearchField_TextChanged(sender As Object, e As EventArgs)
+    Private Sub SearchField_TextChanged(sender As Object, e As EventArgs) Handles searchTextBox.TextChanged
         DV = New DataView(DTCustomSercher)
         Dim Rows() As DataRow = Nothing
         ' Rows is filled only when _SearchColumn is 1 or 2.
@@ -231,10 +461,10 @@ Partial Class CustomerSearchForm
             ' Quotes are doubled so the typed text stays inside the quoted literal of the Select
             ' expression. For example, O'Brien becomes O''Brien. Trim drops outer spaces, so they
             ' never reach the pattern.
-            Rows = DTCustomSercher.Select("Email like '%" & searchTextBox.Text.Trim.Replace("'", "''") & "%'")
+            Rows = DTCustomSercher.Select("Customer like '%" & searchTextBox.Text.Trim.Replace("'", "''") & "%'")
         ElseIf _SearchColumn = 2 Then
             searchLabel.Text = Translation.SIE_Lettura("SIE_eMail")
-            Rows = DTCustomSercher.Select("Customer like '%" & searchTextBox.Text.Trim.Replace("'", "''") & "%'")
+            Rows = DTCustomSercher.Select("Email like '%" & searchTextBox.Text.Trim.Replace("'", "''") & "%'")
         End If
         ' Copy then Clear keeps the column schema, which ImportRow needs to bring matching rows
         ' across.
@@ -247,18 +477,18 @@ Partial Class CustomerSearchForm
         ' DefGrid runs again.
         gridCustomers.DataSource = NewTable
     End Sub
-    Private Sub txtCSSearchField_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub txtCSSearchField_KeyPress(sender As Object, e As KeyPressEventArgs) Handles searchTextBox.KeyPress
         ' A typed % would act as a wildcard inside the LIKE pattern, so the key is swallowed.
         If e.KeyChar = "%" Then e.Handled = True
     End Sub
-    Private Sub Timer1_Tick(sender As Object, e As EventArgs)
+    Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles refreshTimer.Tick
         ' The timer is stopped before the rebuild so the grid reloads once per start, not on every
         ' interval.
         refreshTimer.Stop()
         refreshTimer.Enabled = False
         DefGrid()
     End Sub
-    Private Sub dgCSCustomers_MouseDoubleClick(sender As Object, e As MouseEventArgs)
+    Private Sub dgCSCustomers_MouseDoubleClick(sender As Object, e As MouseEventArgs) Handles gridCustomers.MouseDoubleClick
         ' Only a data row counts. PerformClick raises the button's Click, and its DialogResult of
         ' OK closes the dialog with OK.
         If gridCustomers.CurrentCell.RowIndex > -1 Then

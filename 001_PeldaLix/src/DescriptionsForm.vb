@@ -215,15 +215,15 @@ Public Class DescriptionsForm
 
     End Sub
 
-    Private Sub btnExit_Click(sender As Object, e As EventArgs)
+    Private Sub btnExit_Click(sender As Object, e As EventArgs) Handles btnDSAbort.Click
         Visible = False
     End Sub
 
-    Private Sub DGDescriptions_CellClick(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub DGDescriptions_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgDSDescriptions.CellClick
         rig = e.RowIndex
     End Sub
 
-    Private Sub btnSelect_Click(sender As Object, e As EventArgs)
+    Private Sub btnSelect_Click(sender As Object, e As EventArgs) Handles btnDSSelect.Click
         Visible = False
     End Sub
     Private Sub Save()
@@ -340,7 +340,7 @@ Public Class DescriptionsForm
         End If
     End Sub
 
-    Private Sub DGDescriptions_MouseDoubleClick(sender As Object, e As MouseEventArgs)
+    Private Sub DGDescriptions_MouseDoubleClick(sender As Object, e As MouseEventArgs) Handles dgDSDescriptions.MouseDoubleClick
         If rig > -1 Then btnDSModify.PerformClick()
     End Sub
 

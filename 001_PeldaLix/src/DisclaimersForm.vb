@@ -20,11 +20,21 @@ Public Class DisclaimersForm
     ''' </summary>
     Dim rig As Integer = 0
 
+    ''' <summary>
+    ''' Text of the chosen disclaimer (grid row rig); empty when none is chosen.
+    ''' </summary>
+    Public ReadOnly Property SIE_Disclaimer As String
+        Get
+            If rig < 0 Or rig >= dgDCDisclaimer.Rows.Count Then Return ""
+            Return dgDCDisclaimer.Rows(rig).Cells(1).Value & ""
+        End Get
+    End Property
+
     Private Sub Disclaimers_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         '
         ' Legge lingua
         '
-        ZALVIRIO_NomeFileLingua = AppGlobals._NomeFileLingua
+        SIE_NomeFileLingua = AppGlobals._NomeFileLingua
         AppGlobals.Translation = New SIE_Translator.Traslation(ImageResources.ResourceManager.GetObject(SIE_NomeFileLingua))
         '
         ' Traduzione della form
@@ -57,9 +67,9 @@ Public Class DisclaimersForm
         ' Leggo codici contabili
         '
         AppGlobals.SIE_OpenConnection(False)
-        Disclaimers = AppGlobals.Database.ZALVIRIO_LeggiTab(QuerySelezione)
+        Disclaimers = AppGlobals.Database.SIE_LeggiTab(QuerySelezione)
         ' Descriptions for every key, read in the same unlogged block as the disclaimers.
-        Dim Descriptons As DataTable = AppGlobals.Database.ZALVIRIO_LeggiTab("SELECT ID, Description FROM SKEYS ORDER BY ID")
+        Dim Descriptons As DataTable = AppGlobals.Database.SIE_LeggiTab("SELECT ID, Description FROM SKEYS ORDER BY ID")
         AppGlobals.SIE_CloseConnection()
 
         For i = 0 To Disclaimers.Rows.Count - 1
@@ -133,7 +143,7 @@ Public Class DisclaimersForm
         ' The grid is sorted, so grid row indexes differ from table row indexes.
         dgDCDisclaimer.Sort(dgDCDisclaimer.Columns(1), System.ComponentModel.ListSortDirection.Ascending)
     End Sub
-    Private Sub DGDisclaimer_CellClick(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub DGDisclaimer_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgDCDisclaimer.CellClick
         rig = e.RowIndex
     End Sub
     Private Sub Save()
@@ -142,13 +152,13 @@ Public Class DisclaimersForm
         '
         AppGlobals.SIE_OpenConnection(False)
         Dim MSg As String = ""
-        AppGlobals.Database.ZALVIRIO_ScriviTab(QuerySelezione, Disclaimers, MSg)
+        AppGlobals.Database.SIE_ScriviTab(QuerySelezione, Disclaimers, MSg)
         AppGlobals.SIE_CloseConnection()
     End Sub
-    Private Sub btnNuovo_Click(sender As Object, e As EventArgs)
+    Private Sub btnNuovo_Click(sender As Object, e As EventArgs) Handles btnDCNew.Click
         RowGestion(True)
     End Sub
-    Private Sub btnMoodifica_Click(sender As Object, e As EventArgs)
+    Private Sub btnMoodifica_Click(sender As Object, e As EventArgs) Handles btnDCModify.Click
         RowGestion(False)
     End Sub
     Private Sub RowGestion(_New As Boolean)
@@ -165,15 +175,15 @@ Public Class DisclaimersForm
         ' apre maschera permettendo la modifica del record
         '
         Dim F_PaP As New NewRowForm
-        F_PaP._New = _New
-        F_PaP.TipoP_P = NewRowForm.RowKind.Disclaimer
-        F_PaP.Dg = dgDCDisclaimer
-        F_PaP.rig = rig
-        F_PaP.Lettura()
+        F_PaP.Newitem = _New
+        F_PaP.modality = NewRowForm.RowKind.Disclaimer
+        F_PaP.DtGrid = dgDCDisclaimer
+        F_PaP.rowid = rig
+        F_PaP.FormLoad()
 
         If F_PaP.ShowDialog() = Windows.Forms.DialogResult.OK Then
             ' The dialog edits the grid's data source, so this picks up those edits before saving.
-            Disclaimers = F_PaP.Dg.DataSource
+            Disclaimers = F_PaP.DtGrid.DataSource
             '
             ' Verifica se è una riga nuova
             '
@@ -226,7 +236,7 @@ Public Class DisclaimersForm
             btnDCModify.Enabled = True
         End If
     End Sub
-    Private Sub btnElimina_Click(sender As Object, e As EventArgs)
+    Private Sub btnElimina_Click(sender As Object, e As EventArgs) Handles btnDCDelete.Click
         '
         ' chiede conferma
         '
@@ -244,7 +254,7 @@ Public Class DisclaimersForm
             dgDCDisclaimer.Rows(rig).Selected = True
         End If
     End Sub
-    Private Sub DGDescriptions_MouseDoubleClick(sender As Object, e As MouseEventArgs)
+    Private Sub DGDescriptions_MouseDoubleClick(sender As Object, e As MouseEventArgs) Handles dgDCDisclaimer.MouseDoubleClick
         ' -1 means no row could be reselected, so there is nothing to edit.
         If rig > -1 Then btnDCModify.PerformClick()
     End Sub
@@ -252,16 +262,16 @@ Public Class DisclaimersForm
     ''' <summary>
     ''' Runs once per start: it stops itself before rebuilding the grid.
     ''' </summary>
-    Private Sub Timer1_Tick(sender As Object, e As EventArgs)
+    Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
         Timer1.Stop()
         Timer1.Enabled = False
         DefGrid()
     End Sub
-    Private Sub btnDCSelect_Click(sender As Object, e As EventArgs)
+    Private Sub btnDCSelect_Click(sender As Object, e As EventArgs) Handles btnDCSelect.Click
         ' The form is hidden, not closed; the buttons' DialogResult carries the choice.
         Me.Visible = False
     End Sub
-    Private Sub btnDCAbort_Click(sender As Object, e As EventArgs)
+    Private Sub btnDCAbort_Click(sender As Object, e As EventArgs) Handles btnDCAbort.Click
         Me.Visible = False
     End Sub
 End Class

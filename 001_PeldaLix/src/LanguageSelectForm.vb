@@ -39,7 +39,7 @@ Public Class LanguageSelectForm
         _Common.ZALVIRIO_ColoraForm(Me)
     End Sub
 
-    Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLSExit.Click
         If rbLSITA.Checked Then
             LicenseCode = traITA
         ElseIf rbLSEng.Checked Then

@@ -35,7 +35,7 @@ Public Class LicenseForm
         SessioniTerminate = 97
         TuttoOk = 99
     End Enum
-    Private Sub btnHoCapito_Click(sender As Object, e As EventArgs)
+    Private Sub btnHoCapito_Click(sender As Object, e As EventArgs) Handles buttonUnderstood.Click
         Dim SN As New SellaTra.SerialNum
         IDHW = SN.SerialNumber
         If License.SistemaDemo Then License.IdHw = IDHW
@@ -300,7 +300,7 @@ Public Class LicenseForm
         Return Translation.SIE_Lettura(Ctm_000053) & DefaultValueOne
     End Function
 
-    Private Sub rbBuy_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub rbBuy_CheckedChanged(sender As Object, e As EventArgs) Handles radioBuy.CheckedChanged
         If radioBuy.Checked Then
             Call EnableFieldsLCustomerData(True)
             checkMultiCompany.Visible = True
@@ -322,7 +322,7 @@ Public Class LicenseForm
         End If
     End Sub
 
-    Private Sub Button6_Click(sender As Object, e As EventArgs)
+    Private Sub Button6_Click(sender As Object, e As EventArgs) Handles buttonAt.Click
         textEmail.Text = Ct_Vuoto
         textCompany.Text = Ct_Vuoto
         textAddress1.Text = Ct_Vuoto
@@ -342,7 +342,7 @@ Public Class LicenseForm
         buttonCancel.Enabled = Activate
     End Sub
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs)
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles buttonProceed.Click
         Call ButtonsActivate(False)
         If radioBuy.Checked Then
             Call endBuy()
@@ -709,7 +709,7 @@ Public Class LicenseForm
         End With
     End Sub
 
-    Private Sub cbTaglio_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub cbTaglio_SelectedIndexChanged(sender As Object, e As EventArgs) Handles comboCut.SelectedIndexChanged
         Call CalcPrice()
     End Sub
 
@@ -842,12 +842,12 @@ Public Class LicenseForm
         End If
     End Sub
 
-    Private Sub Rinuncia_Click(sender As Object, e As EventArgs)
+    Private Sub Rinuncia_Click(sender As Object, e As EventArgs) Handles buttonCancel.Click
 
         Visible = False
     End Sub
 
-    Private Sub rbTry_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub rbTry_CheckedChanged(sender As Object, e As EventArgs) Handles radioTry.CheckedChanged
         If radioTry.Checked Then
             buttonProceed.Text = Translation.SIE_Lettura(Ctm_000271)
             Call EnableFieldsLCustomerData(False)
@@ -864,13 +864,13 @@ Public Class LicenseForm
         Next
     End Sub
 
-    Private Sub rbAggiorna_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub rbAggiorna_CheckedChanged(sender As Object, e As EventArgs) Handles radioRenew.CheckedChanged
         If radioRenew.Checked Then
             buttonProceed.Text = Translation.SIE_Lettura(Ctm_000272)
         End If
     End Sub
 
-    Private Sub Timer1_Tick(sender As Object, e As EventArgs)
+    Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles timerPayment.Tick
         If fnVerificaStripePyament(PaymentID, _AppoStripeKey) Then
             Paid = 1
             Call StopTimer()
@@ -884,10 +884,10 @@ Public Class LicenseForm
         Me.timerPayment.Enabled = False
     End Sub
 
-    Private Sub rbGLTrattamento_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub rbGLTrattamento_CheckedChanged(sender As Object, e As EventArgs) Handles checkPrivacyTreatment.CheckedChanged
     End Sub
 
-    Private Sub Timer2_Tick(sender As Object, e As EventArgs)
+    Private Sub Timer2_Tick(sender As Object, e As EventArgs) Handles timerWait.Tick
         If buttonUnderstood.ForeColor = Color.Red Then
             buttonUnderstood.ForeColor = Color.Black
             buttonUnderstood.BackColor = _Common.SIE_SfondoButton
@@ -910,7 +910,7 @@ Public Class LicenseForm
         comboCut.Items.Add(Translation.SIE_Lettura(Ctm_000275))
     End Sub
 
-    Private Sub rbGLMultiAziendale_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub rbGLMultiAziendale_CheckedChanged(sender As Object, e As EventArgs) Handles checkMultiCompany.CheckedChanged
         CboTaglio()
         comboCut.Text = ""
         textAmount.Text = ""
@@ -941,7 +941,7 @@ Public Class LicenseForm
         Return ID
     End Function
 
-    Private Sub txtGLPIVA_Validating(sender As Object, e As CancelEventArgs)
+    Private Sub txtGLPIVA_Validating(sender As Object, e As CancelEventArgs) Handles textVat.Validating
         If textVat.Tag.Trim IsNot DBNull.Value Then
             If textVat.Tag.trim <> "" Then
                 If textVat.Text.Trim <> textVat.Tag.trim Then
@@ -955,7 +955,7 @@ Public Class LicenseForm
         End If
     End Sub
 
-    Private Sub rbGLInvoices_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub rbGLInvoices_CheckedChanged(sender As Object, e As EventArgs) Handles checkConnInvoices.CheckedChanged
         Call CalcPrice()
     End Sub
 

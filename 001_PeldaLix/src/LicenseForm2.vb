@@ -14,13 +14,89 @@ Public Class LicenseForm2
     Private _PaymentID As String = ""
     Private _PaymentUrl As String = ""
 
-    Private Sub btnLCDid0_Click(sender As Object, e As EventArgs)
+    Public WriteOnly Property MultiAzienda As Boolean
+        Set(value As Boolean)
+            _MultiKey = value
+        End Set
+    End Property
+    Public WriteOnly Property BConnInvoices As Boolean
+        Set(value As Boolean)
+            _ConnInvoices = value
+        End Set
+    End Property
+    Public WriteOnly Property Taglio As Integer
+        Set(value As Integer)
+            _LicenseType = value
+        End Set
+    End Property
+    Public WriteOnly Property Prezzo As Double
+        Set(value As Double)
+            _LicenseCost = value
+        End Set
+    End Property
+    ''' <summary>
+    ''' ID of the SHOPPING row written by the confirmation.
+    ''' </summary>
+    Public ReadOnly Property ID As Long
+        Get
+            Return _ShoppingID
+        End Get
+    End Property
+    Public Property G_PaymentID As String
+        Get
+            Return _PaymentID
+        End Get
+        Set(value As String)
+            _PaymentID = value
+        End Set
+    End Property
+    Public Property G_PaymentUrl As String
+        Get
+            Return _PaymentUrl
+        End Get
+        Set(value As String)
+            _PaymentUrl = value
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' Reads the payment of the open purchase (the SHOPPING row not yet processed) into
+    ''' G_PaymentID and G_PaymentUrl; False when there is no open purchase.
+    ''' </summary>
+    Public Function Gp_Leggi() As Boolean
+        AppGlobals.SIE_OpenConnection(False)
+        Dim DT As DataTable = AppGlobals.Database.SIE_LeggiTab(GotoSwapLoop.bkl, "")
+        AppGlobals.SIE_CloseConnection()
+        If DT.Rows.Count = 0 Then Return False
+        _PaymentID = DT.Rows(0)("PaymentID") & ""
+        _PaymentUrl = DT.Rows(0)("PaymentUrl") & ""
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' Stores G_PaymentID and G_PaymentUrl on the open purchase; Processed True closes it once the
+    ''' payment is registered.
+    ''' </summary>
+    Public Sub Gp_Modifica(ByVal Processed As Boolean)
+        Dim sError As String = ""
+        AppGlobals.SIE_OpenConnection(False)
+        Dim DT As DataTable = AppGlobals.Database.SIE_LeggiTab(GotoSwapLoop.bkl, sError)
+        If DT.Rows.Count > 0 Then
+            DT.Rows(0)("PaymentID") = _PaymentID
+            DT.Rows(0)("PaymentUrl") = _PaymentUrl
+            DT.Rows(0)(GotoSwapLoop.blh) = Processed
+            AppGlobals.Database.SIE_ScriviTab(GotoSwapLoop.bkl, DT, sError)
+        End If
+        AppGlobals.SIE_CloseConnection()
+    End Sub
+
+    Private Sub btnLCDid0_Click(sender As Object, e As EventArgs) Handles Step1Button.Click
         ClickTimes(0) = Now
         Check1CheckBox.Enabled = True
         EnableButts()
     End Sub
 
-    Private Sub cbLCOK1_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub cbLCOK1_CheckedChanged(sender As Object, e As EventArgs) Handles Check1CheckBox.CheckedChanged
 
         ' Unticking the first check resets the whole second step, so the confirm button cannot
         ' stay reachable.
@@ -35,14 +111,14 @@ Public Class LicenseForm2
         EnableButts()
     End Sub
 
-    Private Sub btnLCDid1_Click(sender As Object, e As EventArgs)
+    Private Sub btnLCDid1_Click(sender As Object, e As EventArgs) Handles Step2Button.Click
         ClickTimes(1) = Now
         VexLinkLabel.Enabled = True
         Step4Button.Enabled = True
         EnableButts()
     End Sub
 
-    Private Sub cbLCOK2_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub cbLCOK2_CheckedChanged(sender As Object, e As EventArgs) Handles Check2CheckBox.CheckedChanged
         If Check2CheckBox.Checked Then
             Step3Button.Enabled = True
         Else
@@ -52,7 +128,7 @@ Public Class LicenseForm2
 
     End Sub
 
-    Private Sub btnLCDid2_Click(sender As Object, e As EventArgs)
+    Private Sub btnLCDid2_Click(sender As Object, e As EventArgs) Handles Step3Button.Click
         ClickTimes(3) = Now
         EnableButts()
     End Sub
@@ -92,19 +168,19 @@ Public Class LicenseForm2
 
     End Sub
 
-    Private Sub btnLCDid2_Click_1(sender As Object, e As EventArgs)
+    Private Sub btnLCDid2_Click_1(sender As Object, e As EventArgs) Handles Step4Button.Click
         ClickTimes(2) = Now
         Check2CheckBox.Enabled = True
         EnableButts()
     End Sub
 
-    Private Sub lnkLCText_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs)
+    Private Sub lnkLCText_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles TextLinkLabel.LinkClicked
         Process.Start(GotoSwapLoop.bkh)
         Step1Button.Enabled = True
     End Sub
 
 
-    Private Sub lnkLCVex_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs)
+    Private Sub lnkLCVex_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles VexLinkLabel.LinkClicked
         Process.Start(GotoSwapLoop.bkj)
         Step4Button.Enabled = True
     End Sub
@@ -113,7 +189,7 @@ Public Class LicenseForm2
     ''' Each PerformClick has no effect while its button is disabled, so this order lets every step
     ''' enable the next before it is clicked.
     ''' </summary>
-    Private Sub Button1_Click(sender As Object, e As EventArgs)
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles HiddenBypassButton.Click
         Me.Step1Button.Enabled = True
         Me.Step1Button.PerformClick()
         Me.Check1CheckBox.Checked = True
@@ -125,7 +201,7 @@ Public Class LicenseForm2
 
     End Sub
 
-    Private Sub btnLCConfirm_Click(sender As Object, e As EventArgs)
+    Private Sub btnLCConfirm_Click(sender As Object, e As EventArgs) Handles ConfirmButton.Click
         '
         ' REGISTRA I DATI DEL CLIENTE SU SIE_LICENZE NEL DB CENTRALE
         '

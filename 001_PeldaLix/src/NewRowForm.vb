@@ -27,6 +27,111 @@ Partial Public Class NewRowForm
     ''' </summary>
     Private _DT_RowNumber As Integer
 
+    Public WriteOnly Property Newitem As Boolean
+        Set(value As Boolean)
+            _New = value
+        End Set
+    End Property
+
+    Public WriteOnly Property modality As RowKind
+        Set(value As RowKind)
+            _gstRowType = value
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' The grid whose DataTable (its DataSource) the dialog edits.
+    ''' </summary>
+    Public Property DtGrid As DataGridView
+        Get
+            Return _DataGrid
+        End Get
+        Set(value As DataGridView)
+            _DataGrid = value
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' Grid row index of the row to edit; not used for a new row.
+    ''' </summary>
+    Public WriteOnly Property rowid As Integer
+        Set(value As Integer)
+            _RowNumber = value
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' Prepares the dialog: _DR starts as a new row of the grid's table, or as a copy of the
+    ''' edited row, which btnConfirm_Click writes back column by column; the controls the row kind
+    ''' uses are shown and filled.
+    ''' </summary>
+    Public Sub FormLoad()
+        _DT = _DataGrid.DataSource
+        _DR = _DT.NewRow
+        If Not _New Then
+            ' The grid is sorted, so its row is found in the table through the bound row.
+            Dim Riga As DataRow = CType(_DataGrid.Rows(_RowNumber).DataBoundItem, DataRowView).Row
+            _DT_RowNumber = _DT.Rows.IndexOf(Riga)
+            _DR.ItemArray = Riga.ItemArray
+        End If
+
+        Dim ConChiave As Boolean = _gstRowType = RowKind.Description Or _gstRowType = RowKind.Disclaimer
+        lElement0.Visible = ConChiave
+        cbGRCombo0.Visible = ConChiave
+        cbGRCombo2.Visible = ConChiave
+        lElement3.Visible = _gstRowType = RowKind.Description
+        txGRText3.Visible = _gstRowType = RowKind.Description
+        txGRText2.Visible = _gstRowType = RowKind.Configuration
+        ckGRAdmin.Visible = _gstRowType = RowKind.User
+
+        If ConChiave Then
+            SIE_StripeKeyCbo(cbGRCombo0, True)
+            If _gstRowType = RowKind.Description Then
+                cbGRCombo2.DataSource = SIE_Currency()
+            Else
+                SIE_DefCbo_Languages(cbGRCombo2)
+                ' Bound to the list, so that SelectedValue tells a valid choice (cbGRCombo2_Validating).
+                cbGRCombo2.DataSource = New ArrayList(cbGRCombo2.Items)
+            End If
+            If Not _New Then
+                cbGRCombo0.SelectedValue = _DR.Item(IIf(_gstRowType = RowKind.Description, 4, 3))
+                cbGRCombo2.Text = _DR.Item(2) & ""
+            End If
+        End If
+
+        If _gstRowType = RowKind.Configuration Then
+            ' One line for the account name, with its note below it and the key's note under the key.
+            txGRText1.Multiline = False
+            lbNRDisclaimer2.Visible = True
+            lbNRDisclaimer1.Location = New Point(txGRText2.Left, txGRText2.Bottom + 3)
+            lbNRDisclaimer1.Visible = True
+            btRNFilmatoKey.Visible = True
+        End If
+
+        If Not _New Then
+            txGRText1.Text = _DR.Item(1) & ""
+            If _gstRowType = RowKind.Description Then txGRText3.Text = eStr2Amount(_DR.Item(3) & "")
+            If _gstRowType = RowKind.Configuration Then txGRText2.Text = _DR.Item(3) & ""
+            If _gstRowType = RowKind.User Then ckGRAdmin.Checked = CBool(_DR.Item(3))
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Labels of the kinds other than Description, set after the form is translated by Name.
+    ''' </summary>
+    Private Sub Etichette()
+        If _gstRowType = RowKind.Disclaimer Then
+            lElement1.Text = Translation.SIE_Lettura("DisclaimerLabel")
+            lElement2.Text = Translation.SIE_Lettura("Language")
+        ElseIf _gstRowType = RowKind.Configuration Then
+            lElement1.Text = Translation.SIE_Lettura("D_000058")
+            lElement2.Text = Translation.SIE_Lettura("lCFStripeKey")
+        ElseIf _gstRowType = RowKind.User Then
+            lElement1.Text = Translation.SIE_Lettura(_Utenti)
+            lElement2.Text = Translation.SIE_Lettura(_WithPsw)
+        End If
+    End Sub
+
     Public Sub New()
 
         'Metodo richiesto per la Progettazione di Windows Form
@@ -36,7 +141,7 @@ Partial Public Class NewRowForm
         Translation.SIE_TraslationForm(Me)
     End Sub
 
-    Private Sub txText3_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txText3_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txGRText3.Leave
         Text3Format()
     End Sub
 
@@ -53,9 +158,10 @@ Partial Public Class NewRowForm
         SIE_NomeFileLingua = _NomeFileLingua
         Translation = New Traslation(ImageResources.ResourceManager.GetObject(SIE_NomeFileLingua))  'faccio la traduzione
         _Common.ZALVIRIO_ColoraForm(Me)
+        Etichette()
     End Sub
 
-    Private Sub btnConfirm_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnConfirm_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGRConfirm.Click
         ' With no selection in cbGRCombo0, the method exits before any column of _DR is written.
         If _gstRowType = RowKind.Description Or _gstRowType = RowKind.Disclaimer Then
             If cbGRCombo0.Text = "" Then
@@ -105,10 +211,10 @@ Partial Public Class NewRowForm
 
     End Sub
 
-    Private Sub cbGRCombo2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cbGRCombo2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbGRCombo2.SelectedIndexChanged
     End Sub
 
-    Private Sub cbGRCombo2_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub cbGRCombo2_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles cbGRCombo2.Validating
         cbGRCombo2.Text = cbGRCombo2.Text.ToUpper
         ' If no list item is selected, the text is cleared and focus stays on the combo.
         If cbGRCombo2.SelectedValue Is Nothing Then
@@ -119,7 +225,7 @@ Partial Public Class NewRowForm
 
     End Sub
 
-    Private Sub cbGRCombo0_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub cbGRCombo0_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles cbGRCombo0.Validating
         If cbGRCombo0.SelectedValue Is Nothing Then
             cbGRCombo0.Text = ""
             ' With an empty list no valid choice is possible, so the form is hidden instead of

@@ -22,6 +22,24 @@ Partial Public Class PasswordChangeForm
     End Property
 
 
+    ''' <summary>
+    ''' The current password; the first-run password means no old password is asked.
+    ''' </summary>
+    Public WriteOnly Property SIE_PasswEl As String
+        Set(value As String)
+            _OldPWD = value
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' The new password, once confirmed.
+    ''' </summary>
+    Public ReadOnly Property SIE_NewPassw As String
+        Get
+            Return _NewPWD
+        End Get
+    End Property
+
     Private Sub frmUtCambioPassword_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         AppGlobals.Translation.SIE_TraslationForm(Me)
         AppGlobals._Common.ZALVIRIO_ColoraForm(Me)
@@ -42,7 +60,7 @@ Partial Public Class PasswordChangeForm
 
     End Sub
 
-    Private Sub VecchiaPWD_LostFocus(sender As Object, e As EventArgs)
+    Private Sub VecchiaPWD_LostFocus(sender As Object, e As EventArgs) Handles txtVecchiaPWD.LostFocus
         btnAbilitate()
     End Sub
 
@@ -98,7 +116,7 @@ Partial Public Class PasswordChangeForm
         End With
     End Sub
 
-    Private Sub Timer1_Tick(sender As Object, e As EventArgs)
+    Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
         If FirstAccess = False Then
             If ErrCampoOldPWD = True Then ErrOldPWD.Visible = fnOpposto(ErrOldPWD.Visible)
         End If
@@ -109,11 +127,11 @@ Partial Public Class PasswordChangeForm
 
     End Sub
 
-    Private Sub Rinuncia_Click(sender As Object, e As EventArgs)
+    Private Sub Rinuncia_Click(sender As Object, e As EventArgs) Handles btnRinuncia.Click
         Me.Close()
     End Sub
 
-    Private Sub Conferma_Click(sender As Object, e As EventArgs)
+    Private Sub Conferma_Click(sender As Object, e As EventArgs) Handles btnConferma.Click
         Dim SQL As String = GotoSwapLoop.oj
         SQL &= GotoSwapLoop.ol & SolteVo.SolteVo.ZALVIRIO_fnNormString(AppGlobals.definizioneCryptazione(txtRipetiNuovaPWD.Text.Trim, ""))
         SQL &= GotoSwapLoop.oo & SIE_UserID
@@ -135,7 +153,7 @@ Partial Public Class PasswordChangeForm
         Return B
     End Function
 
-    Private Sub txtRipetiNuovaPWD_TextChanged(sender As Object, e As EventArgs)
+    Private Sub txtRipetiNuovaPWD_TextChanged(sender As Object, e As EventArgs) Handles txtRipetiNuovaPWD.TextChanged
         If txtRipetiNuovaPWD.Text.Length = txtNuovaPWD.Text.Length Then
             btnAbilitate()
         End If
@@ -178,7 +196,7 @@ Partial Public Class PasswordChangeForm
         btnChiuso3.Visible = False
         txtRipetiNuovaPWD.Focus()
     End Sub
-    Private Sub txtNuovaPWD_Validating(sender As Object, e As CancelEventArgs)
+    Private Sub txtNuovaPWD_Validating(sender As Object, e As CancelEventArgs) Handles txtNuovaPWD.Validating
 
         Dim Txt As TextBox = sender
         If Txt.Text.Length < 8 And Txt.Text.Length > 0 Then

@@ -96,7 +96,7 @@ Public Class PaymentRequestForm
             chkConvertDB()
 
             ' Both dialogs are modal and run before the form is shown.
-            Dim _Splash As New PeldaLix.frmSplash
+            Dim _Splash As New PeldaLix.StartupForm
             _Splash.ShowDialog()
             Dim _WebServer As New StartupForm2
             _WebServer.ShowDialog()
@@ -482,11 +482,11 @@ Public Class PaymentRequestForm
         Next
 
         If CurrencyComboBox.Text <> "" Then
-            cAux.cbCurrency.Text = CurrencyComboBox.Text
+            cAux.cbMNCurrency.Text = CurrencyComboBox.Text
         End If
 
         If LanguageComboBox.Text <> "" Then
-            cAux.cbLanguage.Text = LanguageComboBox.Text
+            cAux.cbMNLanguage.Text = LanguageComboBox.Text
         End If
 
         If frmChk.ShowDialog = DialogResult.Cancel Then
@@ -498,7 +498,7 @@ Public Class PaymentRequestForm
 
     End Function
 
-    Private Sub EmailLink_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub EmailLink_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EmailLinkButton.Click
 
         ' With no transactions left no link is made, and DefWindowsTitle refreshes the counter
         ' and, depending on the license state, offers a purchase.
@@ -595,7 +595,7 @@ Public Class PaymentRequestForm
         Me.CustomerID = ""
     End Sub
 
-    Private Sub CheckPayed_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckPayed_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CancelButton.Click
         If Not MexChkStripeKey() Then
             MessageBox.Show(Translation.SIE_Lettura(GotoSwapLoop.StripeKeyMissingKey), "", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
@@ -662,20 +662,20 @@ Public Class PaymentRequestForm
 
     End Sub
 
-    Private Sub frmDescriptions_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub frmDescriptions_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DescriptionsButton.Click
 
         Dim frmDesc As New DescriptionsForm
         If frmDesc.ShowDialog = DialogResult.OK Then
             ' Cleared so the prefix is rebuilt before the chosen description is appended.
             DescriptionTextBox.Text = ""
             InitData2Description(False)
-            DescriptionTextBox.Text = DescriptionTextBox.Text + frmDesc.RapidDescription
+            DescriptionTextBox.Text = DescriptionTextBox.Text + frmDesc.SIE_RapidDescription
             ' A zero amount leaves the current amount in place.
-            If frmDesc.RapidAmount <> 0 Then
-                AmountTextBox.Text = frmDesc.RapidAmount
+            If frmDesc.SIE_RapidAmount <> 0 Then
+                AmountTextBox.Text = frmDesc.SIE_RapidAmount
             End If
-            If frmDesc.RapidCurrency <> "" Then
-                CurrencyComboBox.Text = frmDesc.RapidCurrency
+            If frmDesc.SIE_RapidCurrency <> "" Then
+                CurrencyComboBox.Text = frmDesc.SIE_RapidCurrency
             End If
 
             AmountTextBox.Text = eStr2Amount(AmountTextBox.Text)
@@ -687,38 +687,38 @@ Public Class PaymentRequestForm
     ''' <summary>
     ''' The amount is shown formatted while unfocused and as a plain number while being edited.
     ''' </summary>
-    Private Sub Amount_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Amount_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AmountTextBox.Leave
 
         AmountTextBox.Text = eStr2Amount(AmountTextBox.Text)
 
     End Sub
 
-    Private Sub Amount_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Amount_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AmountTextBox.GotFocus
         AmountTextBox.Text = SolteVo.SolteVo.ZALVIRIOFunViaPunti(AmountTextBox.Text)
         EnableDescriptionMemoButton()
 
 
     End Sub
 
-    Private Sub Customer_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Customer_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CustomerTextBox.Leave
 
         InitData2Description(False)
 
     End Sub
 
-    Private Sub Email_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Email_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EmailTextBox.Leave
 
         InitData2Description(False)
 
     End Sub
 
-    Private Sub AddDescriptionCustomer_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub AddDescriptionCustomer_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CustomerDescriptionCheckBox.CheckedChanged
 
         InitData2Description(False)
 
     End Sub
 
-    Private Sub AddDescriptionEmail_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub AddDescriptionEmail_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EmailDescriptionCheckBox.CheckedChanged
 
         InitData2Description(False)
 
@@ -791,7 +791,7 @@ Public Class PaymentRequestForm
 
     End Function
 
-    Private Sub DescriptionClear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DescriptionClear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DescriptionClearButton.Click
         DescriptionTextBox.Text = ""
         ' The grid is cleared as well when it is showing.
         If RapidInput.Visible Then
@@ -1102,7 +1102,7 @@ Public Class PaymentRequestForm
 
     End Sub
 
-    Private Sub lEnd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub lEnd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitButton.Click
         End
     End Sub
 
@@ -1177,7 +1177,7 @@ Public Class PaymentRequestForm
 
                     .Tile = Translation.SIE_Lettura(GotoSwapLoop.ReportTitleKey)
 
-                    .CreaTransationsReport()
+                    .SaveToHTML()
                 End With
 
             End If
@@ -1248,7 +1248,7 @@ Public Class PaymentRequestForm
         With FRMReconcilier
             .Conciliador = cDat.ID
             .StrCodReconciliation = cDat.Conciliacion
-            .dgTransazioni.DataSource = dataT
+            .dgRCReconciliation.DataSource = dataT
             .Riconcilia()
 
             .ShowDialog()
@@ -1270,23 +1270,23 @@ Public Class PaymentRequestForm
 
     End Sub
 
-    Private Sub Currency_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub Currency_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles CurrencyComboBox.Validating
         CurrencyComboBox.Text = CurrencyComboBox.Text.ToUpper
     End Sub
 
-    Private Sub btnDisclaimer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnDisclaimer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DisclaimerButton.Click
 
         Dim _Disclaimer As New DisclaimersForm
 
         If _Disclaimer.ShowDialog = DialogResult.OK Then
-            DisclaimerTextBox.Text = _Disclaimer.Disclaimer
+            DisclaimerTextBox.Text = _Disclaimer.SIE_Disclaimer
         End If
 
         _Disclaimer = Nothing
 
     End Sub
 
-    Private Sub cbLanguage_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cbLanguage_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles LanguageComboBox.TextChanged
 
         'Visualizzazione Disclaimer Associato al Paese selezionato
         DisclaimerDefinition()
@@ -1334,7 +1334,7 @@ Public Class PaymentRequestForm
 
     End Sub
 
-    Private Sub btnPuliziaCampi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnPuliziaCampi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ClearFieldsButton.Click
 
         ClearFields()
 
@@ -1363,7 +1363,7 @@ Public Class PaymentRequestForm
 
     End Sub
 
-    Private Sub cbLanguage_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cbLanguage_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles LanguageComboBox.SelectedIndexChanged
 
     End Sub
 
@@ -1505,16 +1505,16 @@ Public Class PaymentRequestForm
         SIE_CloseConnection()
         PDB13 = SIE_DeCrypter(PDB13, "")
 
-        WindPWD.OldPassword = PDB13
+        WindPWD.SIE_PasswEl = PDB13
         WindPWD.ShowDialog()
 
     End Sub
 
-    Private Sub txtMNPIVA_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtMNPIVA_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VatTextBox.TextChanged
 
     End Sub
 
-    Private Sub txtMNPIVA_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub txtMNPIVA_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles VatTextBox.Validating
 
         'Controllo esistenza P.IVA  inserita sul DB
         If VatIDValidating() = CustomerSearchForm.TaxIdChoice.ExistingTaxID Then
@@ -1765,11 +1765,11 @@ ResetVideo:
 
     End Sub
 
-    Private Sub cbMNCurrency_Validated(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cbMNCurrency_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles CurrencyComboBox.Validated
 
     End Sub
 
-    Private Sub txtMNAmount_Validated(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtMNAmount_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles AmountTextBox.Validated
 
     End Sub
 

@@ -1,7 +1,7 @@
 Imports SolteVo.SolteVo
 
 Public Class PaymentWaitForm
-    Private Sub btnInterrompi_Click(sender As Object, e As EventArgs)
+    Private Sub btnInterrompi_Click(sender As Object, e As EventArgs) Handles btnAPInterrompi.Click
         '
         ' Risponde con il comando dall'esterno
         '
@@ -14,7 +14,7 @@ Public Class PaymentWaitForm
         '
         ' Legge lingua
         '
-        ZALVIRIO_NomeFileLingua = AppGlobals._NomeFileLingua
+        SIE_NomeFileLingua = AppGlobals._NomeFileLingua
         ' Language is reloaded on each load, replacing the shared translator.
         AppGlobals.Translation = New SIE_Translator.Traslation(ImageResources.ResourceManager.GetObject(SIE_NomeFileLingua))
         '

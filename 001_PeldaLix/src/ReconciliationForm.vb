@@ -1,8 +1,52 @@
 Partial Public Class ReconciliationForm
     Private ColumnTitlesCollection As Collection
     Private ColumnNameCollection As Collection
+    Private _Conciliador As Long
+    Private _StrCodReconciliation As String
 
-    Private Sub btnExport_Click(sender As Object, e As EventArgs)
+    ''' <summary>
+    ''' Number of transactions being reconciled (GridReport.ID).
+    ''' </summary>
+    Public WriteOnly Property Conciliador As Long
+        Set(value As Long)
+            _Conciliador = value
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' Their totals per currency (GridReport.Conciliacion).
+    ''' </summary>
+    Public WriteOnly Property StrCodReconciliation As String
+        Set(value As String)
+            _StrCodReconciliation = value
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' Takes the column names and their translated titles from the table bound to the grid;
+    ''' SetReconciliation gives them to the grid once it is shown.
+    ''' </summary>
+    Public Sub Riconcilia()
+        ColumnNameCollection = New Collection
+        ColumnTitlesCollection = New Collection
+        For Each Colonna As DataColumn In CType(dgRCReconciliation.DataSource, DataTable).Columns
+            ColumnNameCollection.Add(Colonna.ColumnName)
+            ColumnTitlesCollection.Add(Translation.SIE_Lettura(Colonna.ColumnName))
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Titles the grid's columns and adds the count and the totals to the form's title.
+    ''' </summary>
+    Private Sub SetReconciliation()
+        For i As Integer = 1 To ColumnNameCollection.Count
+            dgRCReconciliation.Columns(ColumnNameCollection(i)).HeaderText = ColumnTitlesCollection(i)
+        Next
+        dgRCReconciliation.AutoResizeColumns()
+        Me.Text &= " (" & _Conciliador & ") " & _StrCodReconciliation
+    End Sub
+
+    Private Sub btnExport_Click(sender As Object, e As EventArgs) Handles btnRCExport.Click
 
         ' The writer below opens in append mode, so an old file is deleted first or a new export
         ' would follow the previous one.
@@ -53,15 +97,15 @@ Partial Public Class ReconciliationForm
         ' OPEN FILE
         System.Diagnostics.Process.Start("C:\Program Files (x86)\Microsoft Office\Office15\clview.exe")
     End Sub
-    Private Sub btnHTML_Click(sender As Object, e As EventArgs)
+    Private Sub btnHTML_Click(sender As Object, e As EventArgs) Handles btnRCHTML.Click
         Dim lColumnTitles As Collection = New Collection
         For Each lColumn As DataGridViewColumn In dgRCReconciliation.Columns
             lColumnTitles.Add(lColumn.HeaderText)
         Next
         Dim lDataGridToHTML As ReportSection = New ReportSection()
-        lDataGridToHTML.mData = dgRCReconciliation.DataSource 'INPUT: IMPORTED DATA IN DATAGRID
+        lDataGridToHTML.dT = dgRCReconciliation.DataSource 'INPUT: IMPORTED DATA IN DATAGRID
         lDataGridToHTML.mColumnTitles = lColumnTitles
-        Translation.SIE_ParametriAdd = formParametriStripe.txtRPIAzienda.Text
+        Translation.SIE_ParametriAdd = PaymentRequestForm.StripeKeyComboBox.Text
 
         ' First 10 characters of the current-culture date-time string, the whole date for a
         ' 10-character format such as dd/MM/yyyy.
@@ -91,7 +135,7 @@ Partial Public Class ReconciliationForm
 
     End Sub
 
-    Private Sub Timer1_Tick(sender As Object, e As EventArgs)
+    Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
         ' Stopped before loading so SetReconciliation runs only once.
         Timer1.Stop()
         Timer1.Enabled = False

@@ -5,8 +5,44 @@ Partial Public Class ReportForm
 #Region "PRIVATE MEMBER"
     Private _StripeKey As String
     Private _Result As Boolean
+    Private _Titolo As String = ""
 
 #End Region
+
+    Public WriteOnly Property StripeKey As String
+        Set(value As String)
+            _StripeKey = value
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' Title of the dialog, shown in place of the default one when given.
+    ''' </summary>
+    Public WriteOnly Property Titolo As String
+        Set(value As String)
+            _Titolo = value
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' The payments the user chose to see.
+    ''' </summary>
+    Public ReadOnly Property SelectionType As PaymentStatus
+        Get
+            If rbRPstPayed.Checked Then Return PaymentStatus.Payed
+            If rbRPstUmpayed.Checked Then Return PaymentStatus.Umpayed
+            Return PaymentStatus.All
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' True when the report was written.
+    ''' </summary>
+    Public ReadOnly Property bCreateReport As Boolean
+        Get
+            Return _Result
+        End Get
+    End Property
 
 #Region "ENUM"
 
@@ -23,7 +59,7 @@ Partial Public Class ReportForm
     ''' <summary>
     ''' The date boxes are editable only while the custom range is selected; both start disabled.
     ''' </summary>
-    Private Sub FromToDate_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub FromToDate_CheckedChanged(sender As Object, e As EventArgs) Handles rbRPFromToDate.CheckedChanged
         If rbRPFromToDate.Checked Then
             txtRPFromDate.Enabled = True
             txtRPToDate.Enabled = True
@@ -43,7 +79,7 @@ Partial Public Class ReportForm
     ''' <summary>
     ''' Cancelling keeps focus in the box until SIE_ControlloFormato accepts its text.
     ''' </summary>
-    Private Sub FromDate_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs)
+    Private Sub FromDate_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles txtRPFromDate.Validating, txtRPToDate.Validating
         If SIE_ControlloFormato(CType(sender, TextBox)) Then
             e.Cancel = False
         Else
@@ -55,7 +91,7 @@ Partial Public Class ReportForm
     ''' Only the first checked period option is applied; btnRPConfirm has DialogResult OK, so the
     ''' dialog closes whether or not the report succeeds and only _Result holds the outcome.
     ''' </summary>
-    Private Sub btnConfirm_Click(sender As Object, e As EventArgs)
+    Private Sub btnConfirm_Click(sender As Object, e As EventArgs) Handles btnRPConfirm.Click
         Dim Report As New StripeReport
         Report.SIE_PaymentParameters.SIE_sk_live_Key = _StripeKey
 
@@ -104,6 +140,7 @@ Partial Public Class ReportForm
         Translation.SIE_TraslationForm(Me)
         ' TITOLO APPLICATIVO
         Me.Text = CStr(Translation.SIE_Lettura(SIE_strTitle1))
+        If _Titolo <> "" Then Me.Text = _Titolo
         'BRAVO TITLE TRASLATION
         _Common.ZALVIRIO_ColoraForm(Me)
     End Sub

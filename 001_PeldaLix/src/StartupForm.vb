@@ -4,7 +4,7 @@ Imports SolteVo.SolteVo
 
 Public Class StartupForm
 
-    Private Sub btnSendData_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnSendData_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSCSendData.Click
 
     End Sub
 

@@ -68,7 +68,7 @@ Partial Class SummaryForm
         '
         Me.txtMNCodFattElettronica.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtMNCodFattElettronica.Location = New System.Drawing.Point(116, 310)
-        Me.txtMNCodFattElettronica.Name = "txtMNCodFattElettronica"
+        Me.txtMNCodFattElettronica.Name = "FeCodeTextBox"
         Me.txtMNCodFattElettronica.ReadOnly = True
         Me.txtMNCodFattElettronica.Size = New System.Drawing.Size(440, 21)
         Me.txtMNCodFattElettronica.TabIndex = 102
@@ -88,7 +88,7 @@ Partial Class SummaryForm
         '
         Me.txtMNPec.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtMNPec.Location = New System.Drawing.Point(116, 287)
-        Me.txtMNPec.Name = "txtMNPec"
+        Me.txtMNPec.Name = "PecTextBox"
         Me.txtMNPec.ReadOnly = True
         Me.txtMNPec.Size = New System.Drawing.Size(440, 21)
         Me.txtMNPec.TabIndex = 101
@@ -108,7 +108,7 @@ Partial Class SummaryForm
         '
         Me.txtMNPIVA.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtMNPIVA.Location = New System.Drawing.Point(116, 264)
-        Me.txtMNPIVA.Name = "txtMNPIVA"
+        Me.txtMNPIVA.Name = "VatTextBox"
         Me.txtMNPIVA.ReadOnly = True
         Me.txtMNPIVA.Size = New System.Drawing.Size(440, 21)
         Me.txtMNPIVA.TabIndex = 100
@@ -118,7 +118,7 @@ Partial Class SummaryForm
         '
         Me.txtMNCodFisc.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtMNCodFisc.Location = New System.Drawing.Point(116, 241)
-        Me.txtMNCodFisc.Name = "txtMNCodFisc"
+        Me.txtMNCodFisc.Name = "FiscalCodeTextBox"
         Me.txtMNCodFisc.ReadOnly = True
         Me.txtMNCodFisc.Size = New System.Drawing.Size(440, 21)
         Me.txtMNCodFisc.TabIndex = 99
@@ -128,7 +128,7 @@ Partial Class SummaryForm
         '
         Me.cboMNNazione.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.cboMNNazione.Location = New System.Drawing.Point(116, 218)
-        Me.cboMNNazione.Name = "cboMNNazione"
+        Me.cboMNNazione.Name = "CountryComboBox"
         Me.cboMNNazione.ReadOnly = True
         Me.cboMNNazione.Size = New System.Drawing.Size(440, 21)
         Me.cboMNNazione.TabIndex = 98
@@ -138,7 +138,7 @@ Partial Class SummaryForm
         '
         Me.txtMNProvinciaStato.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtMNProvinciaStato.Location = New System.Drawing.Point(116, 195)
-        Me.txtMNProvinciaStato.Name = "txtMNProvinciaStato"
+        Me.txtMNProvinciaStato.Name = "ProvinceTextBox"
         Me.txtMNProvinciaStato.ReadOnly = True
         Me.txtMNProvinciaStato.Size = New System.Drawing.Size(440, 21)
         Me.txtMNProvinciaStato.TabIndex = 97
@@ -148,7 +148,7 @@ Partial Class SummaryForm
         '
         Me.txtMNLocalita.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtMNLocalita.Location = New System.Drawing.Point(116, 172)
-        Me.txtMNLocalita.Name = "txtMNLocalita"
+        Me.txtMNLocalita.Name = "LocalityTextBox"
         Me.txtMNLocalita.ReadOnly = True
         Me.txtMNLocalita.Size = New System.Drawing.Size(440, 21)
         Me.txtMNLocalita.TabIndex = 96
@@ -158,7 +158,7 @@ Partial Class SummaryForm
         '
         Me.txtMNPostalCode.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtMNPostalCode.Location = New System.Drawing.Point(116, 149)
-        Me.txtMNPostalCode.Name = "txtMNPostalCode"
+        Me.txtMNPostalCode.Name = "PostalCodeTextBox"
         Me.txtMNPostalCode.ReadOnly = True
         Me.txtMNPostalCode.Size = New System.Drawing.Size(440, 21)
         Me.txtMNPostalCode.TabIndex = 95
@@ -168,7 +168,7 @@ Partial Class SummaryForm
         '
         Me.txtMNIndirizzo2.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtMNIndirizzo2.Location = New System.Drawing.Point(116, 126)
-        Me.txtMNIndirizzo2.Name = "txtMNIndirizzo2"
+        Me.txtMNIndirizzo2.Name = "Address2TextBox"
         Me.txtMNIndirizzo2.ReadOnly = True
         Me.txtMNIndirizzo2.Size = New System.Drawing.Size(440, 21)
         Me.txtMNIndirizzo2.TabIndex = 94
@@ -178,7 +178,7 @@ Partial Class SummaryForm
         '
         Me.txtMNIndirizzo1.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtMNIndirizzo1.Location = New System.Drawing.Point(116, 103)
-        Me.txtMNIndirizzo1.Name = "txtMNIndirizzo1"
+        Me.txtMNIndirizzo1.Name = "Address1TextBox"
         Me.txtMNIndirizzo1.ReadOnly = True
         Me.txtMNIndirizzo1.Size = New System.Drawing.Size(440, 21)
         Me.txtMNIndirizzo1.TabIndex = 93
@@ -280,7 +280,7 @@ Partial Class SummaryForm
         Me.txtMNDisclaimer.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtMNDisclaimer.Location = New System.Drawing.Point(116, 471)
         Me.txtMNDisclaimer.Multiline = True
-        Me.txtMNDisclaimer.Name = "txtMNDisclaimer"
+        Me.txtMNDisclaimer.Name = "DisclaimerTextBox"
         Me.txtMNDisclaimer.ReadOnly = True
         Me.txtMNDisclaimer.Size = New System.Drawing.Size(472, 67)
         Me.txtMNDisclaimer.TabIndex = 108
@@ -320,7 +320,7 @@ Partial Class SummaryForm
         '
         Me.txtMNCustomer.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtMNCustomer.Location = New System.Drawing.Point(116, 55)
-        Me.txtMNCustomer.Name = "txtMNCustomer"
+        Me.txtMNCustomer.Name = "CustomerTextBox"
         Me.txtMNCustomer.ReadOnly = True
         Me.txtMNCustomer.Size = New System.Drawing.Size(440, 21)
         Me.txtMNCustomer.TabIndex = 91
@@ -341,7 +341,7 @@ Partial Class SummaryForm
         Me.txtMNDescription.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtMNDescription.Location = New System.Drawing.Point(116, 356)
         Me.txtMNDescription.Multiline = True
-        Me.txtMNDescription.Name = "txtMNDescription"
+        Me.txtMNDescription.Name = "DescriptionTextBox"
         Me.txtMNDescription.ReadOnly = True
         Me.txtMNDescription.Size = New System.Drawing.Size(472, 67)
         Me.txtMNDescription.TabIndex = 105
@@ -361,7 +361,7 @@ Partial Class SummaryForm
         '
         Me.txtMNEmail.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtMNEmail.Location = New System.Drawing.Point(116, 79)
-        Me.txtMNEmail.Name = "txtMNEmail"
+        Me.txtMNEmail.Name = "EmailTextBox"
         Me.txtMNEmail.ReadOnly = True
         Me.txtMNEmail.Size = New System.Drawing.Size(440, 21)
         Me.txtMNEmail.TabIndex = 92
@@ -392,7 +392,7 @@ Partial Class SummaryForm
         '
         Me.txtMNAmount.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtMNAmount.Location = New System.Drawing.Point(116, 448)
-        Me.txtMNAmount.Name = "txtMNAmount"
+        Me.txtMNAmount.Name = "AmountTextBox"
         Me.txtMNAmount.ReadOnly = True
         Me.txtMNAmount.Size = New System.Drawing.Size(102, 21)
         Me.txtMNAmount.TabIndex = 107
@@ -413,7 +413,7 @@ Partial Class SummaryForm
         '
         Me.cbMNCurrency.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.cbMNCurrency.Location = New System.Drawing.Point(116, 425)
-        Me.cbMNCurrency.Name = "cbMNCurrency"
+        Me.cbMNCurrency.Name = "CurrencyComboBox"
         Me.cbMNCurrency.ReadOnly = True
         Me.cbMNCurrency.Size = New System.Drawing.Size(102, 21)
         Me.cbMNCurrency.TabIndex = 127
@@ -423,7 +423,7 @@ Partial Class SummaryForm
         '
         Me.cbMNLanguage.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.cbMNLanguage.Location = New System.Drawing.Point(116, 333)
-        Me.cbMNLanguage.Name = "cbMNLanguage"
+        Me.cbMNLanguage.Name = "LanguageComboBox"
         Me.cbMNLanguage.ReadOnly = True
         Me.cbMNLanguage.Size = New System.Drawing.Size(102, 21)
         Me.cbMNLanguage.TabIndex = 128

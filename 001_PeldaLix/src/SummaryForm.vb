@@ -114,7 +114,7 @@ Public Class SummaryForm
     ''' Flips the visibility of every top-level label whose colour is red. Red is only ever set on
     ''' labels that Mask leaves visible, so this never reveals a label that Mask hid.
     ''' </summary>
-    Private Sub Timer1_Tick(sender As Object, e As EventArgs)
+    Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
         Dim obj As Control
         For Each obj In Me.Controls
             If TypeOf obj Is Label Then
@@ -129,7 +129,7 @@ Public Class SummaryForm
         Next
     End Sub
 
-    Private Sub txtSMAmount_TextChanged(sender As Object, e As EventArgs)
+    Private Sub txtSMAmount_TextChanged(sender As Object, e As EventArgs) Handles txtMNAmount.TextChanged
         txtMNAmount.Text = AppGlobals.eStr2Amount(txtMNAmount.Text)
     End Sub
 

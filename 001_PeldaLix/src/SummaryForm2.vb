@@ -108,7 +108,7 @@ Public Class SummaryForm2
 
     End Sub
 
-    Private Sub Timer1_Tick(sender As Object, e As EventArgs)
+    Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
 
         ' Only controls placed directly on the form are scanned, and every label on this form is
         ' one.
@@ -129,7 +129,7 @@ Public Class SummaryForm2
 
     End Sub
 
-    Private Sub txtSMAmount_TextChanged(sender As Object, e As EventArgs)
+    Private Sub txtSMAmount_TextChanged(sender As Object, e As EventArgs) Handles txtSMAmount.TextChanged
         ' Writing Text inside its own TextChanged raises the event again whenever the value
         ' changes.
         txtSMAmount.Text = eStr2Amount(txtSMAmount.Text)

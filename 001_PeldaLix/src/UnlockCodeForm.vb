@@ -2,6 +2,14 @@ Imports SolteVo.SolteVo
 Imports SIE_Translator
 
 Partial Public Class UnlockCodeForm
+    ''' <summary>
+    ''' The hardware ID typed by the user, in upper case.
+    ''' </summary>
+    Public ReadOnly Property IdHw As String
+        Get
+            Return txtUCCode.Text.Trim.ToUpper
+        End Get
+    End Property
     Private Sub frmUnlockCode_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Must run before the next line, which reads this value to pick the language resource.
         SolteVo.SolteVo.SIE_NomeFileLingua = AppGlobals._NomeFileLingua
@@ -11,10 +19,10 @@ Partial Public Class UnlockCodeForm
         Me.Text = CStr(AppGlobals.Translation.SIE_Lettura(GotoSwapLoop.cmh))
         AppGlobals._Common.ZALVIRIO_ColoraForm(Me)
     End Sub
-    Private Sub btnUCAbort_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnUCAbort_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUCAbort.Click
         Me.Visible = False
     End Sub
-    Private Sub btnUCExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnUCExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUCExit.Click
 
         Me.Visible = False
     End Sub

@@ -214,19 +214,19 @@ Public Class UserManagementForm
 
         With New NewRowForm
 
-            .SetNew = _New
+            .Newitem = _New
 
             ' PASSA ALLA FORM IL TIPO DI GESTIONE DA EFFETTUARE
-            .SetGestioneUt = NewRowForm.RowKind.User
+            .modality = NewRowForm.RowKind.User
 
-            .Pdg = dgUtUtenti
-            .SetPosCurrGrid = rig
-            .Init()
+            .DtGrid = dgUtUtenti
+            .rowid = rig
+            .FormLoad()
 
             If .ShowDialog() = DialogResult.OK Then
 
                 ' The dialog edits the grid's table, so the table is taken back from it.
-                DtUtenti = .Pdg.DataSource
+                DtUtenti = .DtGrid.DataSource
 
                 Dim rowCheck As Integer = -1
                 ' The position is captured before Save, while the new row is still the last row

@@ -17,7 +17,7 @@ Namespace My
         
         <Global.System.Diagnostics.DebuggerStepThroughAttribute()>  _
         Protected Overrides Sub OnCreateMainForm()
-            Me.MainForm = Global.PeldaLix.frmPeldaLix
+            Me.MainForm = Global.PeldaLix.PaymentRequestForm
         End Sub
     End Class
 End Namespace
