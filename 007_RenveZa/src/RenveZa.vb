@@ -5,6 +5,7 @@ Public Class RenveZa
     Public WriteOnly Property SIE_Connessione As DbConnection
         Set(value As DbConnection)
             _mycon = value
+            _strConn = _mycon.ConnectionString
             ConnectionType = Database.SIE_ConnectionType(_mycon)
             Database.SIE_Connection = _mycon
             Database.SIE_myConnType = ConnectionType
