@@ -272,6 +272,7 @@ Partial Public Class GotoSwapLoop
     Public Shared NotAdminKey As String = R_NotAdminKey()
     Public Shared ReportTitleKey As String = R_ReportTitleKey()
     Public Shared ReportTitleFile As String = R_ReportTitleFile()
+    Public Shared ReportViewer As String = R_ReportViewer()
     Public Shared ReconciliationTitleKey As String = R_ReconciliationTitleKey()
     Public Shared WebServiceFile As String = R_WebServiceFile()
     Public Shared DocumentationUrl As String = R_DocumentationUrl()
@@ -555,6 +556,7 @@ Partial Public Class GotoSwapLoop
     <Runtime.InteropServices.DllImport("Ext_D07.dll", EntryPoint:="NotAdminKey")> Private Shared Function R_NotAdminKey() As String : End Function
     <Runtime.InteropServices.DllImport("Ext_D07.dll", EntryPoint:="ReportTitleKey")> Private Shared Function R_ReportTitleKey() As String : End Function
     <Runtime.InteropServices.DllImport("Ext_D07.dll", EntryPoint:="ReportTitleFile")> Private Shared Function R_ReportTitleFile() As String : End Function
+    <Runtime.InteropServices.DllImport("Ext_D07.dll", EntryPoint:="ReportViewer")> Private Shared Function R_ReportViewer() As String : End Function
     <Runtime.InteropServices.DllImport("Ext_D07.dll", EntryPoint:="ReconciliationTitleKey")> Private Shared Function R_ReconciliationTitleKey() As String : End Function
     <Runtime.InteropServices.DllImport("Ext_D07.dll", EntryPoint:="WebServiceFile")> Private Shared Function R_WebServiceFile() As String : End Function
     <Runtime.InteropServices.DllImport("Ext_D07.dll", EntryPoint:="DocumentationUrl")> Private Shared Function R_DocumentationUrl() As String : End Function

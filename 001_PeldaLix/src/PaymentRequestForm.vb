@@ -1144,7 +1144,7 @@ Public Class PaymentRequestForm
 
                     My.Computer.FileSystem.WriteAllText(ReportPath, MexTile, False)
 
-                    Process.Start("")
+                    Process.Start(GotoSwapLoop.ReportViewer)
 
                 Catch ex As Exception
 

@@ -274,6 +274,7 @@ char *PaymentNotPaidKey(void) { return strdup("M_000324"); } /* translation key 
 char *NotAdminKey(void) { return strdup("M_000325"); } /* translation key */
 char *ReportTitleKey(void) { return strdup("D_000331"); } /* translation key */
 char *ReportTitleFile(void) { return strdup("PeldaLixReportTitle.txt"); } /* title file written beside the CSV report */
+char *ReportViewer(void) { return strdup("excel.exe"); } /* the spreadsheet program started after the CSV report is written ("EXCEL") */
 char *ReconciliationTitleKey(void) { return strdup("D_000312"); } /* translation key */
 char *WebServiceFile(void) { return strdup("PeldaLixWS.txt"); } /* downloaded file holding the web-service address */
 char *DocumentationUrl(void) { return strdup("http://www.peldalix.example/Documentazione.htm"); }

@@ -1,0 +1,131 @@
+' The main window's report jobs (issue 11): transactions report as CSV and HTML, reconciliation, payment
+' statistics. Two payment requests are made through StripePay on the billing stand-in (its file in a temp
+' folder) with the key the main window holds; the menu items are clicked and the modal windows (ReportForm,
+' ReconciliationForm, message boxes) are answered by Dialogs.Answering.
+Public Class ReportTests
+    Implements IDisposable
+
+    Private ReadOnly Cartella As String = Path.Combine(Path.GetTempPath(), "ReportTests-" & Guid.NewGuid().ToString("N"))
+    Private ReadOnly Pagamenti As New List(Of String)
+    Private ReadOnly F As PaymentRequestForm
+
+    Public Sub New()
+        Directory.CreateDirectory(Cartella)
+        StripePayment.StripeGateway.StoreFile = Path.Combine(Cartella, "payments.tsv")
+        SolteVo.SolteVo.SIE_ConnectionString = TestDatabase.Create()
+        Translation = New SIE_Translator.Traslation(ImageResources.ResourceManager.GetObject(_NomeFileLingua))
+        StripeKey = "sk_test_reports"
+        For Each Importo As Double In {12.5, 30}
+            Dim Sp As New StripePay.StripePay
+            With Sp.SIE_PaymentParameters
+                .SIE_sk_live_Key = StripeKey
+                .SIE_Amount = Importo
+                .SIE_Currency = "eur"
+                .SIE_Description = "Consulenza"
+                .SIE_Customer_Email = "mario@example.it"
+                .SIE_TypePayment = StripePay.PaymentParameters.TypePayment.Normal
+            End With
+            Assert.True(Sp.SIE_GeneratePayNowEmailLink(), Sp.SIE_Errors.SIE_Error)
+            Pagamenti.Add(Sp.SIE_ParametersOutput.SIE_PaymentID)
+        Next
+        F = New PaymentRequestForm
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        F.Dispose()
+        Directory.Delete(Cartella, True)
+    End Sub
+
+    Private Shared Sub Chiama(Oggetto As Object, Metodo As String, ParamArray Argomenti() As Object)
+        Oggetto.GetType().GetMethod(Metodo, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Oggetto, Argomenti)
+    End Sub
+
+    ''' <summary>The report dialog filled as the user fills it: a selection, then OK.</summary>
+    Private Shared Sub Scegli(R As ReportForm, Selezione As RadioButton)
+        Selezione.Checked = True
+        R.btnRPConfirm.PerformClick()
+    End Sub
+
+    ''' <summary>Runs a menu item's job; a document the system cannot open (Process.Start under Mono) is let pass.</summary>
+    Private Shared Function Menu(Voce As ToolStripMenuItem, Handle As Action(Of Form)) As List(Of String)
+        Return Dialogs.Answering(Sub()
+                                     Try
+                                         Voce.PerformClick()
+                                     Catch ex As ComponentModel.Win32Exception
+                                     End Try
+                                 End Sub, DialogResult.OK, Handle)
+    End Function
+
+    <Fact>
+    Public Sub CsvReport_ListsBothPayments()
+        Menu(F.OpenTransactionsReportMenuItem, Sub(R) Scegli(R, CType(R, ReportForm).rbRPstAll))
+        Dim Csv As String = File.ReadAllText(Path.GetTempPath() & StripePay.ExternalStrings.CsvFileName)
+        Assert.DoesNotContain(CStr(ChrW(254)), Csv)
+        For Each Id In Pagamenti
+            Assert.Contains(Id & ",", Csv)
+        Next
+        Assert.True(File.Exists(Path.GetTempPath() & GotoSwapLoop.ReportTitleFile))
+    End Sub
+
+    <Fact>
+    Public Sub HtmlReport_ListsBothPaymentsAndTheBuyer()
+        Dim Prima As Date = Now.AddSeconds(-1)
+        Menu(F.HtmlTransactionsReportMenuItem, Sub(R) Scegli(R, CType(R, ReportForm).rbRPstUmpayed))
+        Dim Html As String = File.ReadAllText(New DirectoryInfo(Path.GetTempPath()).GetFiles("Report_*.html").Where(Function(x) x.LastWriteTime >= Prima).Single().FullName)
+        For Each Id In Pagamenti
+            Assert.Contains(Id, Html)
+        Next
+        Assert.Contains("mario@example.it eur: 2, 42.50", Html)
+    End Sub
+
+    <Fact>
+    Public Sub Reconciliation_ShowsBothUnpaid_ExportsThem()
+        Dim Grid As DataGridView = Nothing, Titolo As String = ""
+        Menu(F.ReconciliationMenuItem, Sub(W)
+                                           If TypeOf W Is ReportForm Then Scegli(W, CType(W, ReportForm).rbRPstUmpayed) : Exit Sub
+                                           Dim Rc As ReconciliationForm = W
+                                           Do While Not Rc.Text.Contains("(") : Application.DoEvents() : Loop
+                                           Titolo = Rc.Text
+                                           Grid = Rc.dgRCReconciliation
+                                           Try
+                                               Rc.btnRCExport.PerformClick()
+                                           Catch ex As ComponentModel.Win32Exception
+                                           End Try
+                                       End Sub)
+        Assert.Equal(2, Grid.Rows.Count)
+        Assert.Contains("(2) unpaid eur: 2, 42.50", Titolo)
+        Dim Export() As String = File.ReadAllLines(Path.GetTempPath() & "\data.csv")
+        Assert.Equal(3, Export.Length)
+        Assert.StartsWith("'" & Pagamenti(0) & "';", Export(1))
+    End Sub
+
+    <Fact>
+    Public Sub Statistics_CountTheRequests()
+        Dim Stat As New PaymentStatisticsForm
+        Dialogs.Answering(Sub() Stat.Show())
+        Dim Dati As DataTable = CType(Stat.Controls("dgPSStatistics"), DataGridView).DataSource
+        Stat.Close()
+        Assert.Equal({"eur", 2, 0, 0D, 2, 42.5D}, Dati.Rows(0).ItemArray)
+    End Sub
+
+    <Fact>
+    Public Sub Statistics_RefusedWithoutTrialOrLicenceDate()
+        SolteVo.SolteVo.SIE_IsAdmin = True
+        License = New LicenseInfo
+        Assert.Equal({Translation.SIE_Lettura("M_000070")}, Menu(F.UsersMenuItem, Nothing))
+    End Sub
+
+    <Fact>
+    Public Sub DateRange_TextThatIsNoDateIsRefused()
+        Using R As New ReportForm
+            R.Show()
+            R.rbRPFromToDate.Checked = True
+            R.txtRPToDate.Text = Date.Today.ToShortDateString
+            R.txtRPFromDate.Text = "31/31/2024"
+            R.txtRPFromDate.Focus()
+            Assert.False(R.ValidateChildren())
+            R.txtRPFromDate.Text = Date.Today.ToShortDateString
+            Assert.True(R.ValidateChildren())
+        End Using
+    End Sub
+End Class
