@@ -361,6 +361,7 @@ Partial Class LicenseForm
         Me.textVat.Location = New System.Drawing.Point(112, 223)
         Me.textVat.MaxLength = 20
         Me.textVat.Name = "txtGLPIVA"
+        Me.textVat.Tag = ""
         Me.textVat.Size = New System.Drawing.Size(348, 20)
         Me.textVat.TabIndex = 12
         '

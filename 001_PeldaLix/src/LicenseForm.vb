@@ -899,6 +899,7 @@ Public Class LicenseForm
 
     Private Sub CboTaglio()
         comboCut.Items.Clear()
+        If CollTagli.Count = 0 Then Exit Sub ' price list refused: no sizes to offer
         Dim MoltiplicatoreTaglio As Integer = IIf(checkMultiCompany.Checked, 2, 1)
 
         Translation.SIE_ParametriAdd = CollTagli.Item(1) * MoltiplicatoreTaglio
