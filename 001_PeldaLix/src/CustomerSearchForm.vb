@@ -342,7 +342,6 @@ Partial Class CustomerSearchForm
         Custom.HeaderText = "Customer"             'testata delle colonne
         Custom.Name = "C"
         Custom.AutoSizeMode = DataGridViewAutoSizeColumnMode.None
-        Custom.Width = 0
         Custom.Visible = False
         gridCustomers.Columns.Add(Custom)
         '-------------------------------------------------------------------------

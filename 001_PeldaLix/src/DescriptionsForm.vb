@@ -167,7 +167,6 @@ Public Class DescriptionsForm
         c.HeaderText = Code
         c.Name = Id
         c.AutoSizeMode = DataGridViewAutoSizeColumnMode.None
-        c.Width = 0
         c.Visible = False
         dgDSDescriptions.Columns.Add(c)
 
@@ -193,7 +192,6 @@ Public Class DescriptionsForm
         cAmount.HeaderText = stripeKeyID
         cAmount.Name = stripeKeyID
         cAmount.AutoSizeMode = DataGridViewAutoSizeColumnMode.None
-        cAmount.Width = 0
         cAmount.Visible = False
         dgDSDescriptions.Columns.Add(cAmount)
 

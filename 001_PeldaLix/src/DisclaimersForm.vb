@@ -108,7 +108,6 @@ Public Class DisclaimersForm
         Col0.HeaderText = GotoSwapLoop.bfr
         Col0.Name = GotoSwapLoop.bft
         Col0.AutoSizeMode = DataGridViewAutoSizeColumnMode.None
-        Col0.Width = 0
         Col0.Visible = False
         Me.dgDCDisclaimer.Columns.Add(Col0)
         '
@@ -128,7 +127,6 @@ Public Class DisclaimersForm
         ColNH.HeaderText = GotoSwapLoop.bgj
         ColNH.Name = GotoSwapLoop.bgl
         ColNH.AutoSizeMode = DataGridViewAutoSizeColumnMode.None
-        ColNH.Width = 0
         ColNH.Visible = False
         Me.dgDCDisclaimer.Columns.Add(ColNH)
         '

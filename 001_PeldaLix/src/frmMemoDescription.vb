@@ -167,7 +167,6 @@ Avanti:
         ID.HeaderText = "ID"
         ID.Name = "ID"
         ID.AutoSizeMode = DataGridViewAutoSizeColumnMode.None
-        ID.Width = 0
         ID.Visible = False                          ' <--- INVISIBILE POSSIAMO NASCONDERLO
         dgMemoDescriptions.Columns.Add(ID)
 
@@ -193,7 +192,6 @@ Avanti:
         IDKEY.HeaderText = "IDKEY"
         IDKEY.Name = "IDKEY"
         IDKEY.AutoSizeMode = DataGridViewAutoSizeColumnMode.None
-        IDKEY.Width = 0
         IDKEY.Visible = False                          ' <--- INVISIBILE POSSIAMO NASCONDERLO
         dgMemoDescriptions.Columns.Add(IDKEY)
 
