@@ -4,13 +4,15 @@ Public Class LicenseTests
 
     Private ReadOnly Cartella As String = IO.Path.Combine(IO.Path.GetTempPath(), "PeldaLixLic_" & Guid.NewGuid().ToString("N"))
     Private ReadOnly Server As LicenseServer.ServerLicenze
+    Private ReadOnly Connessione As String
 
     Sub New()
         Dim Db As String = Nothing
-        Dim Connessione As String = TestDatabase.Create(Db)
+        Connessione = TestDatabase.Create(Db)
         IO.Directory.CreateDirectory(Cartella)
         IO.File.Move(Db, IO.Path.Combine(Cartella, "PeldaLix.db"))
-        SolteVo.SolteVo.SIE_ConnectionString = Connessione.Replace(Db, IO.Path.Combine(Cartella, "PeldaLix.db"))
+        Connessione = Connessione.Replace(Db, IO.Path.Combine(Cartella, "PeldaLix.db"))
+        SolteVo.SolteVo.SIE_ConnectionString = Connessione
         SolteVo.SolteVo.SIE_AppPath = Cartella
         Dim L As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
         L.Start()
@@ -46,6 +48,47 @@ Public Class LicenseTests
         PeldaLix.SIE_OpenConnection(False)
         Scalare = PeldaLix.Database.SIE_LeggiCampo(Sql, "")
         PeldaLix.SIE_CloseConnection()
+    End Function
+
+    ''' <summary>
+    ''' The program's start in the test folder, configured as the first run leaves it (a password, a company and its key).
+    ''' Returns the texts of the dialogs it showed; Handle sees each window that is not a message box.
+    ''' </summary>
+    Private Function Avvio(Optional ByRef Main As PeldaLix.PaymentRequestForm = Nothing, Optional Handle As Action(Of Form) = Nothing) As List(Of String)
+        If CLng(Scalare("SELECT COUNT(*) FROM SKEYS")) = 0 Then
+            PeldaLix.SIE_OpenConnection(False)
+            PeldaLix.Database.SIE_EseguiQuery("INSERT INTO CONFIGURATION (Customer2Description, Email2Description, CustomersSave, Password, SelectedLanguage, PrevalentCurrency, MemoDescrizioni, SelezioneRapidaDescrizioni) VALUES (1, 0, 1, '" & PeldaLix.definizioneCryptazione("12345678", "") & "', 'it', 'EUR', 1, 0)", "", Nothing, False)
+            PeldaLix.Database.SIE_EseguiQuery("INSERT INTO SKEYS (Description, STRIPECODE) VALUES ('Rossi Srl', '" & PeldaLix.definizionedoppiaCryptazione(PeldaLix.definizioneCryptazione("sk_test_rossi", "")) & "')", "", Nothing, False)
+            PeldaLix.SIE_CloseConnection()
+        End If
+        PeldaLix.My.MySettings.Default("WebServiceAddressFile") = Server.Indirizzo & LicenseServer.ServerLicenze.PercorsoIndirizzo
+        Dim Prima As String = Environment.CurrentDirectory
+        Environment.CurrentDirectory = Cartella
+        Dim F As New PeldaLix.PaymentRequestForm
+        Main = F
+        Try
+            Return Dialogs.Answering(Sub() F.Show(), DialogResult.OK, Handle)
+        Finally
+            Environment.CurrentDirectory = Prima
+            SolteVo.SolteVo.SIE_ConnectionString = Connessione
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' The state a trial granted earlier leaves: its start date and the transactions left.
+    ''' </summary>
+    Private Shared Sub Prova(Transazioni As Integer)
+        PeldaLix.License.DataAttivazione = Today
+        PeldaLix.License.NumeroTransazioni = Transazioni
+        PeldaLix.License.Salva()
+    End Sub
+
+    ''' <summary>
+    ''' The counter file where the start looks for it (once a start has set the program's folder).
+    ''' </summary>
+    Private Shared Function FileContatore() As String
+        IO.Directory.CreateDirectory(SolteVo.SolteVo.SIE_AppPath)
+        Return (SolteVo.SolteVo.SIE_AppPath & PeldaLix.GotoSwapLoop.CounterFileName).Replace("\", "/")
     End Function
 
     <Fact>
@@ -110,5 +153,72 @@ Public Class LicenseTests
         Assert.Equal(120.5, CDbl(R("Total")))
         Assert.True(CBool(R("Multikey")))
         Assert.False(CBool(R("Processed")))
+    End Sub
+
+    <Fact>
+    Sub UpdateCheckRefusedAtStartAndTheStartGoesOn()
+        Dim Main As PeldaLix.PaymentRequestForm = Nothing
+        Dim Testi = Avvio(Main)
+        Assert.Contains(Rifiuto(13), Testi)
+        Assert.True(Main.Visible)
+        Assert.Contains(PeldaLix.Translation.SIE_Lettura(PeldaLix.GotoSwapLoop.TitleTransactionsKey) & " 0", Main.Text)
+        Main.Close()
+    End Sub
+
+    <Fact>
+    Sub BuyLicenseOfferedAtStartAndBySendWithNoTransactions()
+        Dim Motivi As New List(Of String)
+        Dim Offerta As Action(Of Form) = Sub(F)
+                                             If TypeOf F Is PeldaLix.BuyLicenseForm Then Motivi.Add(CType(F, PeldaLix.BuyLicenseForm).lBLTit.Text)
+                                         End Sub
+        Dim Main As PeldaLix.PaymentRequestForm = Nothing
+        Dim Testi = Avvio(Main, Offerta)
+        Dim Acquisto As String = PeldaLix.Translation.SIE_Lettura(176)
+        Assert.Contains(Acquisto, Testi)
+        ' OK on the offer opens the licence window, which asks the server for the price list.
+        Testi = Dialogs.Answering(Sub() Main.EmailLinkButton.PerformClick(), DialogResult.OK, Offerta)
+        Assert.Equal(Acquisto, Testi.First())
+        Assert.Contains(Rifiuto(105), Testi)
+        Assert.Equal({PeldaLix.Translation.SIE_Lettura("M_000403"), PeldaLix.Translation.SIE_Lettura("M_000403")}, Motivi)
+        Main.Close()
+    End Sub
+
+    <Fact>
+    Sub CounterFileAlteredTheLicenseTakesItsCount()
+        Avvio() ' nothing recorded yet: the counter file is not looked at
+        Dim Contatore As String = FileContatore()
+        Prova(3)
+        IO.File.WriteAllText(Contatore, PeldaLix.definizioneCryptazione("1", ""))
+        Try
+            Avvio()
+            Assert.Equal(1, New PeldaLix.LicenseInfo().NumeroTransazioni)
+        Finally
+            IO.File.Delete(Contatore)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The start ends the program (End) when the counter file is missing, so that start runs in a process of its
+    ''' own: this same test, run by the runner with LICENSETESTS_CHILD set.
+    ''' </summary>
+    <Fact>
+    Sub CounterFileMissingEndsTheProgram()
+        If Environment.GetEnvironmentVariable("LICENSETESTS_CHILD") IsNot Nothing Then
+            Prova(3)
+            Avvio()
+            Return
+        End If
+        Avvio()
+        IO.File.Delete(FileContatore())
+        Dim Info As New ProcessStartInfo("mono", String.Format("""{0}"" ""{1}"" -noshadow -method {2}", Environment.GetCommandLineArgs()(0),
+            GetType(LicenseTests).Assembly.Location, "LicenseTests.LicenseTests.CounterFileMissingEndsTheProgram")) With {.UseShellExecute = False, .RedirectStandardOutput = True}
+        Info.EnvironmentVariables("LICENSETESTS_CHILD") = "1"
+        Using P As Process = Process.Start(Info)
+            Dim Uscita As String = P.StandardOutput.ReadToEnd()
+            P.WaitForExit()
+            Assert.Equal(0, P.ExitCode)
+            Assert.Contains("Starting:", Uscita)
+            Assert.DoesNotContain("Finished:", Uscita) ' ended inside the start, before the runner's summary
+        End Using
     End Sub
 End Class
