@@ -92,6 +92,16 @@ Public Class LicenseTests
     End Function
 
     <Fact>
+    Sub LicenseWindowFromTheMenuForTheAdministratorOnly()
+        PeldaLix.Translation = New SIE_Translator.Traslation(CStr(PeldaLix.ImageResources.ResourceManager.GetObject(PeldaLix._NomeFileLingua)))
+        Dim Main As New PeldaLix.PaymentRequestForm
+        SolteVo.SolteVo.SIE_IsAdmin = False
+        Assert.Equal({PeldaLix.Translation.SIE_Lettura(PeldaLix.GotoSwapLoop.NotAdminKey)}, Dialogs.Answering(Sub() Main.LanguageMenuItem.PerformClick()))
+        SolteVo.SolteVo.SIE_IsAdmin = True
+        Assert.Contains(Rifiuto(105), Dialogs.Answering(Sub() Main.LanguageMenuItem.PerformClick()))
+    End Sub
+
+    <Fact>
     Sub TrialIsRefusedAndNothingRecorded()
         Dim F As PeldaLix.LicenseForm = Nothing
         Dim Testi = Dialogs.Answering(Sub()
