@@ -369,7 +369,6 @@ SI:
         IDRC.DataPropertyName = GotoSwapLoop.aqf
         IDRC.HeaderText = GotoSwapLoop.aqh
         IDRC.Name = GotoSwapLoop.aqj
-        IDRC.Width = 0
         IDRC.Visible = False
         dgCFCompanies.Columns.Add(IDRC)
 
@@ -387,7 +386,6 @@ SI:
         StripecodeC.DataPropertyName = GotoSwapLoop.aqr
         StripecodeC.HeaderText = lCFStripeKey.Text
         StripecodeC.Name = GotoSwapLoop.aqt
-        StripecodeC.Width = 0
         StripecodeC.Visible = False
         dgCFCompanies.Columns.Add(StripecodeC)
 
@@ -398,7 +396,6 @@ SI:
             SkKey1C.AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
             SkKey1C.Visible = True
         Else
-            SkKey1C.Width = 0
             SkKey1C.Visible = False
         End If
 
@@ -407,7 +404,6 @@ SI:
         skKey2.DataPropertyName = GotoSwapLoop.aqz
         skKey2.HeaderText = GotoSwapLoop.arb
         skKey2.Name = GotoSwapLoop.ard
-        skKey2.Width = 0
         skKey2.Visible = False
         dgCFCompanies.Columns.Add(skKey2)
         Companies.DefaultView.Sort = GotoSwapLoop.arf
@@ -421,7 +417,6 @@ SI:
         End If
 
         With dgCFCompanies.Columns(0)
-            .Width = 0
             .Visible = False
         End With
     End Sub

@@ -54,6 +54,7 @@ Public Class PaymentRequestForm
 
 3:
             ' get a DirectorySecurity object that represents the current security settings
+            If Environment.OSVersion.Platform = PlatformID.Win32NT Then ' Windows access rules: other platforms refuse them
             Dim dirInfo As New System.IO.DirectoryInfo(addDir)
             Dim dirSecurity As New System.Security.AccessControl.DirectorySecurity
             dirSecurity = dirInfo.GetAccessControl()
@@ -61,6 +62,7 @@ Public Class PaymentRequestForm
             dirSecurity.AddAccessRule(New System.Security.AccessControl.FileSystemAccessRule(accountName, System.Security.AccessControl.FileSystemRights.Modify, System.Security.AccessControl.InheritanceFlags.ContainerInherit Or System.Security.AccessControl.InheritanceFlags.ObjectInherit, System.Security.AccessControl.PropagationFlags.None, System.Security.AccessControl.AccessControlType.Allow))
             ' set the new access settings
             dirInfo.SetAccessControl(dirSecurity)
+            End If
 
 4:
             SolteVo.SolteVo.SIE_NomeFileLingua = _NomeFileLingua
