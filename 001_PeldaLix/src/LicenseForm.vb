@@ -355,9 +355,9 @@ Public Class LicenseForm
             End If
             If DataSave() <> "" Then
                 MessageBox.Show(CStr(Translation.SIE_Lettura("M_000014")), "", MessageBoxButtons.OK, MessageBoxIcon.Error)
-                Visible = False
+                Close()
             End If
-            Visible = False
+            Close()
         End If
         Call ButtonsActivate(True)
     End Sub
@@ -409,7 +409,7 @@ Public Class LicenseForm
             Translation.SIE_ParametriAdd = GGProva
             MessageBox.Show(CStr(Translation.SIE_Lettura(Ctm_000215)), "", MessageBoxButtons.OK, MessageBoxIcon.Information)
         End If
-        Visible = False
+        Close()
     End Sub
 
     Private Sub endBuy()
@@ -605,7 +605,7 @@ Public Class LicenseForm
         PP.Gp_Modifica(True)
         PP = Nothing
         MessageBox.Show(CStr(Translation.SIE_Lettura(Ctm_000259)), "", MessageBoxButtons.OK, MessageBoxIcon.Information)
-        Visible = False
+        Close()
     End Sub
 
     Private Sub WaitForPaymentsStop()
@@ -844,7 +844,7 @@ Public Class LicenseForm
 
     Private Sub Rinuncia_Click(sender As Object, e As EventArgs) Handles buttonCancel.Click
 
-        Visible = False
+        Close()
     End Sub
 
     Private Sub rbTry_CheckedChanged(sender As Object, e As EventArgs) Handles radioTry.CheckedChanged
