@@ -71,13 +71,12 @@ Public Class UserManagementForm
         id.HeaderText = _ID_
         id.Name = _IDUT
         id.AutoSizeMode = DataGridViewAutoSizeColumnMode.None
-        id.Width = 0
         id.Visible = False
         dgUtUtenti.Columns.Add(id)
 
         ' Index 1 is the user name column, which the grid sorts on below.
         u.DataPropertyName = _UserName_
-        u.HeaderText = AppGlobals.Translation.SIE_Lettura(_Utenti)
+        u.HeaderText = AppGlobals.Translation.SIE_Lettura(Costanti._Utenti)
         u.Name = _LUtUTENTI
         u.AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
 
@@ -86,14 +85,12 @@ Public Class UserManagementForm
         ug.DataPropertyName = _IDUTG
         ug.HeaderText = _IDUTG
         ug.Name = _IDUG
-        ug.Width = 0
         ug.Visible = False
         dgUtUtenti.Columns.Add(ug)
 
         bit_ug.DataPropertyName = _bit_WithPsw
         bit_ug.HeaderText = _bit_WithPsw
         bit_ug.Name = _bitUG
-        bit_ug.Width = 0
         bit_ug.Visible = False
         dgUtUtenti.Columns.Add(bit_ug)
 
@@ -139,7 +136,7 @@ Public Class UserManagementForm
         iRowRel = AppGlobals.dsf(dgUtUtenti, rig, 0) ' indice rel. che indica la riga delle DtUtenti, poiché il grid non è ordinato in modo crescente come la promary key dei DtUtenti
 
         ' SE SI TENTA DI CANCELLARE UNO PSW SENZA USERNAME
-        If DtUtenti.Rows(iRowRel)(_bit_WithPsw) = 1 Then
+        If DtUtenti.Rows(iRowRel)(_bit_WithPsw) = True Then
             MessageBox.Show(AppGlobals.Translation.SIE_Lettura(_LoginDefault), "", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
 
             Exit Sub
@@ -193,7 +190,7 @@ Public Class UserManagementForm
         iRowRel = AppGlobals.dsf(dgUtUtenti, rig, 0)
 
         ' SE SI TENTA DI MODIFICARE LA PSW DI DEFAULT
-        If DtUtenti.Rows(iRowRel)(_bit_WithPsw) = 1 Then
+        If DtUtenti.Rows(iRowRel)(_bit_WithPsw) = True Then
             MessageBox.Show(AppGlobals.Translation.SIE_Lettura(_LoginModifyDefault), "", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Exit Sub
         End If

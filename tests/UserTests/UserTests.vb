@@ -1,0 +1,100 @@
+' Users, password change, colour palette, about box and language choice, each through the program's own forms
+' and, where the main menu opens them, through its menu items.
+Public Class UserTests
+
+    Private ReadOnly Cs As String
+    Private ReadOnly Db As New SieDb.DB
+
+    Public Sub New()
+        Cs = TestDatabase.Create()
+        SolteVo.SolteVo.SIE_ConnectionString = Cs
+        SolteVo.SolteVo.SIE_UserID = 0
+        PeldaLix.AppGlobals.DefaultDatabasePath = Cs
+        PeldaLix.AppGlobals.Translation = New SIE_Translator.Traslation(PeldaLix.ImageResources.ResourceManager.GetObject(PeldaLix.AppGlobals._NomeFileLingua))
+        Db.SIE_ConnectionString = Cs
+    End Sub
+
+    Private Function Campo(Query As String) As Object
+        Db.SIE_OpenConn()
+        Campo = Db.SIE_LeggiCampo(Query)
+        Db.SIE_closeConnection()
+    End Function
+
+    ''' <summary>Adds a user with the given password (stored encrypted, as the program does) and returns its ID.</summary>
+    Private Function Utente(Nome As String, Password As String, Admin As Boolean) As Long
+        Db.SIE_OpenConn()
+        Db.SIE_EseguiQuery("INSERT INTO USERS (UserName_, PasswordCrittata, IsAdmin) VALUES ('" & Nome & "', '" &
+                           PeldaLix.AppGlobals.definizioneCryptazione(Password, "") & "', " & If(Admin, 1, 0) & ")")
+        Db.SIE_closeConnection()
+        Return Campo("SELECT MAX(ID) FROM USERS")
+    End Function
+
+    Private Function Password(Id As Long) As String
+        Return PeldaLix.AppGlobals.SIE_DeCrypter(Campo("SELECT PasswordCrittata FROM USERS WHERE ID = " & Id), "")
+    End Function
+
+    Private Shared Sub Clic(F As Control, Nome As String)
+        CType(F.Controls.Find(Nome, True)(0), Button).PerformClick()
+    End Sub
+
+    ''' <summary>Fills the user dialog (NewRowForm) as a user would: the name typed, then Conferma.</summary>
+    Private Shared Sub Nome(F As Form, Testo As String)
+        Dim Riga = TryCast(F, PeldaLix.NewRowForm)
+        If Riga Is Nothing Then Return
+        ' Under Mono a close by code validates the hidden company combo (the user kind has none), which a
+        ' user's click never reaches.
+        Riga.cbGRCombo0.CausesValidation = False
+        Riga.txGRText1.Text = Testo
+        Riga.btnGRConfirm.PerformClick()
+    End Sub
+
+    <Fact>
+    Sub Users_ResetNewModifyDelete()
+        Dim Zeta As Long = Utente("zeta", "vecchia99", False)
+        Dim Frm As New PeldaLix.UserManagementForm
+        Frm.Show()
+        Dialogs.Answering(Sub() Clic(Frm, "btnUTAzzeraPassword"), DialogResult.Yes)
+        Assert.Equal("12345678", Password(Zeta))
+        ' The new user is selected after the save (the grid sorts anna before zeta), so it is the one changed and deleted.
+        Dialogs.Answering(Sub() Clic(Frm, "btnUTNew"), DialogResult.OK, Sub(F) Nome(F, "anna"))
+        Dialogs.Answering(Sub() Clic(Frm, "btnUTModify"), DialogResult.OK, Sub(F) Nome(F, "anna.b"))
+        Assert.Equal("zeta,anna.b", Campo("SELECT GROUP_CONCAT(UserName_) FROM USERS"))
+        Dialogs.Answering(Sub() Clic(Frm, "btnUTDelete"), DialogResult.Yes)
+        Frm.Close()
+        Assert.Equal("zeta", Campo("SELECT GROUP_CONCAT(UserName_) FROM USERS"))
+    End Sub
+
+    <Fact>
+    Sub Users_NewGetsTheInitialPasswordEncrypted()
+        Dim Frm As New PeldaLix.UserManagementForm
+        ' An empty list opens the new-user dialog at once.
+        Dialogs.Answering(Sub() Frm.Show(), DialogResult.OK, Sub(F) Nome(F, "mario"))
+        Frm.Close()
+        Dim Id As Long = Campo("SELECT ID FROM USERS WHERE UserName_ = 'mario'")
+        Assert.NotEqual("12345678", Campo("SELECT PasswordCrittata FROM USERS WHERE ID = " & Id))
+        Assert.Equal("12345678", Password(Id))
+    End Sub
+
+    <Fact>
+    Sub Users_AdministratorAndLoggedInUserAreKept()
+        Dim Admin As Long = Utente("admin", "vecchia99", True)
+        SolteVo.SolteVo.SIE_UserID = Utente("io", "vecchia99", False)
+        Dim Frm As New PeldaLix.UserManagementForm
+        ' The grid is sorted by name: row 0 is the administrator, row 1 the logged-in user.
+        Dim Testi = Dialogs.Answering(Sub()
+                                          Frm.Show()
+                                          Clic(Frm, "btnUTDelete")
+                                          Clic(Frm, "btnUTModify")
+                                          Dim Griglia = CType(Frm.Controls.Find("dgUtUtenti", True)(0), DataGridView)
+                                          ' The user clicks the second row.
+                                          Griglia.GetType().GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Griglia, {New DataGridViewCellEventArgs(1, 1)})
+                                          Clic(Frm, "btnUTDelete")
+                                      End Sub, DialogResult.Yes)
+        Frm.Close()
+        Dim L = PeldaLix.AppGlobals.Translation
+        Assert.Equal({L.SIE_Lettura(PeldaLix.Costanti._LoginDefault), L.SIE_Lettura(PeldaLix.Costanti._LoginModifyDefault),
+                      L.SIE_Lettura(PeldaLix.Costanti._LoginDeleteDenied)}, Testi)
+        Assert.Equal(2L, Campo("SELECT COUNT(*) FROM USERS"))
+    End Sub
+
+End Class
