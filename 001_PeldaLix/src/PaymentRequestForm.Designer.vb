@@ -780,7 +780,7 @@ Partial Class PaymentRequestForm
         'PaymentRequestForm
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.ClientSize = New System.Drawing.Size(738, 595)
         Me.ControlBox = False
         Me.Controls.Add(Me.Button2)

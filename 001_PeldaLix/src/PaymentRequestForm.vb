@@ -6,7 +6,7 @@ Imports SolteVo
 
 Public Class PaymentRequestForm
 
-    Friend _NomeFileLingua As String = ""
+    Friend _NomeFileLingua As String = GotoSwapLoop.LanguageFileName
     Private DescrizioneTransazione As String
     Private PayNowLink As String
     Private bPaid As Boolean
