@@ -26,7 +26,7 @@ Public Class LanguageSelectForm
         'vede quale dalla versione installata (per impostazione standard)
         Dim ci As CultureInfo = My.Computer.Info.InstalledUICulture
         ' Keeps only the part before the hyphen, e.g. "it-IT" gives "it".
-        Dim CultureInfoInstalled As String = ci.Name.Substring(0, ci.Name.IndexOf("-"))
+        Dim CultureInfoInstalled As String = ci.Name.Split("-"c)(0)
         'determina il default
         If CultureInfoInstalled = traITA Then
             rbLSITA.Checked = True

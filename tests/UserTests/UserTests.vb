@@ -97,4 +97,97 @@ Public Class UserTests
         Assert.Equal(2L, Campo("SELECT COUNT(*) FROM USERS"))
     End Sub
 
+    <Fact>
+    Sub Password_ChangedFromTheMenuStoredEncrypted()
+        Dim Io As Long = Utente("io", "vecchia99", False)
+        SolteVo.SolteVo.SIE_UserID = Io
+        Dim Main As New PeldaLix.PaymentRequestForm
+        Dialogs.Answering(Sub() Main.DisclaimerMenuItem.PerformClick(), DialogResult.Cancel,
+                          Sub(F)
+                              Dim P = CType(F, PeldaLix.PasswordChangeForm)
+                              P.txtVecchiaPWD.Text = "vecchia99"
+                              P.txtNuovaPWD.Text = "nuova1234"
+                              P.txtRipetiNuovaPWD.Text = "nuova1234"
+                              P.btnConferma.PerformClick()
+                          End Sub)
+        Assert.NotEqual("nuova1234", Campo("SELECT PasswordCrittata FROM USERS WHERE ID = " & Io))
+        Assert.Equal("nuova1234", Password(Io))
+    End Sub
+
+    <Fact>
+    Sub Password_WrongOldOrDifferentNewRefused_FirstAccessAsksNoOld()
+        Using P As New PeldaLix.PasswordChangeForm With {.SIE_PasswEl = "vecchia99"}
+            P.Show()
+            P.txtVecchiaPWD.Text = "sbagliata"
+            P.txtNuovaPWD.Text = "nuova1234"
+            P.txtRipetiNuovaPWD.Text = "nuova1234"
+            Assert.False(P.btnConferma.Enabled)
+            P.txtVecchiaPWD.Text = "vecchia99"
+            P.txtRipetiNuovaPWD.Text = "nuova4321"
+            Assert.False(P.btnConferma.Enabled)
+            P.txtRipetiNuovaPWD.Text = "nuova1234"
+            Assert.True(P.btnConferma.Enabled)
+            ' The eye buttons show the typed password and hide it again.
+            P.btnAperto2.PerformClick()
+            Assert.Equal(ChrW(0), P.txtNuovaPWD.PasswordChar)
+            P.btnChiuso2.PerformClick()
+            Assert.Equal(ChrW(8226), P.txtNuovaPWD.PasswordChar)
+        End Using
+        Using P As New PeldaLix.PasswordChangeForm With {.SIE_PasswEl = "12345678"}
+            P.Show()
+            Assert.False(P.txtVecchiaPWD.Visible)
+            P.txtNuovaPWD.Text = "nuova1234"
+            P.txtRipetiNuovaPWD.Text = "nuova1234"
+            Assert.True(P.btnConferma.Enabled)
+        End Using
+    End Sub
+
+    <Fact>
+    Sub Palette_PickedSavedAndMainWindowRecoloured()
+        Dim Main As New PeldaLix.PaymentRequestForm
+        Dim Scelta As Color
+        Dialogs.Answering(Sub() Main.ActivationMenuItem.PerformClick(), DialogResult.Cancel,
+                          Sub(F)
+                              ' The colour dialog, answered OK by a timer of the test, gives its own colour (black).
+                              Dim T As New Timer With {.Interval = 100}
+                              AddHandler T.Tick, Sub()
+                                                     For Each D In Application.OpenForms.Cast(Of Form).Where(Function(x) x IsNot F AndAlso x.Modal).ToList()
+                                                         D.DialogResult = DialogResult.OK
+                                                         D.Close()
+                                                     Next
+                                                 End Sub
+                              T.Start()
+                              Clic(F, "BtnSfondoMaschera")
+                              T.Dispose()
+                              Scelta = F.BackColor
+                              Clic(F, "Conferma")
+                          End Sub)
+        Assert.Equal(Color.Black.ToArgb(), Scelta.ToArgb())
+        Assert.Equal(Scelta.ToArgb(), Main.BackColor.ToArgb())
+        Assert.Equal(CLng(Scelta.ToArgb()), Campo("SELECT SfondoFinestra FROM COLORS WHERE UserId = 0"))
+    End Sub
+
+    <Fact>
+    Sub About_ShowsTheRelease()
+        Dim Main As New PeldaLix.PaymentRequestForm
+        Dim Rilascio As String = ""
+        Dim Testi = Dialogs.Answering(Sub() Main.PeldaLixMenuItem.PerformClick(), DialogResult.OK,
+                                      Sub(F) Rilascio = CType(F, PeldaLix.StartupForm).lSCRelease.Text)
+        Dim L = PeldaLix.AppGlobals.Translation
+        Assert.Equal({L.SIE_Lettura(PeldaLix.LFrmPeldaLix.ksTitle)}, Testi)
+        Assert.Equal(L.SIE_Lettura(PeldaLix.LFrmPeldaLix.kslblSCRelease) & PeldaLix.AppGlobals._Release, Rilascio)
+        Assert.Equal(PeldaLix.AppGlobals._Release, Campo("SELECT Rel FROM RELEASE_PRG"))
+    End Sub
+
+    <Fact>
+    Sub Language_ChoiceSetsTheLanguageCode()
+        Dim L As New PeldaLix.LanguageSelectForm
+        Dialogs.Answering(Sub() L.ShowDialog(), DialogResult.OK,
+                          Sub(F)
+                              L.rbLSITA.Checked = True
+                              L.btnLSExit.PerformClick()
+                          End Sub)
+        Assert.Equal(PeldaLix.Costanti.traITA, PeldaLix.AppGlobals.LicenseCode)
+    End Sub
+
 End Class
