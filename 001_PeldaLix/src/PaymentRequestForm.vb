@@ -408,6 +408,8 @@ Public Class PaymentRequestForm
 
         DefaultDatabasePath = GotoSwapLoop.DatabaseConnectionString
         SolteVo.SolteVo.SIE_ConnectionString = DefaultDatabasePath
+        ' No login: the program runs as the default user (USERS row 0, SIE_UserID's 0), an administrator.
+        SolteVo.SolteVo.SIE_IsAdmin = True
 
         License = New LicenseInfo
         License.CaricaConfig()

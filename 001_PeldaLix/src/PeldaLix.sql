@@ -24,6 +24,9 @@ INSERT INTO Languages (Language_, Culture, Abbreviation) VALUES ('English', 'en-
 
 CREATE TABLE USERS (ID INTEGER PRIMARY KEY AUTOINCREMENT, UserName_ TEXT, PasswordCrittata TEXT,
   IsAdmin BOOLEAN NOT NULL DEFAULT 0, IDUTG INTEGER);
+-- The default user, the one the program runs as (SolteVo.SIE_UserID 0): an administrator without a user name
+-- whose password the first run's configurator sets.
+INSERT INTO USERS (ID, IsAdmin) VALUES (0, 1);
 
 CREATE TABLE CUSTOMERS (ID INTEGER PRIMARY KEY AUTOINCREMENT, Customer TEXT, Email TEXT, Currency TEXT, Language TEXT,
   Address1 TEXT, Address2 TEXT, PostalCode TEXT, City TEXT, ProvinceState TEXT, Nation TEXT, FiscalCode TEXT,

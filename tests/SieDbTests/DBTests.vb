@@ -58,7 +58,7 @@ Public Class DBTests
     <Fact>
     Public Sub SalvaDatiCorniceNewThenChange()
         Apri()
-        Dim Q As String = "SELECT * FROM USERS"
+        Dim Q As String = "SELECT * FROM USERS WHERE ID > 0"
         Dim Msg As String = ""
         Assert.True(Db.SIE_SalvaDatiCornice(Q, Db.SIE_LeggiTab(Q), Maschera("anna", True), True, "ID", Msg), Msg)
         Assert.True(Db.SIE_SalvaDatiCornice(Q, Db.SIE_LeggiTab(Q), Maschera("bruno", False), False, "ID", Msg), Msg)
@@ -98,7 +98,7 @@ Public Class DBTests
     <Fact>
     Public Sub LeggiMultiTabThenKeyedSaveAndSemplice()
         Apri()
-        Dim Q As String = "SELECT * FROM USERS"
+        Dim Q As String = "SELECT * FROM USERS WHERE ID > 0"
         Dim Msg As String = ""
         Dim DT As DataTable = Db.SIE_LeggiMultiTab(Q, "utenti", Msg)
         Assert.True(Db.SIE_SalvaDatiCornice(DT, "utenti", Maschera("carla", False), True, "ID", Msg), Msg)
@@ -107,7 +107,7 @@ Public Class DBTests
         Assert.Equal(True, Db.SIE_LeggiCampo("SELECT IsAdmin FROM USERS WHERE UserName_ = 'carla'"))
         Assert.True(Db.SIE_SalvaDatiCorniceSemplice(Q, Db.SIE_LeggiTab(Q), Maschera("dario", True), False, Msg), Msg)
         Assert.True(Db.SIE_SalvaDatiCorniceSemplice(Q, Db.SIE_LeggiTab(Q), Maschera("elena", False), True, Msg), Msg)
-        Dim Nomi As DataTable = Db.SIE_LeggiTab("SELECT UserName_ FROM USERS ORDER BY ID")
+        Dim Nomi As DataTable = Db.SIE_LeggiTab("SELECT UserName_ FROM USERS WHERE ID > 0 ORDER BY ID")
         Assert.Equal({"dario", "elena"}, Nomi.Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))))
     End Sub
 

@@ -21,10 +21,10 @@ Public Class UserTests
     End Function
 
     ''' <summary>Adds a user with the given password (stored encrypted, as the program does) and returns its ID.</summary>
-    Private Function Utente(Nome As String, Password As String, Admin As Boolean) As Long
+    Private Function Utente(Nome As String, Password As String) As Long
         Db.SIE_OpenConn()
         Db.SIE_EseguiQuery("INSERT INTO USERS (UserName_, PasswordCrittata, IsAdmin) VALUES ('" & Nome & "', '" &
-                           PeldaLix.AppGlobals.definizioneCryptazione(Password, "") & "', " & If(Admin, 1, 0) & ")")
+                           PeldaLix.AppGlobals.definizioneCryptazione(Password, "") & "', 0)")
         Db.SIE_closeConnection()
         Return Campo("SELECT MAX(ID) FROM USERS")
     End Function
@@ -48,15 +48,26 @@ Public Class UserTests
         Riga.btnGRConfirm.PerformClick()
     End Sub
 
+    ''' <summary>The user clicks row Riga of the users grid.</summary>
+    Private Shared Sub Riga(Frm As Form, Riga As Integer)
+        Dim Griglia = CType(Frm.Controls.Find("dgUtUtenti", True)(0), DataGridView)
+        Griglia.GetType().GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Griglia, {New DataGridViewCellEventArgs(1, Riga)})
+    End Sub
+
     <Fact>
     Sub Users_ResetNewModifyDelete()
-        Dim Zeta As Long = Utente("zeta", "vecchia99", False)
+        Dim Zeta As Long = Utente("zeta", "vecchia99")
         Dim Frm As New PeldaLix.UserManagementForm
         Frm.Show()
+        ' The grid is sorted by name: the default user (no name) first, then zeta.
+        Riga(Frm, 1)
         Dialogs.Answering(Sub() Clic(Frm, "btnUTAzzeraPassword"), DialogResult.Yes)
         Assert.Equal("12345678", Password(Zeta))
-        ' The new user is selected after the save (the grid sorts anna before zeta), so it is the one changed and deleted.
+        ' The new user is selected after the save, so it is the one changed and deleted.
         Dialogs.Answering(Sub() Clic(Frm, "btnUTNew"), DialogResult.OK, Sub(F) Nome(F, "anna"))
+        Dim Anna As Long = Campo("SELECT ID FROM USERS WHERE UserName_ = 'anna'")
+        Assert.NotEqual("12345678", Campo("SELECT PasswordCrittata FROM USERS WHERE ID = " & Anna))
+        Assert.Equal("12345678", Password(Anna))
         Dialogs.Answering(Sub() Clic(Frm, "btnUTModify"), DialogResult.OK, Sub(F) Nome(F, "anna.b"))
         Assert.Equal("zeta,anna.b", Campo("SELECT GROUP_CONCAT(UserName_) FROM USERS"))
         Dialogs.Answering(Sub() Clic(Frm, "btnUTDelete"), DialogResult.Yes)
@@ -65,29 +76,15 @@ Public Class UserTests
     End Sub
 
     <Fact>
-    Sub Users_NewGetsTheInitialPasswordEncrypted()
+    Sub Users_DefaultUserAndLoggedInUserAreKept()
+        SolteVo.SolteVo.SIE_UserID = Utente("io", "vecchia99")
         Dim Frm As New PeldaLix.UserManagementForm
-        ' An empty list opens the new-user dialog at once.
-        Dialogs.Answering(Sub() Frm.Show(), DialogResult.OK, Sub(F) Nome(F, "mario"))
-        Frm.Close()
-        Dim Id As Long = Campo("SELECT ID FROM USERS WHERE UserName_ = 'mario'")
-        Assert.NotEqual("12345678", Campo("SELECT PasswordCrittata FROM USERS WHERE ID = " & Id))
-        Assert.Equal("12345678", Password(Id))
-    End Sub
-
-    <Fact>
-    Sub Users_AdministratorAndLoggedInUserAreKept()
-        Dim Admin As Long = Utente("admin", "vecchia99", True)
-        SolteVo.SolteVo.SIE_UserID = Utente("io", "vecchia99", False)
-        Dim Frm As New PeldaLix.UserManagementForm
-        ' The grid is sorted by name: row 0 is the administrator, row 1 the logged-in user.
+        ' Row 0 is the default user (an administrator), row 1 the logged-in user.
         Dim Testi = Dialogs.Answering(Sub()
                                           Frm.Show()
                                           Clic(Frm, "btnUTDelete")
                                           Clic(Frm, "btnUTModify")
-                                          Dim Griglia = CType(Frm.Controls.Find("dgUtUtenti", True)(0), DataGridView)
-                                          ' The user clicks the second row.
-                                          Griglia.GetType().GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Griglia, {New DataGridViewCellEventArgs(1, 1)})
+                                          Riga(Frm, 1)
                                           Clic(Frm, "btnUTDelete")
                                       End Sub, DialogResult.Yes)
         Frm.Close()
@@ -99,7 +96,7 @@ Public Class UserTests
 
     <Fact>
     Sub Password_ChangedFromTheMenuStoredEncrypted()
-        Dim Io As Long = Utente("io", "vecchia99", False)
+        Dim Io As Long = Utente("io", "vecchia99")
         SolteVo.SolteVo.SIE_UserID = Io
         Dim Main As New PeldaLix.PaymentRequestForm
         Dialogs.Answering(Sub() Main.DisclaimerMenuItem.PerformClick(), DialogResult.Cancel,
