@@ -312,6 +312,7 @@ Partial Class CustomerSearchForm
         ' Columns are cleared first because DefGrid runs more than once; without this every call
         ' would add the full column set again.
         gridCustomers.Columns.Clear()
+        gridCustomers.AutoGenerateColumns = False ' only the columns below: the query's ID, CustomerID, C and D stay out of sight
         gridCustomers.SelectionMode = DataGridViewSelectionMode.FullRowSelect
         SIE_OpenConnection(False)
         DTCustomSercher = Database.SIE_LeggiTab(QuerySelezione, "")

@@ -698,7 +698,7 @@ Public Class PaymentRequestForm
     End Sub
 
     Private Sub Amount_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AmountTextBox.GotFocus
-        AmountTextBox.Text = SolteVo.SolteVo.ZALVIRIOFunViaPunti(AmountTextBox.Text)
+        AmountTextBox.Text = eStr2Amount(AmountTextBox.Text).Replace(",", ".")
         EnableDescriptionMemoButton()
 
 

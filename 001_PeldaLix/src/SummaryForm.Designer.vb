@@ -466,7 +466,7 @@ Partial Class SummaryForm
         'SummaryForm
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.ClientSize = New System.Drawing.Size(611, 597)
         Me.ControlBox = False
         Me.Controls.Add(Me.btnSMOk)

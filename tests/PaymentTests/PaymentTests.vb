@@ -135,6 +135,18 @@ Public Class PaymentTests
     End Sub
 
     <Fact>
+    Public Sub Amount_PlainWhileEdited_FormattedAfter()
+        Finestra()
+        Chiama(F.AmountTextBox, "OnGotFocus", EventArgs.Empty)
+        Assert.Equal("", F.AmountTextBox.Text)
+        F.AmountTextBox.Text = "150"
+        Chiama(F.AmountTextBox, "OnLeave", EventArgs.Empty)
+        Assert.Equal("150,00", F.AmountTextBox.Text)
+        Chiama(F.AmountTextBox, "OnGotFocus", EventArgs.Empty)
+        Assert.Equal(150, Val(F.AmountTextBox.Text))
+    End Sub
+
+    <Fact>
     Public Sub CustomerSearch_ByNameAndByEmail_PicksIntoMainWindow()
         Finestra()
         For Each C In {({"Mario Rossi", "mario@example.it", "Italiano"}), ({"John Smith", "john@example.com", "English"})}
@@ -148,6 +160,7 @@ Public Class PaymentTests
                 Dim Cs = DirectCast(Frm, CustomerSearchForm)
                 Cs.searchTextBox.Text = Testo
                 Righe = Cs.gridCustomers.Rows.Count
+                Assert.Equal(14, Cs.gridCustomers.Columns.Count)
                 Cs.gridCustomers.CurrentCell = Cs.gridCustomers.Rows(0).Cells(1)
                 Clicca(Cs.selectButton)
             End Sub)
