@@ -36,24 +36,18 @@ Public Class ReportTests
         Directory.Delete(Cartella, True)
     End Sub
 
-    Private Shared Sub Chiama(Oggetto As Object, Metodo As String, ParamArray Argomenti() As Object)
-        Oggetto.GetType().GetMethod(Metodo, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Oggetto, Argomenti)
-    End Sub
-
     ''' <summary>The report dialog filled as the user fills it: a selection, then OK.</summary>
     Private Shared Sub Scegli(R As ReportForm, Selezione As RadioButton)
         Selezione.Checked = True
         R.btnRPConfirm.PerformClick()
     End Sub
 
-    ''' <summary>Runs a menu item's job; a document the system cannot open (Process.Start under Mono) is let pass.</summary>
     Private Shared Function Menu(Voce As ToolStripMenuItem, Handle As Action(Of Form)) As List(Of String)
-        Return Dialogs.Answering(Sub()
-                                     Try
-                                         Voce.PerformClick()
-                                     Catch ex As ComponentModel.Win32Exception
-                                     End Try
-                                 End Sub, DialogResult.OK, Handle)
+        Return Dialogs.Answering(Sub() Voce.PerformClick(), DialogResult.OK, Handle)
+    End Function
+
+    Private Shared Function Pagina(Cartella As String, Dopo As Date) As String
+        Return File.ReadAllText(New DirectoryInfo(Cartella).GetFiles("Report_*.html").Where(Function(x) x.LastWriteTime >= Dopo).Single().FullName)
     End Function
 
     <Fact>
@@ -71,7 +65,7 @@ Public Class ReportTests
     Public Sub HtmlReport_ListsBothPaymentsAndTheBuyer()
         Dim Prima As Date = Now.AddSeconds(-1)
         Menu(F.HtmlTransactionsReportMenuItem, Sub(R) Scegli(R, CType(R, ReportForm).rbRPstUmpayed))
-        Dim Html As String = File.ReadAllText(New DirectoryInfo(Path.GetTempPath()).GetFiles("Report_*.html").Where(Function(x) x.LastWriteTime >= Prima).Single().FullName)
+        Dim Html As String = Pagina(Path.GetTempPath(), Prima)
         For Each Id In Pagamenti
             Assert.Contains(Id, Html)
         Next
@@ -80,13 +74,16 @@ Public Class ReportTests
 
     <Fact>
     Public Sub Reconciliation_ShowsBothUnpaid_ExportsThem()
-        Dim Grid As DataGridView = Nothing, Titolo As String = ""
+        Dim Grid As DataGridView = Nothing, Titolo As String = "", Prima As Date = Now.AddSeconds(-1)
         Menu(F.ReconciliationMenuItem, Sub(W)
                                            If TypeOf W Is ReportForm Then Scegli(W, CType(W, ReportForm).rbRPstUmpayed) : Exit Sub
                                            Dim Rc As ReconciliationForm = W
-                                           Do While Not Rc.Text.Contains("(") : Application.DoEvents() : Loop
+                                           Dim Fine As Date = Now.AddSeconds(5)
+                                           Do While Not Rc.Text.Contains("(") AndAlso Now < Fine : Application.DoEvents() : Loop
                                            Titolo = Rc.Text
                                            Grid = Rc.dgRCReconciliation
+                                           Rc.btnRCHTML.PerformClick()
+                                           ' The export then starts a Windows program: under Mono that fails.
                                            Try
                                                Rc.btnRCExport.PerformClick()
                                            Catch ex As ComponentModel.Win32Exception
@@ -97,6 +94,7 @@ Public Class ReportTests
         Dim Export() As String = File.ReadAllLines(Path.GetTempPath() & "\data.csv")
         Assert.Equal(3, Export.Length)
         Assert.StartsWith("'" & Pagamenti(0) & "';", Export(1))
+        Assert.Contains(Pagamenti(1), Pagina(Path.Combine(Path.GetTempPath(), Translation.SIE_Lettura("SIE_Estrazioni")), Prima))
     End Sub
 
     <Fact>
