@@ -208,7 +208,7 @@ Partial Class PaymentRequestForm
         Me.DescriptionsButton.FlatStyle = System.Windows.Forms.FlatStyle.Popup
         Me.DescriptionsButton.Location = New System.Drawing.Point(594, 356)
         Me.DescriptionsButton.Name = "DescriptionsButton"
-        Me.DescriptionsButton.Size = New System.Drawing.Size(108, 20)
+        Me.DescriptionsButton.Size = New System.Drawing.Size(108, 22)
         Me.DescriptionsButton.TabIndex = 32
         Me.DescriptionsButton.Tag = ""
         Me.DescriptionsButton.Text = ""
@@ -237,7 +237,7 @@ Partial Class PaymentRequestForm
         Me.DescriptionClearButton.FlatStyle = System.Windows.Forms.FlatStyle.Popup
         Me.DescriptionClearButton.Location = New System.Drawing.Point(594, 380)
         Me.DescriptionClearButton.Name = "DescriptionClearButton"
-        Me.DescriptionClearButton.Size = New System.Drawing.Size(108, 20)
+        Me.DescriptionClearButton.Size = New System.Drawing.Size(108, 22)
         Me.DescriptionClearButton.TabIndex = 34
         Me.DescriptionClearButton.Tag = ""
         Me.DescriptionClearButton.Text = ""
@@ -435,7 +435,7 @@ Partial Class PaymentRequestForm
         Me.DisclaimerButton.FlatStyle = System.Windows.Forms.FlatStyle.Popup
         Me.DisclaimerButton.Location = New System.Drawing.Point(595, 471)
         Me.DisclaimerButton.Name = "DisclaimerButton"
-        Me.DisclaimerButton.Size = New System.Drawing.Size(108, 20)
+        Me.DisclaimerButton.Size = New System.Drawing.Size(108, 22)
         Me.DisclaimerButton.TabIndex = 43
         Me.DisclaimerButton.Tag = ""
         Me.DisclaimerButton.Text = ""
@@ -467,7 +467,7 @@ Partial Class PaymentRequestForm
         Me.DisclaimerClearButton.FlatStyle = System.Windows.Forms.FlatStyle.Popup
         Me.DisclaimerClearButton.Location = New System.Drawing.Point(595, 499)
         Me.DisclaimerClearButton.Name = "DisclaimerClearButton"
-        Me.DisclaimerClearButton.Size = New System.Drawing.Size(108, 20)
+        Me.DisclaimerClearButton.Size = New System.Drawing.Size(108, 22)
         Me.DisclaimerClearButton.TabIndex = 46
         Me.DisclaimerClearButton.Tag = ""
         Me.DisclaimerClearButton.Text = ""
