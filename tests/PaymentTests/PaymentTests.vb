@@ -26,6 +26,7 @@ Public Class PaymentTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         If F IsNot Nothing Then F.Dispose()
+        Directory.Delete(Cartella, True)
     End Sub
 
     Private Sub Sql(Testo As String)
