@@ -19,15 +19,15 @@ Public Class ConfiguratorForm
     Private Rig As Integer
     Private _IDKey As Long
     ''' <summary>
-    ''' Hides the form rather than closing it, and only after Save succeeds; while Pwd equals
-    ''' GotoSwapLoop.alu it shows a message and stays open.
+    ''' Closes the form only after Save succeeds (under Mono hiding a modal window leaves the
+    ''' windows below disabled); while Pwd equals GotoSwapLoop.alu it shows a message and stays open.
     ''' </summary>
     Private Sub btnExit_Click(sender As Object, e As EventArgs) Handles btnCFExit.Click
         If Pwd = GotoSwapLoop.alu Then
             MessageBox.Show(CStr(Translation.SIE_Lettura(GotoSwapLoop.alw)))
             Exit Sub
         Else
-            If Save() Then Me.Visible = False
+            If Save() Then Me.Close()
         End If
     End Sub
 
@@ -407,6 +407,7 @@ SI:
         skKey2.Visible = False
         dgCFCompanies.Columns.Add(skKey2)
         Companies.DefaultView.Sort = GotoSwapLoop.arf
+        dgCFCompanies.AutoGenerateColumns = False ' Mono would add a second column for each bound one
         dgCFCompanies.DataSource = Companies
         If Companies.Rows.Count > 0 Then
             dgCFCompanies.Sort(dgCFCompanies.Columns(1), ListSortDirection.Ascending)
@@ -456,7 +457,7 @@ SI:
                 If Not Save() Then Exit Sub
 
                 If _New Then
-                    DefGrid()
+                    Read() ' the new row's ID is the one the database gave it, so it can be modified or deleted
                     If FlagNewRow > -1 Then _Description = CStr(Companies.Rows(FlagNewRow).Item(1))
                 End If
             End If
@@ -664,10 +665,10 @@ SI:
     End Sub
 
     ''' <summary>
-    ''' Hides without saving; the stored settings are those of the last successful Save.
+    ''' Closes without saving; the stored settings are those of the last successful Save.
     ''' </summary>
     Private Sub btnDSAbort_Click(sender As Object, e As EventArgs) Handles btnDSAbort.Click
-        Me.Visible = False
+        Me.Close()
     End Sub
 
     Private Sub cbCFLanguage_MouseEnter(sender As Object, e As EventArgs) Handles cbCFLanguage.MouseEnter
