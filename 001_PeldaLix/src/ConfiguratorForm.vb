@@ -43,6 +43,11 @@ Public Class ConfiguratorForm
             Button1.Visible = False
         End If
 
+        ' Item order defines the MemoDescrizioni value Save stores: 0, 1 or 2; added before Read,
+        ' so that the text Read sets selects its item.
+        cbCFMemoDescrizioni.Items.Add(Translation.SIE_Lettura(GotoSwapLoop.ame))
+        cbCFMemoDescrizioni.Items.Add(Translation.SIE_Lettura(GotoSwapLoop.amg))
+        cbCFMemoDescrizioni.Items.Add(Translation.SIE_Lettura(GotoSwapLoop.ami))
         Read()
         SIE_DefCbo_Languages(cbCFLanguage)
         Dim Lista As Collection = SIE_Currency()
@@ -67,11 +72,6 @@ Public Class ConfiguratorForm
         InitialCharge = False
         Timer1.Enabled = True
         Timer1.Start()
-
-        ' Item order defines the MemoDescrizioni value Save stores: 0, 1 or 2.
-        cbCFMemoDescrizioni.Items.Add(Translation.SIE_Lettura(GotoSwapLoop.ame))
-        cbCFMemoDescrizioni.Items.Add(Translation.SIE_Lettura(GotoSwapLoop.amg))
-        cbCFMemoDescrizioni.Items.Add(Translation.SIE_Lettura(GotoSwapLoop.ami))
 
         ' First run, with the default password set by Read. Defaults are applied and a new
         ' password must be chosen; cancelling jumps back to SI, so the dialog is shown again until

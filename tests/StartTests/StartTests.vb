@@ -36,14 +36,14 @@ Public Class StartTests
     End Function
 
     ''' <summary>
-    ''' A configured database: password "nuovapass", Italian, EUR, and the company Ditta Rossi with its key, stored
+    ''' A configured database: password "nuovapass", Italian, EUR, descriptions stored by currency and amount, and the company Ditta Rossi with its key, stored
     ''' encrypted as the configurator stores them.
     ''' </summary>
     Private Shared Sub Configurata()
         Using C As New Mono.Data.Sqlite.SqliteConnection("Data Source=PeldaLix.db")
             C.Open()
             Using K = C.CreateCommand()
-                K.CommandText = "INSERT INTO CONFIGURATION (Customer2Description, Email2Description, CustomersSave, Password, SelectedLanguage, PrevalentCurrency) VALUES (1, 1, 1, @P, 'it', 'EUR'); " &
+                K.CommandText = "INSERT INTO CONFIGURATION (Customer2Description, Email2Description, CustomersSave, Password, SelectedLanguage, PrevalentCurrency, MemoDescrizioni) VALUES (1, 1, 1, @P, 'it', 'EUR', 2); " &
                                 "INSERT INTO SKEYS (Description, STRIPECODE) VALUES ('Ditta Rossi', @K)"
                 K.Parameters.AddWithValue("@P", PeldaLix.definizioneCryptazione("nuovapass", ""))
                 K.Parameters.AddWithValue("@K", PeldaLix.definizionedoppiaCryptazione(PeldaLix.definizioneCryptazione("sk_test_rossi", "")))
@@ -127,8 +127,7 @@ Public Class StartTests
             Assert.Equal("EUR", Main.CurrencyComboBox.Text)
             Assert.False(Main.PostalCodeTextBox.Enabled)
 
-            ' Options > Configuration (for an administrator): the Radar option on, then exit, which saves.
-            SolteVo.SolteVo.SIE_IsAdmin = True
+            ' Options > Configuration: the Radar option on, then exit, which saves (the other options as they were).
             Dialogs.Answering(Sub() Main.ConfigurationMenuItem.PerformClick(), DialogResult.OK,
                               Sub(F)
                                   Aperte.Add(F)
@@ -139,8 +138,8 @@ Public Class StartTests
                                   End With
                               End Sub)
             Assert.True(CBool(Campo("SELECT RadarSecurity FROM CONFIGURATION")))
+            Assert.Equal(2L, Campo("SELECT MemoDescrizioni FROM CONFIGURATION"))
         Finally
-            SolteVo.SolteVo.SIE_IsAdmin = False
             Main.Close()
         End Try
 
