@@ -6,8 +6,10 @@ cd "$(dirname "$0")"
 dotnet build 001_PeldaLix/src/PeldaLix.vbproj -nologo -v q
 dotnet build stubs/LicenseServer/LicenseServer.vbproj -nologo -v q
 app=001_PeldaLix/src/bin/Debug/net48
-# The port must match the address in the program's settings (PeldaLix.exe.config, WebServiceAddressFile).
-mono stubs/LicenseServer/bin/Debug/net48/LicenseServer.exe "${LICENSE_PORT:-8765}" & server=$!
+# The stand-in's port (LICENSE_PORT, default 8765) is the one the program's setting names (PeldaLix.exe.config, WebServiceAddressFile).
+port=${LICENSE_PORT:-8765}
+sed -i "s#http://127.0.0.1:[0-9]*/#http://127.0.0.1:$port/#" $app/PeldaLix.exe.config
+mono stubs/LicenseServer/bin/Debug/net48/LicenseServer.exe "$port" & server=$!
 trap 'kill $server' EXIT
 [ -f $app/PeldaLix.db ] || sqlite3 $app/PeldaLix.db < $app/PeldaLix.sql
 cd $app
