@@ -37,14 +37,14 @@ Public Class StartTests
 
     ''' <summary>
     ''' A configured database: password "nuovapass", Italian, EUR, descriptions stored by currency and amount, and the company Ditta Rossi with its key, stored
-    ''' encrypted as the configurator stores them.
+    ''' encrypted as the configurator stores them; the database of an older release (01.00.05).
     ''' </summary>
     Private Shared Sub Configurata()
         Using C As New Mono.Data.Sqlite.SqliteConnection("Data Source=PeldaLix.db")
             C.Open()
             Using K = C.CreateCommand()
                 K.CommandText = "INSERT INTO CONFIGURATION (Customer2Description, Email2Description, CustomersSave, Password, SelectedLanguage, PrevalentCurrency, MemoDescrizioni) VALUES (1, 1, 1, @P, 'it', 'EUR', 2); " &
-                                "INSERT INTO SKEYS (Description, STRIPECODE) VALUES ('Ditta Rossi', @K)"
+                                "INSERT INTO SKEYS (Description, STRIPECODE) VALUES ('Ditta Rossi', @K); UPDATE RELEASE_PRG SET Rel = '01.00.05'"
                 K.Parameters.AddWithValue("@P", PeldaLix.definizioneCryptazione("nuovapass", ""))
                 K.Parameters.AddWithValue("@K", PeldaLix.definizionedoppiaCryptazione(PeldaLix.definizioneCryptazione("sk_test_rossi", "")))
                 K.ExecuteNonQuery()
@@ -116,12 +116,14 @@ Public Class StartTests
     End Sub
 
     <Fact>
-    Sub NextStart_ReadsTheConfiguration_OptionChangedSticks()
+    Sub NextStart_UpgradesAndReadsTheConfiguration_OptionChangedSticks()
         Configurata()
         Dim Main As PeldaLix.PaymentRequestForm = Nothing
         Dim Testi = Avvio(Main)
         Try
             Assert.DoesNotContain("Configuratore", Testi)
+            Assert.Equal("01.00.05,01.00.06,01.00.07", Campo("SELECT GROUP_CONCAT(Rel) FROM (SELECT Rel FROM RELEASE_PRG ORDER BY Rel)"))
+            Assert.EndsWith("Versione 01.00.07", Main.Text)
             Assert.Equal("Ditta Rossi", Main.StripeKeyComboBox.Text)
             Assert.Equal("sk_test_rossi", PeldaLix.StripeKey)
             Assert.Equal("EUR", Main.CurrencyComboBox.Text)
