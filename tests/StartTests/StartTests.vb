@@ -27,6 +27,7 @@ Public Class StartTests
         Aperte.ForEach(Sub(F) F.Dispose()) ' not left to finalizers, which Mono runs when its drawing is gone
         Server.Dispose()
         Environment.CurrentDirectory = Prima
+        IO.Directory.Delete(Cartella, True)
     End Sub
 
     Private Shared Function Campo(Sql As String) As Object
