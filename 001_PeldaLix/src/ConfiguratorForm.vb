@@ -774,11 +774,11 @@ SI:
 
     End Sub
 
-    Private Sub LCFCompleteCustomerData_MouseEnter(sender As Object, e As EventArgs)
+    Private Sub LCFCompleteCustomerData_MouseEnter(sender As Object, e As EventArgs) Handles ckCFCompleteCustomerData.MouseEnter
         lCFDocDatiCompleti.Visible = True
     End Sub
 
-    Private Sub LCFCompleteCustomerData_MouseLeave(sender As Object, e As EventArgs)
+    Private Sub LCFCompleteCustomerData_MouseLeave(sender As Object, e As EventArgs) Handles ckCFCompleteCustomerData.MouseLeave
         lCFDocDatiCompleti.Visible = False
     End Sub
 
@@ -786,11 +786,11 @@ SI:
 
     End Sub
 
-    Private Sub lCFDisableDisclaimer_MouseEnter(sender As Object, e As EventArgs)
+    Private Sub lCFDisableDisclaimer_MouseEnter(sender As Object, e As EventArgs) Handles ckCFDisableDisclaimer.MouseEnter
         lCFDocInibDisclaimer.Visible = True
     End Sub
 
-    Private Sub lCFDisableDisclaimer_MouseLeave(sender As Object, e As EventArgs)
+    Private Sub lCFDisableDisclaimer_MouseLeave(sender As Object, e As EventArgs) Handles ckCFDisableDisclaimer.MouseLeave
         lCFDocInibDisclaimer.Visible = False
     End Sub
 
@@ -798,11 +798,11 @@ SI:
 
     End Sub
 
-    Private Sub ckCFMemoDescrizioni_MouseEnter(sender As Object, e As EventArgs)
+    Private Sub ckCFMemoDescrizioni_MouseEnter(sender As Object, e As EventArgs) Handles cbCFMemoDescrizioni.MouseEnter
         lCFDocMemoDescrizioni.Visible = True
     End Sub
 
-    Private Sub ckCFMemoDescrizioni_MouseLeave(sender As Object, e As EventArgs)
+    Private Sub ckCFMemoDescrizioni_MouseLeave(sender As Object, e As EventArgs) Handles cbCFMemoDescrizioni.MouseLeave
         lCFDocMemoDescrizioni.Visible = False
     End Sub
 
