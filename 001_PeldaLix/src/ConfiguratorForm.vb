@@ -774,11 +774,11 @@ SI:
 
     End Sub
 
-    Private Sub LCFCompleteCustomerData_MouseEnter(sender As Object, e As EventArgs) Handles ckCFCompleteCustomerData.MouseEnter
+    Private Sub LCFCompleteCustomerData_MouseEnter(sender As Object, e As EventArgs)
         lCFDocDatiCompleti.Visible = True
     End Sub
 
-    Private Sub LCFCompleteCustomerData_MouseLeave(sender As Object, e As EventArgs) Handles ckCFCompleteCustomerData.MouseLeave
+    Private Sub LCFCompleteCustomerData_MouseLeave(sender As Object, e As EventArgs)
         lCFDocDatiCompleti.Visible = False
     End Sub
 
@@ -786,11 +786,11 @@ SI:
 
     End Sub
 
-    Private Sub lCFDisableDisclaimer_MouseEnter(sender As Object, e As EventArgs) Handles ckCFDisableDisclaimer.MouseEnter
+    Private Sub lCFDisableDisclaimer_MouseEnter(sender As Object, e As EventArgs)
         lCFDocInibDisclaimer.Visible = True
     End Sub
 
-    Private Sub lCFDisableDisclaimer_MouseLeave(sender As Object, e As EventArgs) Handles ckCFDisableDisclaimer.MouseLeave
+    Private Sub lCFDisableDisclaimer_MouseLeave(sender As Object, e As EventArgs)
         lCFDocInibDisclaimer.Visible = False
     End Sub
 
@@ -798,11 +798,11 @@ SI:
 
     End Sub
 
-    Private Sub ckCFMemoDescrizioni_MouseEnter(sender As Object, e As EventArgs) Handles cbCFMemoDescrizioni.MouseEnter
+    Private Sub ckCFMemoDescrizioni_MouseEnter(sender As Object, e As EventArgs)
         lCFDocMemoDescrizioni.Visible = True
     End Sub
 
-    Private Sub ckCFMemoDescrizioni_MouseLeave(sender As Object, e As EventArgs) Handles cbCFMemoDescrizioni.MouseLeave
+    Private Sub ckCFMemoDescrizioni_MouseLeave(sender As Object, e As EventArgs)
         lCFDocMemoDescrizioni.Visible = False
     End Sub
 
