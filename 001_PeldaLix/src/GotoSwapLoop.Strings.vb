@@ -262,7 +262,6 @@ Partial Public Class GotoSwapLoop
     Public Shared CounterFileName As String = R_CounterFileName()
     Public Shared CounterFileMissingKey As String = R_CounterFileMissingKey()
     Public Shared TitleKey As String = R_TitleKey()
-    Public Shared TitleSeparator As String = R_TitleSeparator()
     Public Shared TitleTransactionsKey As String = R_TitleTransactionsKey()
     Public Shared TitleReleaseKey As String = R_TitleReleaseKey()
     Public Shared StripeKeyMissingKey As String = R_StripeKeyMissingKey()
@@ -273,7 +272,6 @@ Partial Public Class GotoSwapLoop
     Public Shared ReportTitleKey As String = R_ReportTitleKey()
     Public Shared ReportTitleFile As String = R_ReportTitleFile()
     Public Shared ReportViewer As String = R_ReportViewer()
-    Public Shared ReconciliationTitleKey As String = R_ReconciliationTitleKey()
     Public Shared WebServiceFile As String = R_WebServiceFile()
     Public Shared DocumentationUrl As String = R_DocumentationUrl()
     Public Shared UserPasswordQuery As String = R_UserPasswordQuery()
@@ -546,7 +544,6 @@ Partial Public Class GotoSwapLoop
     <Runtime.InteropServices.DllImport("Ext_D07.dll", EntryPoint:="CounterFileName")> Private Shared Function R_CounterFileName() As String : End Function
     <Runtime.InteropServices.DllImport("Ext_D07.dll", EntryPoint:="CounterFileMissingKey")> Private Shared Function R_CounterFileMissingKey() As String : End Function
     <Runtime.InteropServices.DllImport("Ext_D07.dll", EntryPoint:="TitleKey")> Private Shared Function R_TitleKey() As String : End Function
-    <Runtime.InteropServices.DllImport("Ext_D07.dll", EntryPoint:="TitleSeparator")> Private Shared Function R_TitleSeparator() As String : End Function
     <Runtime.InteropServices.DllImport("Ext_D07.dll", EntryPoint:="TitleTransactionsKey")> Private Shared Function R_TitleTransactionsKey() As String : End Function
     <Runtime.InteropServices.DllImport("Ext_D07.dll", EntryPoint:="TitleReleaseKey")> Private Shared Function R_TitleReleaseKey() As String : End Function
     <Runtime.InteropServices.DllImport("Ext_D07.dll", EntryPoint:="StripeKeyMissingKey")> Private Shared Function R_StripeKeyMissingKey() As String : End Function
@@ -557,7 +554,6 @@ Partial Public Class GotoSwapLoop
     <Runtime.InteropServices.DllImport("Ext_D07.dll", EntryPoint:="ReportTitleKey")> Private Shared Function R_ReportTitleKey() As String : End Function
     <Runtime.InteropServices.DllImport("Ext_D07.dll", EntryPoint:="ReportTitleFile")> Private Shared Function R_ReportTitleFile() As String : End Function
     <Runtime.InteropServices.DllImport("Ext_D07.dll", EntryPoint:="ReportViewer")> Private Shared Function R_ReportViewer() As String : End Function
-    <Runtime.InteropServices.DllImport("Ext_D07.dll", EntryPoint:="ReconciliationTitleKey")> Private Shared Function R_ReconciliationTitleKey() As String : End Function
     <Runtime.InteropServices.DllImport("Ext_D07.dll", EntryPoint:="WebServiceFile")> Private Shared Function R_WebServiceFile() As String : End Function
     <Runtime.InteropServices.DllImport("Ext_D07.dll", EntryPoint:="DocumentationUrl")> Private Shared Function R_DocumentationUrl() As String : End Function
     <Runtime.InteropServices.DllImport("Ext_D07.dll", EntryPoint:="UserPasswordQuery")> Private Shared Function R_UserPasswordQuery() As String : End Function

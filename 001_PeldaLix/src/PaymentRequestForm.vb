@@ -200,7 +200,7 @@ Public Class PaymentRequestForm
     Private Sub DefWindowsTitle()
 
         ' The title shows the remaining transactions and the database release.
-        Me.Text = Translation.SIE_Lettura(GotoSwapLoop.TitleKey) & GotoSwapLoop.TitleSeparator & Translation.SIE_Lettura(GotoSwapLoop.TitleTransactionsKey) & Str(License.NumeroTransazioni) & GotoSwapLoop.TitleSeparator & Translation.SIE_Lettura(GotoSwapLoop.TitleReleaseKey) & " " & SolteVo.SolteVo.SIE_Release
+        Me.Text = Translation.SIE_Lettura(GotoSwapLoop.TitleKey) & Ct_spazio_trattino_spazio & Translation.SIE_Lettura(GotoSwapLoop.TitleTransactionsKey) & Str(License.NumeroTransazioni) & Ct_spazio_trattino_spazio & Translation.SIE_Lettura(GotoSwapLoop.TitleReleaseKey) & " " & SolteVo.SolteVo.SIE_Release
 
         License.Salva()
 
@@ -1209,7 +1209,7 @@ Public Class PaymentRequestForm
         WinR.StripeKey = StripeKey
         If _ReportType = ReportType.Reconciliation Then
 
-            WinR.Titolo = Translation.SIE_Lettura(GotoSwapLoop.ReconciliationTitleKey)
+            WinR.Titolo = Translation.SIE_Lettura(SIE_brsTesto1)
 
         ElseIf _ReportType = ReportType.TotalReport Then
 

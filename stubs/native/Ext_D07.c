@@ -264,7 +264,6 @@ char *DatabaseConnectionString(void) { return strdup("Data Source=PeldaLix.db;Ve
 char *CounterFileName(void) { return strdup("\\SIEbW106U.000"); } /* counter file LicenseForm writes at trial activation */
 char *CounterFileMissingKey(void) { return strdup("M_000320"); } /* translation key */
 char *TitleKey(void) { return strdup("D_000328"); } /* translation key */
-char *TitleSeparator(void) { return strdup(" - "); }
 char *TitleTransactionsKey(void) { return strdup("D_000329"); } /* translation key */
 char *TitleReleaseKey(void) { return strdup("D_000330"); } /* translation key */
 char *StripeKeyMissingKey(void) { return strdup("M_000321"); } /* translation key */
@@ -275,7 +274,6 @@ char *NotAdminKey(void) { return strdup("M_000325"); } /* translation key */
 char *ReportTitleKey(void) { return strdup("D_000331"); } /* translation key */
 char *ReportTitleFile(void) { return strdup("PeldaLixReportTitle.txt"); } /* title file written beside the CSV report */
 char *ReportViewer(void) { return strdup("excel.exe"); } /* the spreadsheet program started after the CSV report is written ("EXCEL") */
-char *ReconciliationTitleKey(void) { return strdup("D_000312"); } /* translation key */
 char *WebServiceFile(void) { return strdup("PeldaLixWS.txt"); } /* downloaded file holding the web-service address */
 char *DocumentationUrl(void) { return strdup("http://www.peldalix.example/Documentazione.htm"); }
 char *UserPasswordQuery(void) { return strdup("SELECT PasswordCrittata FROM USERS WHERE ID = "); } /* closed by the caller with the user id */
