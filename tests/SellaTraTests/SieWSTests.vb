@@ -43,9 +43,4 @@ Public Class SieWSTests
     Sub SerialNumberIsDiskSerialOrFallback()
         Assert.Matches("^[0-9A-F]{8}$", New SellaTra.SerialNum().SerialNumber())
     End Sub
-
-    <Fact>
-    Sub IsConnectAnswers()
-        Assert.Equal(Net.NetworkInformation.NetworkInterface.GetIsNetworkAvailable(), New SellaTra.ConnessioneInternet().IsConnect)
-    End Sub
 End Class

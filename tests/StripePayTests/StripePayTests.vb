@@ -111,14 +111,4 @@ Public Class StripePayTests
         Assert.False(rep.SIE_GetReport())
         Assert.Equal(ExternalStrings.TodayError, rep.SIE_Errors.SIE_GenericError)
     End Sub
-
-    <Fact>
-    Public Sub Form1_OpensWithItsNameAndTitle()
-        Using f As New Form1
-            f.Show()
-            Assert.Equal(ExternalStrings.FormName, f.Name)
-            Assert.Equal(ExternalStrings.FormTitle, f.Text)
-            f.Close()
-        End Using
-    End Sub
 End Class

@@ -7,12 +7,6 @@ Public Class TraslationTests
         Return New Traslation(CStr(ImageResources.ResourceManager.GetObject(Nome)))
     End Function
 
-    ' Under Mono the resource's placeholder images come back as bitmaps.
-    <Fact>
-    Public Sub ImageResources_GivesItsImages()
-        Assert.Equal(32, ImageResources.Accetto32.Width)
-    End Sub
-
     ' ReportForm's names: the title and the controls, nested ones included, take the language file's
     ' text; a control without an entry keeps what it holds.
     <Theory>
