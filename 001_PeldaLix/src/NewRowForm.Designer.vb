@@ -75,7 +75,6 @@ Partial Class NewRowForm
         'cbGRCombo2
         '
         Me.cbGRCombo2.FormattingEnabled = True
-        Me.cbGRCombo2.ItemHeight = 13
         Me.cbGRCombo2.Location = New System.Drawing.Point(153, 154)
         Me.cbGRCombo2.Name = Global.PeldaLix.My.Resources.Resource_Italiano.frmGstRow_cbGRCombo2_Name
         Me.cbGRCombo2.Size = New System.Drawing.Size(121, 21)

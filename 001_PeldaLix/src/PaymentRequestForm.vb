@@ -14,10 +14,6 @@ Public Class PaymentRequestForm
 
     Dim CustomersSave As Boolean
     Dim CustomerID As String
-    ''' <summary>
-    ''' -1 until RapidInput_SIE_Exit copies MemoDescription.
-    ''' </summary>
-    Dim _MemoDescription As Integer = -1
 
 
     Private CS As CustomerSearchForm
@@ -117,6 +113,8 @@ Public Class PaymentRequestForm
             ' With no configuration row yet, the configurator opens before anything uses the
             ' settings.
             If dt.Rows.Count = 0 Then
+                Dim _Language As New LanguageSelectForm
+                _Language.ShowDialog()
                 CfgStart()
             Else
                 ChargeFromCfg()
@@ -1560,9 +1558,6 @@ Public Class PaymentRequestForm
 
     Private Sub RapidInput_SIE_Exit() Handles RapidInput.SIE_Exit
         RapidInput2Descrizione(RapidInput.SIE_InsertedText)
-        ' chkMemoDescription reads this copy, not MemoDescription. Until the grid has been left
-        ' once it keeps its start value of -1 and no description is stored.
-        _MemoDescription = MemoDescription
     End Sub
 
     ''' <summary>
@@ -1639,7 +1634,7 @@ Public Class PaymentRequestForm
 
         ' 1 stores the description alone; any higher value also stores currency and amount; below
         ' 1 nothing is stored.
-        If _MemoDescription >= 1 Then
+        If MemoDescription >= 1 Then
 
             Dim SQLStr As String
             Dim Description As String
@@ -1700,7 +1695,7 @@ Public Class PaymentRequestForm
 
                 If bRegistrazioneDescrizione Then
                     SQLStr = "INSERT INTO DESCRIPTIONS(DESCRIPTION_, IDKEY"
-                    If _MemoDescription = 1 Then
+                    If MemoDescription = 1 Then
                         SQLStr = SQLStr + ") VALUES(" + SolteVo.SolteVo.ZALVIRIO_fnNormString(Description)
                         ' The selected Stripe key ID ties the description to that key.
                         SQLStr = SQLStr + ", " & StripeKeyComboBox.SelectedValue

@@ -127,10 +127,12 @@ Public Class PaymentTests
         Dim Ok As Boolean = True
         Invia("Mario Rossi", "", "Italiano", "12,50", DialogResult.Cancel, Sub(Frm) Ok = DirectCast(Frm, SummaryForm).btnSMOk.Enabled)
         Assert.False(Ok)
-        ' A zero amount passes the summary and is refused by the payment's own check.
+        ' A zero amount passes the summary and is refused by the payment's own check; the description, stored by
+        ' the first try, is on file already.
         Dim Visti = Invia("Mario Rossi", "mario@example.it", "Italiano", "0")
-        Assert.Equal(2, Visti.Count)
-        Assert.NotEqual(Translation.SIE_Lettura(GotoSwapLoop.ClearFieldsKey), Visti(1))
+        Assert.Equal(3, Visti.Count)
+        Assert.Equal(Translation.SIE_Lettura("M_000069"), Visti(0))
+        Assert.NotEqual(Translation.SIE_Lettura(GotoSwapLoop.ClearFieldsKey), Visti(2))
         Assert.Equal(1, New LicenseInfo().NumeroTransazioni)
         Assert.False(File.Exists(StripePayment.StripeGateway.StoreFile))
     End Sub
@@ -237,8 +239,15 @@ Public Class PaymentTests
     <Fact>
     Public Sub Disclaimers_NewModifyDelete_FollowsLanguage()
         Finestra()
+        Dim Righe, Testo As Integer
         Using D As New DisclaimersForm
-            Dialogs.Answering(Sub() D.Show(), DialogResult.OK, Riga("Pagamento a 30 giorni", "Italiano"))
+            Dialogs.Answering(Sub() D.Show(), DialogResult.OK, Sub(Frm)
+                                                                   With DirectCast(Frm, NewRowForm).cbGRCombo2
+                                                                       Righe = .ItemHeight
+                                                                       Testo = TextRenderer.MeasureText("Italiano", .Font).Height
+                                                                   End With
+                                                                   Riga("Pagamento a 30 giorni", "Italiano")(Frm)
+                                                               End Sub)
             Attendi()
             Dialogs.Answering(Sub() Clicca(D.btnDCNew), DialogResult.OK, Riga("Due in 30 days", "English"))
             Chiama(D.dgDCDisclaimer, "OnCellClick", New DataGridViewCellEventArgs(1, 0))
@@ -247,6 +256,8 @@ Public Class PaymentTests
             Dialogs.Answering(Sub() Clicca(D.btnDCDelete), DialogResult.Yes)
         End Using
         Assert.Equal("Payment due in 30 days|English", CStr(Campo("SELECT Disclaimer || '|' || Language_ FROM Disclaimers")))
+        ' The language list's rows are as high as their text (a fixed 13 cut it under Mono).
+        Assert.True(Righe >= Testo, Righe & " < " & Testo)
 
         F.LanguageComboBox.Text = "English"
         Assert.Equal("Payment due in 30 days", F.DisclaimerTextBox.Text)
@@ -265,12 +276,13 @@ Public Class PaymentTests
     <Fact>
     Public Sub StoreDescription_SimilarOneAsks_RapidInputFindsByTwoWords()
         Finestra()
-        F.chkMNDescriptionRapidIn.Checked = True
         F.CurrencyComboBox.Text = "EUR"
         F.AmountTextBox.Text = "100"
-        Digita("Manutenzione impianto elettrico")
+        ' Rapid input off, as configured: the text box's description is stored.
+        F.DescriptionTextBox.Text = "Manutenzione impianto elettrico"
         Assert.Equal({Translation.SIE_Lettura("M_000068")}, Dialogs.Answering(Sub() Clicca(F.btnMNDescriptionMemo)))
         ' Two of its three words are stored already: the similar descriptions are shown before storing.
+        F.chkMNDescriptionRapidIn.Checked = True
         Digita("Manutenzione impianto idraulico")
         Dim Simili As Integer
         Dialogs.Answering(Sub() Clicca(F.btnMNDescriptionMemo), DialogResult.OK, Sub(Frm) Simili = DirectCast(Frm, frmMemoDescription).dgMemoDescriptions.Rows.Count)

@@ -69,10 +69,15 @@ Public Class StartTests
     End Function
 
     ''' <summary>
-    ''' The first run's answers of a new user: a new password, then a company with its Stripe key.
+    ''' The first run's answers of a new user: Italian, a new password, then a company with its Stripe key.
     ''' </summary>
     Private Shared Sub PrimoAvvio(F As Form)
-        If TypeOf F Is PeldaLix.PasswordChangeForm Then
+        If TypeOf F Is PeldaLix.LanguageSelectForm Then
+            With CType(F, PeldaLix.LanguageSelectForm)
+                .rbLSITA.Checked = True
+                .btnLSExit.PerformClick()
+            End With
+        ElseIf TypeOf F Is PeldaLix.PasswordChangeForm Then
             With CType(F, PeldaLix.PasswordChangeForm)
                 .txtNuovaPWD.Text = "nuovapass"
                 .txtRipetiNuovaPWD.Text = "nuovapass"
@@ -96,8 +101,10 @@ Public Class StartTests
             ' Splash, internet check, the update check refused by the stand-in, the licence window, then the configurator.
             Assert.Equal({"Informazioni su PeldaLix", "Collegamento al server"}, Testi.Take(2))
             Assert.Contains("Errore 403: Comando 13 rifiutato: questo server delle licenze non concede licenze.", Testi)
-            Assert.Equal({"Configuratore", "Benvenuto: al primo avvio scegli la lingua e una nuova password", "Imposta una nuova password", "Nuova riga"},
-                         Testi.SkipWhile(Function(T) T <> "Configuratore").Take(4))
+            Assert.Equal({"Benvenuto: al primo avvio scegli la lingua e una nuova password", "Configuratore", "Benvenuto: al primo avvio scegli la lingua e una nuova password", "Imposta una nuova password", "Nuova riga"},
+                         Testi.SkipWhile(Function(T) Not T.StartsWith("Benvenuto")).Take(5))
+            ' The language picked in the welcome window, and EUR that goes with Italian.
+            Assert.Equal("it|EUR", Campo("SELECT SelectedLanguage || '|' || PrevalentCurrency FROM CONFIGURATION"))
 
             Dim Password As String = Campo("SELECT Password FROM CONFIGURATION")
             Dim Chiave As String = Campo("SELECT STRIPECODE FROM SKEYS WHERE Description = 'Ditta Rossi'")
@@ -123,6 +130,7 @@ Public Class StartTests
         Dim Testi = Avvio(Main)
         Try
             Assert.DoesNotContain("Configuratore", Testi)
+            Assert.DoesNotContain("Benvenuto: al primo avvio scegli la lingua e una nuova password", Testi)
             Assert.Equal("01.00.05,01.00.06,01.00.07", Campo("SELECT GROUP_CONCAT(Rel) FROM (SELECT Rel FROM RELEASE_PRG ORDER BY Rel)"))
             Assert.EndsWith("Versione 01.00.07", Main.Text)
             Assert.Equal("Ditta Rossi", Main.StripeKeyComboBox.Text)
