@@ -199,4 +199,17 @@ Partial Module AppGlobals
         WS.SIE_P_C_Email = Ct_SIE_Mail_Info_PeldaLix
         WS.SIE_M_EmailIDHW()
     End Sub
+
+    ''' <summary>
+    ''' Opens a web page or a document with the system: on Windows as Process.Start opens it, elsewhere through
+    ''' xdg-open (Mono hands no URL or document to the desktop itself), a path's backslashes read as MONO_IOMAP
+    ''' reads them.
+    ''' </summary>
+    Public Sub SIE_OpenWithSystem(Target As String)
+        If Environment.OSVersion.Platform = PlatformID.Win32NT Then
+            Process.Start(Target)
+        Else
+            Process.Start("xdg-open", """" & Target.Replace("\", "/") & """")
+        End If
+    End Sub
 End Module

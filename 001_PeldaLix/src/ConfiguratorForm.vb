@@ -756,7 +756,7 @@ SI:
     End Sub
 
     Private Sub btnCFRadar_Click(sender As Object, e As EventArgs) Handles btnCFRadar.Click
-        Process.Start(CStr(Translation.SIE_Lettura("D_000081")))
+        SIE_OpenWithSystem(CStr(Translation.SIE_Lettura("D_000081")))
     End Sub
 
     ''' <summary>

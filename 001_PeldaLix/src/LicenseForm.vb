@@ -668,7 +668,7 @@ Public Class LicenseForm
             SP = New StripePay.StripePay
             Call PaymentsParameters()
         End If
-        System.Diagnostics.Process.Start(URL)
+        SIE_OpenWithSystem(URL)
         Return True
     End Function
 
@@ -961,7 +961,7 @@ Public Class LicenseForm
     End Sub
 
     Private Sub lnkGLLicText_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles lnkGLLicText.LinkClicked
-        System.Diagnostics.Process.Start("https://www.software-vendor.example/Download/PeldaLix-Lic-ITA.html")
+        SIE_OpenWithSystem("https://www.software-vendor.example/Download/PeldaLix-Lic-ITA.html")
     End Sub
 
     Private Sub lnkGLPRText_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles lnkGLPRText.LinkClicked

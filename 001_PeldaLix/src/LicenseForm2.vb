@@ -175,13 +175,13 @@ Public Class LicenseForm2
     End Sub
 
     Private Sub lnkLCText_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles TextLinkLabel.LinkClicked
-        Process.Start(GotoSwapLoop.bkh)
+        SIE_OpenWithSystem(GotoSwapLoop.bkh)
         Step1Button.Enabled = True
     End Sub
 
 
     Private Sub lnkLCVex_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles VexLinkLabel.LinkClicked
-        Process.Start(GotoSwapLoop.bkj)
+        SIE_OpenWithSystem(GotoSwapLoop.bkj)
         Step4Button.Enabled = True
     End Sub
 

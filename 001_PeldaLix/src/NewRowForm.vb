@@ -241,6 +241,6 @@ Partial Public Class NewRowForm
 
     End Sub
     Private Sub btRNFilmatoKey_Click(sender As Object, e As EventArgs) Handles btRNFilmatoKey.Click
-        System.Diagnostics.Process.Start("http://www.videoguide.example/Filmato1.htm")
+        SIE_OpenWithSystem("http://www.videoguide.example/Filmato1.htm")
     End Sub
 End Class

@@ -1413,7 +1413,7 @@ Public Class PaymentRequestForm
     End Sub
 
     Private Sub DocumentazioneGeneraleToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DocumentationMenuItem.Click
-        Process.Start(GotoSwapLoop.DocumentationUrl)
+        SIE_OpenWithSystem(GotoSwapLoop.DocumentationUrl)
     End Sub
 
     Private Sub ConfiguratoreColoriToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ActivationMenuItem.Click

@@ -95,7 +95,7 @@ Partial Public Class ReconciliationForm
         lines = lines.Replace(Chr(254), ",")
         My.Computer.FileSystem.WriteAllText(file, lines, False)
         ' OPEN FILE
-        System.Diagnostics.Process.Start("C:\Program Files (x86)\Microsoft Office\Office15\clview.exe")
+        SIE_OpenWithSystem(file)
     End Sub
     Private Sub btnHTML_Click(sender As Object, e As EventArgs) Handles btnRCHTML.Click
         Dim lColumnTitles As Collection = New Collection

@@ -82,11 +82,7 @@ Public Class ReportSection
         Pagina.Append("</body></html>")
         Dim File As String = IO.Path.Combine(Cartella, "Report_" & Now.ToString("yyyyMMdd_HHmmss") & ".html")
         IO.File.WriteAllText(File, Pagina.ToString)
-        ' A system that cannot open the page (Mono: "Access denied") leaves it written in the folder.
-        Try
-            Process.Start(File)
-        Catch ex As Exception
-        End Try
+        SIE_OpenWithSystem(File)
     End Sub
 
     Sub New()

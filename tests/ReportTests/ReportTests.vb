@@ -8,9 +8,11 @@ Public Class ReportTests
     Private ReadOnly Cartella As String = Path.Combine(Path.GetTempPath(), "ReportTests-" & Guid.NewGuid().ToString("N"))
     Private ReadOnly Pagamenti As New List(Of String)
     Private ReadOnly F As PaymentRequestForm
+    Private ReadOnly Aperti As String
 
     Public Sub New()
         Directory.CreateDirectory(Cartella)
+        Aperti = Browser.Recording(Cartella)
         StripePayment.StripeGateway.StoreFile = Path.Combine(Cartella, "payments.tsv")
         SolteVo.SolteVo.SIE_ConnectionString = TestDatabase.Create()
         Translation = New SIE_Translator.Traslation(ImageResources.ResourceManager.GetObject(_NomeFileLingua))
@@ -70,6 +72,7 @@ Public Class ReportTests
             Assert.Contains(Id, Html)
         Next
         Assert.Contains("mario@example.it eur: 2, 42.50", Html)
+        Assert.Contains(Browser.Opened(Aperti), Function(A) A.EndsWith(".html"))
     End Sub
 
     <Fact>
@@ -83,11 +86,7 @@ Public Class ReportTests
                                            Titolo = Rc.Text
                                            Grid = Rc.dgRCReconciliation
                                            Rc.btnRCHTML.PerformClick()
-                                           ' The export then starts a Windows program: under Mono that fails.
-                                           Try
-                                               Rc.btnRCExport.PerformClick()
-                                           Catch ex As ComponentModel.Win32Exception
-                                           End Try
+                                           Rc.btnRCExport.PerformClick()
                                        End Sub)
         Assert.Equal(2, Grid.Rows.Count)
         Assert.Contains("(2) unpaid eur: 2, 42.50", Titolo)
@@ -95,6 +94,10 @@ Public Class ReportTests
         Assert.Equal(3, Export.Length)
         Assert.StartsWith("'" & Pagamenti(0) & "';", Export(1))
         Assert.Contains(Pagamenti(1), Pagina(Path.Combine(Path.GetTempPath(), Translation.SIE_Lettura("SIE_Estrazioni")), Prima))
+        ' Both files are opened with the system, the export as the file just written.
+        Dim Aperto = Browser.Opened(Aperti, 2)
+        Assert.Contains(Aperto, Function(A) A.EndsWith(".html"))
+        Assert.Contains(Path.GetTempPath() & "/data.csv", Aperto)
     End Sub
 
     <Fact>

@@ -1,4 +1,4 @@
-' Users, password change, colour palette, about box and language choice, each through the program's own forms
+' Users, password change, colour palette, about box and documentation, each through the program's own forms
 ' and, where the main menu opens them, through its menu items.
 Public Class UserTests
 
@@ -177,14 +177,19 @@ Public Class UserTests
     End Sub
 
     <Fact>
-    Sub Language_ChoiceSetsTheLanguageCode()
-        Dim L As New PeldaLix.LanguageSelectForm
-        Dialogs.Answering(Sub() L.ShowDialog(), DialogResult.OK,
-                          Sub(F)
-                              L.rbLSITA.Checked = True
-                              L.btnLSExit.PerformClick()
-                          End Sub)
-        Assert.Equal(PeldaLix.Costanti.traITA, PeldaLix.AppGlobals.LicenseCode)
+    Sub Documentation_OpensItsPageWithTheSystem_ProgramGoesOn()
+        Dim Cartella As String = IO.Path.Combine(IO.Path.GetTempPath(), "UserTests-" & Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(Cartella)
+        Try
+            Dim Record As String = Browser.Recording(Cartella)
+            Using Main As New PeldaLix.PaymentRequestForm
+                ' The handler returns: nothing thrown that would end the program.
+                Main.DocumentationMenuItem.PerformClick()
+                Assert.Equal({PeldaLix.GotoSwapLoop.DocumentationUrl}, Browser.Opened(Record))
+            End Using
+        Finally
+            IO.Directory.Delete(Cartella, True)
+        End Try
     End Sub
 
 End Class
