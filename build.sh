@@ -7,4 +7,5 @@ runner="${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tool
 tests=()
 for d in tests/*/; do n=$(basename "$d"); [ -f "$d/bin/Debug/net48/$n.dll" ] && tests+=("$d/bin/Debug/net48/$n.dll"); done
 export MONO_IOMAP=all
-if [ -n "${DISPLAY:-}" ]; then mono "$runner" "${tests[@]}" -noshadow -appdomains denied; else xvfb-run -a mono "$runner" "${tests[@]}" -noshadow -appdomains denied; fi
+run=(mono "$runner" "${tests[@]}" -noshadow -appdomains denied)
+if [ -n "${DISPLAY:-}" ]; then "${run[@]}"; else xvfb-run -a "${run[@]}"; fi
