@@ -61,7 +61,7 @@ Partial Class ReconciliationForm
         '
         'btnRCExport
         '
-        Me.btnRCExport.DialogResult = System.Windows.Forms.DialogResult.OK
+        Me.btnRCExport.DialogResult = System.Windows.Forms.DialogResult.None
         Me.btnRCExport.FlatStyle = System.Windows.Forms.FlatStyle.Popup
         Me.btnRCExport.Location = New System.Drawing.Point(708, 435)
         Me.btnRCExport.Name = "btnRCExport"
@@ -76,7 +76,7 @@ Partial Class ReconciliationForm
         '
         'btnRCHTML
         '
-        Me.btnRCHTML.DialogResult = System.Windows.Forms.DialogResult.OK
+        Me.btnRCHTML.DialogResult = System.Windows.Forms.DialogResult.None
         Me.btnRCHTML.FlatStyle = System.Windows.Forms.FlatStyle.Popup
         Me.btnRCHTML.Location = New System.Drawing.Point(606, 435)
         Me.btnRCHTML.Name = "btnRCHTML"

@@ -71,9 +71,9 @@ Public Class frmMemoDescription
         dico = New Collection()
         For knk_3 As Integer = 0 To words.Count - 1
             Try
-                ' A word is dropped when it appears followed by a comma in the exclusion list, so
-                ' the list must end each entry with a comma.
-                If InStr(Esc, words(knk_3).ToUpper & ",") = 0 Then
+                ' A word is dropped when it is a whole entry of the exclusion list, so the list must
+                ' end each entry with a comma.
+                If InStr("," & Esc, "," & words(knk_3).ToUpper & ",") = 0 Then
                     ' The word is also the key, so a repeated word throws on Add and the empty
                     ' Catch drops it. Each search word is counted once.
                     dico.Add(words(knk_3), words(knk_3))
@@ -84,6 +84,7 @@ Public Class frmMemoDescription
 
         'sui dati legge, conta e imposta rating
         Rating = 0
+        _PercentRating = 0
         For knk_3 As Integer = 0 To Descriptions.Rows.Count - 1
 
             Dim Punteggio As Integer = 0
@@ -109,7 +110,7 @@ Public Class frmMemoDescription
         If Rating > 0 Then
             ' Rounds the match share up, e.g. 2 of 3 words gives 66.67, so 67, while 3 of 3 stays
             ' 100. It runs only when Rating is above 0, so dico.Count is at least 1 here; with no
-            ' match the percentage keeps its previous value.
+            ' match the percentage stays 0.
             _PercentRating = Int(Rating / dico.Count * 100 + 0.999999999)
         End If
 
