@@ -352,8 +352,8 @@ Partial Class CustomerSearchForm
         Email.AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
         gridCustomers.Columns.Add(Email)
         '-------------------------------------------------------------------------
-        Currency.DataPropertyName = Translation.SIE_Lettura("Currency")
-        Currency.HeaderText = "Cur."
+        Currency.DataPropertyName = "Currency"
+        Currency.HeaderText = Translation.SIE_Lettura("Currency")
         Currency.Name = "E"
         Currency.AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
         gridCustomers.Columns.Add(Currency)
@@ -443,9 +443,9 @@ Partial Class CustomerSearchForm
         ' Rows with an empty Customer are left out of the view.
         DV.RowFilter = "Customer <> ''"
         gridCustomers.DataSource = DV
-        ' Sorting through the grid orders the bound view, so this column sets the order shown. The
-        ' index counts from 0, as in Load.
-        gridCustomers.Sort(gridCustomers.Columns(_SearchColumn), System.ComponentModel.ListSortDirection.Ascending)
+        ' Sorting through the grid orders the bound view, so this column sets the order shown:
+        ' search column 1 is grid column 0 (Customer), 2 is grid column 1 (Email).
+        gridCustomers.Sort(gridCustomers.Columns(_SearchColumn - 1), System.ComponentModel.ListSortDirection.Ascending)
 
     End Sub
     ''' <summary>
@@ -455,16 +455,18 @@ Partial Class CustomerSearchForm
     Private Sub SearchField_TextChanged(sender As Object, e As EventArgs) Handles searchTextBox.TextChanged
         DV = New DataView(DTCustomSercher)
         Dim Rows() As DataRow = Nothing
+        ' [ ] and * are wildcards of the LIKE pattern: each is put in brackets to stand for itself.
+        Dim Testo As String = System.Text.RegularExpressions.Regex.Replace(searchTextBox.Text.Trim.Replace("'", "''"), "[\[\]*]", "[$0]")
         ' Rows is filled only when _SearchColumn is 1 or 2.
         If _SearchColumn = 1 Then
             searchLabel.Text = Translation.SIE_Lettura("SIE_Customer")
             ' Quotes are doubled so the typed text stays inside the quoted literal of the Select
             ' expression. For example, O'Brien becomes O''Brien. Trim drops outer spaces, so they
             ' never reach the pattern.
-            Rows = DTCustomSercher.Select("Customer like '%" & searchTextBox.Text.Trim.Replace("'", "''") & "%'")
+            Rows = DTCustomSercher.Select("Customer like '%" & Testo & "%'")
         ElseIf _SearchColumn = 2 Then
             searchLabel.Text = Translation.SIE_Lettura("SIE_eMail")
-            Rows = DTCustomSercher.Select("Email like '%" & searchTextBox.Text.Trim.Replace("'", "''") & "%'")
+            Rows = DTCustomSercher.Select("Email like '%" & Testo & "%'")
         End If
         ' Copy then Clear keeps the column schema, which ImportRow needs to bring matching rows
         ' across.
@@ -491,7 +493,7 @@ Partial Class CustomerSearchForm
     Private Sub dgCSCustomers_MouseDoubleClick(sender As Object, e As MouseEventArgs) Handles gridCustomers.MouseDoubleClick
         ' Only a data row counts. PerformClick raises the button's Click, and its DialogResult of
         ' OK closes the dialog with OK.
-        If gridCustomers.CurrentCell.RowIndex > -1 Then
+        If gridCustomers.CurrentCell?.RowIndex > -1 Then
             selectButton.PerformClick()
         End If
     End Sub

@@ -327,6 +327,8 @@ Public Class DescriptionsForm
 
             ' Converts the sorted grid index into the matching DataTable row before deleting.
             Dim row As Integer = dsf(dgDSDescriptions, rig, 0)
+            ' With no row in the list there is nothing to delete.
+            If row = -1 Then Exit Sub
 
             Descriptions.Rows(row).Delete()
             Call Save()

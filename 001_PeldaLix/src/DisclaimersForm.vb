@@ -157,7 +157,8 @@ Public Class DisclaimersForm
         RowGestion(True)
     End Sub
     Private Sub btnMoodifica_Click(sender As Object, e As EventArgs) Handles btnDCModify.Click
-        RowGestion(False)
+        ' -1 means no row is chosen (none reselected after a cancelled new row), so there is nothing to edit.
+        If rig > -1 Then RowGestion(False)
     End Sub
     Private Sub RowGestion(_New As Boolean)
 
@@ -243,13 +244,16 @@ Public Class DisclaimersForm
 
             ' Maps the sorted grid row to its table row through the key column.
             Dim n_row As Integer = AppGlobals.dsf(dgDCDisclaimer, rig, 0)
+            ' With no row in the list or none chosen there is nothing to delete.
+            If n_row = -1 Then Exit Sub
             Disclaimers.Rows(n_row).Delete()
             Save()
-            ' Keeps the selection within range after a row is removed.
+            ' Keeps the selection within range after a row is removed; with the last row gone none
+            ' is selected.
             If rig > Disclaimers.Rows.Count - 1 Then
                 rig = Disclaimers.Rows.Count - 1
             End If
-            dgDCDisclaimer.Rows(rig).Selected = True
+            If rig > -1 Then dgDCDisclaimer.Rows(rig).Selected = True
         End If
     End Sub
     Private Sub DGDescriptions_MouseDoubleClick(sender As Object, e As MouseEventArgs) Handles dgDCDisclaimer.MouseDoubleClick

@@ -193,7 +193,7 @@ Partial Public Class NewRowForm
             ' The default password is set only for new users, so editing a user keeps its stored
             ' password.
             If _New Then
-                _DR.Item(2) = definizioneCryptazione("12345678", "")   'imposta password di default
+                _DR.Item(2) = definizioneCryptazione(_Password, "")   'imposta password di default
             End If
             _DR.Item(3) = ckGRAdmin.Checked
             _DR.Item(4) = IIf(ckGRAdmin.Checked, tbl_usr_adm, "No")

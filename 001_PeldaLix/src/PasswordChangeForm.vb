@@ -156,6 +156,9 @@ Partial Public Class PasswordChangeForm
     Private Sub txtRipetiNuovaPWD_TextChanged(sender As Object, e As EventArgs) Handles txtRipetiNuovaPWD.TextChanged
         If txtRipetiNuovaPWD.Text.Length = txtNuovaPWD.Text.Length Then
             btnAbilitate()
+        Else
+            ' A confirmation of another length differs from the new password.
+            btnConferma.Enabled = False
         End If
     End Sub
 

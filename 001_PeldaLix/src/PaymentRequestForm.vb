@@ -1135,7 +1135,7 @@ Public Class PaymentRequestForm
 
                     'Testatina del report
                     Translation.SIE_ParametriAdd = StripeKeyComboBox.Text
-                    Translation.SIE_ParametriAdd = Now.Date.ToString.Substring(0, 10)
+                    Translation.SIE_ParametriAdd = Now.Date.ToShortDateString
 
                     Dim MexTile As String = Translation.SIE_Lettura(GotoSwapLoop.ReportTitleKey)
 
@@ -1175,7 +1175,7 @@ Public Class PaymentRequestForm
 
                     'Testatina del report
                     Translation.SIE_ParametriAdd = StripeKeyComboBox.Text
-                    Translation.SIE_ParametriAdd = Now.Date.ToString.Substring(0, 10)
+                    Translation.SIE_ParametriAdd = Now.Date.ToShortDateString
 
                     .Tile = Translation.SIE_Lettura(GotoSwapLoop.ReportTitleKey)
 
@@ -1360,6 +1360,7 @@ Public Class PaymentRequestForm
             FileClose(1)
 
         Catch ex As Exception
+            FileClose(1)
             MessageBox.Show(ex.Message)
         End Try
 

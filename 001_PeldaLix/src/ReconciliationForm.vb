@@ -73,13 +73,13 @@ Partial Public Class ReconciliationForm
         For I As Integer = 0 To dgRCReconciliation.Rows.Count - 1
             line = ""
             For J As Integer = 0 To dgRCReconciliation.Columns.Count - 1
-                ' The first cell is quoted and ends with ';', later cells end with ','; its commas
-                ' become Chr(254) until the file is rewritten.
+                ' The first cell is quoted; every cell ends with ';', as the titles do. The first
+                ' cell's commas become Chr(254) until the file is rewritten.
                 If J = 0 Then
                     ' PROCEDO AL CAMBIO DELLA COSTANTE DI SPERATORE PER SOSTITUIRE ","
                     line = "'" & dgRCReconciliation.Rows(I).Cells(J).Value.ToString.Replace(",", Chr(254)) & "';"
                 Else
-                    line = line + dgRCReconciliation.Rows(I).Cells(J).Value.ToString + ","
+                    line = line + dgRCReconciliation.Rows(I).Cells(J).Value.ToString + ";"
                 End If
             Next J
 
@@ -107,9 +107,8 @@ Partial Public Class ReconciliationForm
         lDataGridToHTML.mColumnTitles = lColumnTitles
         Translation.SIE_ParametriAdd = PaymentRequestForm.StripeKeyComboBox.Text
 
-        ' First 10 characters of the current-culture date-time string, the whole date for a
-        ' 10-character format such as dd/MM/yyyy.
-        Translation.SIE_ParametriAdd = Now.Date.ToString.Substring(0, 10)
+        ' Today's date in the current culture's short format.
+        Translation.SIE_ParametriAdd = Now.Date.ToShortDateString
 
         lDataGridToHTML.mFolderName = CStr(Translation.SIE_Lettura("SIE_Estrazioni")) 'directory
         lDataGridToHTML.SaveToHTML()

@@ -100,7 +100,8 @@ Public Class SummaryForm
         End If
 
         ' The initial focus goes to the cancel button instead of OK.
-        brnSMGoBack.Focus()
+        ' Focus has no effect before the window is shown; the active control takes it when shown.
+        Me.ActiveControl = brnSMGoBack
 
         ' The timer is started only when at least one required field is empty, so a complete
         ' summary shows no flashing.

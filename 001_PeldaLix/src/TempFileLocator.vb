@@ -8,7 +8,7 @@ Public Class TempFileLocator
     Public Sub New()
         If _TmpFilePath = "" Then
             Try
-                _TmpFilePath = Application.UserAppDataPath & "PeldaLix19115.txt"
+                _TmpFilePath = Path.Combine(Application.UserAppDataPath, "PeldaLix19115.txt")
             Catch ex As Exception
                 _TmpFilePath = Path.GetTempPath & "PeldaLix19115.txt"
             End Try

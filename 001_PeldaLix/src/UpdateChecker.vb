@@ -23,7 +23,8 @@ Public Class UpdateChecker
     End Sub
 
     Public Sub SIE_Scaricamento()
-        Dim FileDownload As String = System.IO.Path.GetTempPath & DownloadFileName
+        ' Only the file name part of what the service names, so the download stays in the temp folder.
+        Dim FileDownload As String = System.IO.Path.GetTempPath & System.IO.Path.GetFileName(DownloadFileName)
         Dim Dwl As New PeldaLix.frmDownload
 
         Dwl.Show()
@@ -39,7 +40,7 @@ Public Class UpdateChecker
         My.Computer.Network.DownloadFile(URL_Download, FileDownload)
 
         If Dir(FileDownload) <> "" Then
-            Shell("cmd /C """ & FileDownload & """ /SILENT", AppWinStyle.NormalFocus)
+            Process.Start(FileDownload, "/SILENT")
             Dwl.Visible = False
             Dwl.Dispose()
             Dwl.Visible = False

@@ -168,7 +168,8 @@ Public Class UserManagementForm
     End Sub
 
     Private Sub dgUtUtenti_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgUtUtenti.CellClick
-        rig = e.RowIndex
+        ' A click on a column header (row -1) keeps the chosen row.
+        If e.RowIndex > -1 Then rig = e.RowIndex
     End Sub
 
     Private Sub Save()
@@ -258,10 +259,11 @@ Public Class UserManagementForm
                 irow = 0
             End If
 
-            dgUtUtenti.Rows(irow).Selected = True
+            If dgUtUtenti.Rows.Count > 0 Then dgUtUtenti.Rows(irow).Selected = True
             rig = irow
 
             btnEnabled()
+            .Dispose()
 
         End With
     End Sub

@@ -177,6 +177,28 @@ Public Class PaymentTests
     End Sub
 
     <Fact>
+    Public Sub CustomerSearch_SortedBySearchedField_ShowsCurrency_TakesBracketsAndEmptyList()
+        Finestra()
+        For Each C In {({"Bruno Neri", "a@example.it", "USD"}), ({"Anna Verdi", "z@example.it", "EUR"})}
+            F.CustomerTextBox.Text = C(0) : F.EmailTextBox.Text = C(1) : F.LanguageComboBox.Text = "Italiano" : F.CurrencyComboBox.Text = C(2)
+            Clicca(F.Button2)
+        Next
+        Dim Primi As New List(Of String)
+        For Each Bottone In {F.CustomerClearButton, F.EmailClearButton}
+            Dialogs.Answering(Sub() Clicca(Bottone), DialogResult.Cancel,
+                Sub(Frm)
+                    Dim Cs = DirectCast(Frm, CustomerSearchForm)
+                    Primi.Add(Cs.gridCustomers.Rows(0).Cells("C").Value & " " & Cs.gridCustomers.Rows(0).Cells("E").Value)
+                    ' Brackets and * stand for themselves; a double click on the empty list picks nothing.
+                    Cs.searchTextBox.Text = "[x*"
+                    Assert.Equal(0, Cs.gridCustomers.Rows.Count)
+                    Chiama(Cs.gridCustomers, "OnMouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0))
+                End Sub)
+        Next
+        Assert.Equal({"Anna Verdi EUR", "Bruno Neri USD"}, Primi)
+    End Sub
+
+    <Fact>
     Public Sub VatNumberOnFile_Warns()
         Finestra()
         F.CustomerTextBox.Text = "Mario Rossi" : F.EmailTextBox.Text = "mario@example.it" : F.VatTextBox.Text = "IT01234567890"
@@ -265,6 +287,28 @@ Public Class PaymentTests
         Assert.Equal("", F.DisclaimerTextBox.Text)
         Dialogs.Answering(Sub() Clicca(F.DisclaimerButton), DialogResult.OK, Sub(Frm) Scegli(DirectCast(Frm, DisclaimersForm).dgDCDisclaimer, DirectCast(Frm, DisclaimersForm).btnDCSelect))
         Assert.Equal("Payment due in 30 days", F.DisclaimerTextBox.Text)
+    End Sub
+
+    <Fact>
+    Public Sub DescriptionsAndDisclaimers_LastRowDeleted_NoneChosen_NothingHappens()
+        Finestra()
+        Using D As New DescriptionsForm
+            Dialogs.Answering(Sub() D.Show(), DialogResult.OK, Riga("Canone", "EUR", "30"))
+            Attendi()
+            Dialogs.Answering(Sub() Clicca(D.btnDSDelete), DialogResult.Yes)
+            Dialogs.Answering(Sub() Clicca(D.btnDSDelete), DialogResult.Yes)
+        End Using
+        Using D As New DisclaimersForm
+            Dialogs.Answering(Sub() D.Show(), DialogResult.OK, Riga("Pagamento a 30 giorni", "Italiano"))
+            Attendi()
+            ' A cancelled new row leaves none chosen: Modify opens nothing.
+            Dialogs.Answering(Sub() Clicca(D.btnDCNew), DialogResult.Cancel)
+            Assert.Empty(Dialogs.Answering(Sub() Clicca(D.btnDCModify)))
+            Chiama(D.dgDCDisclaimer, "OnCellClick", New DataGridViewCellEventArgs(1, 0))
+            Dialogs.Answering(Sub() Clicca(D.btnDCDelete), DialogResult.Yes)
+            Dialogs.Answering(Sub() Clicca(D.btnDCDelete), DialogResult.Yes)
+        End Using
+        Assert.Equal(0L, Campo("SELECT (SELECT COUNT(*) FROM DESCRIPTIONS) + (SELECT COUNT(*) FROM Disclaimers)"))
     End Sub
 
     ''' <summary>Types in the rapid-input grid and leaves it, as the user does.</summary>

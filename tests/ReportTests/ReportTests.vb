@@ -93,6 +93,8 @@ Public Class ReportTests
         Dim Export() As String = File.ReadAllLines(Path.GetTempPath() & "\data.csv")
         Assert.Equal(3, Export.Length)
         Assert.StartsWith("'" & Pagamenti(0) & "';", Export(1))
+        ' Every row has as many fields as the titles, all parted by ';'.
+        Assert.Equal(Export(0).Split(";"c).Length, Export(1).Split(";"c).Length)
         Assert.Contains(Pagamenti(1), Pagina(Path.Combine(Path.GetTempPath(), Translation.SIE_Lettura("SIE_Estrazioni")), Prima))
         ' Both files are opened with the system, the export as the file just written.
         Dim Aperto = Browser.Opened(Aperti, 2)

@@ -85,6 +85,8 @@ Public Class UserTests
                                           Clic(Frm, "btnUTDelete")
                                           Clic(Frm, "btnUTModify")
                                           Riga(Frm, 1)
+                                          ' A click on a column header (row -1, as Windows reports it) keeps row 1 chosen.
+                                          Frm.GetType().GetMethod("dgUtUtenti_CellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Frm, {Nothing, New DataGridViewCellEventArgs(1, -1)})
                                           Clic(Frm, "btnUTDelete")
                                       End Sub, DialogResult.Yes)
         Frm.Close()
@@ -124,6 +126,9 @@ Public Class UserTests
             Assert.False(P.btnConferma.Enabled)
             P.txtRipetiNuovaPWD.Text = "nuova1234"
             Assert.True(P.btnConferma.Enabled)
+            ' A character more in the confirmation no longer matches.
+            P.txtRipetiNuovaPWD.Text = "nuova12345"
+            Assert.False(P.btnConferma.Enabled)
             ' The eye buttons show the typed password and hide it again.
             P.btnAperto2.PerformClick()
             Assert.Equal(ChrW(0), P.txtNuovaPWD.PasswordChar)
