@@ -100,12 +100,14 @@ Public Class Crypto
 
     Function EncryptText(ByVal strText As String, ByVal strKey As String) As String
         mChiave = strKey
+        mChiaveIV = ""
         ScriviChiave()
         Return Encrypt(strText, crKey)
     End Function
 
     Function DecryptText(ByVal strText As String, ByVal strKey As String) As String
         mChiave = strKey
+        mChiaveIV = ""
         ScriviChiave()
         Return Decrypt(strText, crKey)
     End Function
@@ -123,12 +125,14 @@ Public Class Crypto
 
     Function SIE_EncryptText(ByVal strText As String, ByVal strKey As String) As String
         mChiave = strKey
+        mChiaveIV = ""
         ScriviChiave()
         Return Encrypt(strText, crKey)
     End Function
 
     Function SIE_DecryptText(ByVal strText As String, ByVal strKey As String) As String
         mChiave = strKey
+        mChiaveIV = ""
         ScriviChiave()
         Return Decrypt(strText, crKey)
     End Function
@@ -161,7 +165,7 @@ Public Class Crypto
             cStream.FlushFinalBlock()
             strEncrypted = Convert.ToBase64String(ms.ToArray)
         Catch ex As Exception
-            strEncrypted = ex.Message
+            Throw
         End Try
         Return strEncrypted
     End Function

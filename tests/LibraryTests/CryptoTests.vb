@@ -24,6 +24,19 @@ Public Class CryptoTests
     End Sub
 
     <Fact>
+    Public Sub SIE_EncryptText_KeyGivenAfterAnotherKeyOrKeySet_IsUsed()
+        For Each C In {New ValvaDor.Crypto(), New ValvaDor.Crypto With {.Tipo = 1}}
+            C.SIE_EncryptText(Testo, "Chiave01")
+            Assert.Equal(Testo, New ValvaDor.Crypto().SIE_DecryptText(C.SIE_EncryptText(Testo, "Chiave02"), "Chiave02"))
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub SIE_EncryptText_KeyOfMoreThanEightBytes_Throws()
+        Assert.ThrowsAny(Of Exception)(Function() New ValvaDor.Crypto().SIE_EncryptText(Testo, "Città-01"))
+    End Sub
+
+    <Fact>
     Public Sub SIE_EncryptTextSK_RoundTrip()
         Dim cifrato = New ValvaDor.Crypto().SIE_EncryptTextSK(Testo)
         Assert.NotEqual(Testo, cifrato)
