@@ -113,7 +113,7 @@ Public Class Zip
                     ' OpenMode.Output truncates the log, so only the last failure message is kept.
                     FileOpen(77, DirDestinazione & ConfigStrings.LogName, OpenMode.Output, OpenAccess.Write)
                     Dim msg As String = ex.Message
-                    Write(77, msg, OpenMode.Output)
+                    Write(77, msg)
                     FileClose(77)
                 End Try
             End If
