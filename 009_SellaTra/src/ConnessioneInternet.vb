@@ -27,7 +27,7 @@ Public Class ConnessioneInternet
     Private Const INTERNET_CONNECTION_CONFIGURED As Long = &H40
 
     Private sNumeConnessionePredefinita As String
-    Private ConnessionePreesistente As Boolean
+    Private ConnessionePreesistente As Boolean = True
 
     WriteOnly Property NumeConnessionePredefinita() As String
         Set(ByVal value As String)
@@ -91,6 +91,7 @@ Public Class ConnessioneInternet
             ' A successful request to ResourceStrings.abw counts as already online; any exception
             ' means dialing is needed.
             response = HttpWebRequest.Create(ResourceStrings.abw).GetResponse
+            response.Close()
 
             ' Recorded so Disconnect leaves up a line this class did not open.
             ConnessionePreesistente = True
@@ -121,7 +122,7 @@ Public Class ConnessioneInternet
 
         Dim ras As New RASDisplay
 
-        ' The flag starts False, so calling Disconnect before any Connessione read also hangs up.
+        ' The flag starts True, so Disconnect hangs up only a line that Connessione dialed.
         If ConnessionePreesistente = False Then
 
             ras.Disconnect()

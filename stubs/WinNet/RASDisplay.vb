@@ -22,7 +22,11 @@ Namespace Global.Dailup.RAS
             Return ERROR_CANNOT_FIND_PHONEBOOK_ENTRY
         End Function
 
+        ''' <summary>Hang-ups asked for, counted for the tests.</summary>
+        Public Shared HangUps As Integer
+
         Public Sub Disconnect()
+            HangUps += 1
         End Sub
 
     End Class
