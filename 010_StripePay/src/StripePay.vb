@@ -92,8 +92,7 @@ Public Class StripePay
 
         Try
             With SIE_PaymentParameters
-                .SIE_TypePayment = PaymentParameters.TypePayment.Normal
-                If .SIE_TypePayment = PaymentParameters.TypePayment.Normal Then
+                If .SIE_TypePayment <> PaymentParameters.TypePayment.Invoice Then
                     InvoiceId = stripe.SendInvoice(.SIE_Customer_Email, CDec(.SIE_Amount), .SIE_Currency, .SIE_Description, True)
                 ElseIf .SIE_TypePayment = PaymentParameters.TypePayment.Invoice Then
                     stripe.CustomerID = .SIE_CustomerID

@@ -41,12 +41,18 @@ Public Class StripePayTests
         Assert.StartsWith("cus_", o.SIE_CustomerID)
     End Sub
 
-    <Fact>
-    Public Sub GeneratePayNowEmailLink_GivesPaymentAndCustomer()
-        Dim sp = NewPay(PaymentParameters.TypePayment.Normal)
+    <Theory>
+    <InlineData(PaymentParameters.TypePayment.Normal)>
+    <InlineData(PaymentParameters.TypePayment.Invoice)>
+    <InlineData(PaymentParameters.TypePayment.Radar)>
+    Public Sub GeneratePayNowEmailLink_GivesPaymentAndCustomer(type As PaymentParameters.TypePayment)
+        Dim sp = NewPay(type)
         Assert.True(sp.SIE_GeneratePayNowEmailLink(), sp.SIE_Errors.SIE_Error)
         Assert.StartsWith("in_", sp.SIE_ParametersOutput.SIE_PaymentID)
         Assert.StartsWith("cus_", sp.SIE_ParametersOutput.SIE_CustomerID)
+        ' Only an invoice carries the customer's data; the caller's type stays as it set it.
+        Assert.Equal(type = PaymentParameters.TypePayment.Invoice, File.ReadAllText(Store).Contains("Rossi Srl"))
+        Assert.Equal(type, sp.SIE_PaymentParameters.SIE_TypePayment)
     End Sub
 
     <Fact>
