@@ -40,6 +40,7 @@ Public Class StripePay
             Return False
         End If
 
+        invoice = Nothing
         Try
             With SIE_PaymentParameters
                 If .SIE_TypePayment = PaymentParameters.TypePayment.Normal Then

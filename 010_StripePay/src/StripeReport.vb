@@ -79,7 +79,7 @@ Public Class StripeReport
         Dim bresult As Boolean = stripe.WritePaymentToCSV(report, Path.GetTempPath() & ExternalStrings.CsvFileName)
 
         If bresult = True Then
-            SIE_ParametersOutput.SIE_ReportFile = Path.GetTempPath() & ExternalStrings.ReportFileName
+            SIE_ParametersOutput.SIE_ReportFile = Path.GetTempPath() & ExternalStrings.CsvFileName
         Else
             ' An empty string, not Nothing, marks a failed export.
             SIE_ParametersOutput.SIE_ReportFile = ""
