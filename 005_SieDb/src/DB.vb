@@ -72,7 +72,7 @@ Public Class DB
 
         End Set
     End Property
-    ReadOnly Property SIE_myConnTypenAME As DB.SIE_myConnDBType
+    ReadOnly Property SIE_myConnTypenAME As String
         Get
             Return providerName
         End Get
@@ -332,7 +332,7 @@ Public Class DB
             cmd.ExecuteNonQuery()
             strret = CStr(cmd.Parameters("@RetVal").Value)
         Catch ex As Exception
-            Stop
+            Throw
         End Try
         Return strret
     End Function
@@ -371,14 +371,15 @@ Public Class DB
         End Try
         Return val
     End Function
-    Function SIE_LeggiDataReader(ByVal TestoQuery As String, Optional Messaggio As String = "") As DbDataReader
+    Function SIE_LeggiDataReader(ByVal TestoQuery As String, Optional ByRef Messaggio As String = "") As DbDataReader
         If providerName = "" Then
             Messaggio = "Manca selezione tipo DB"
             Return Nothing
         End If
         Dim cmd As DbCommand = Nothing
         Try
-            If Not Trans Is Nothing Then
+            cmd = factory.CreateCommand()
+            If Not Trans Is Nothing AndAlso Trans.Connection Is _myConn Then
 
                 cmd.Transaction = Trans
 
@@ -387,7 +388,6 @@ Public Class DB
 
         End Try
         Try
-            cmd = factory.CreateCommand()
             cmd.CommandText = TestoQuery
             cmd.Connection = _myConn
             Dim Rs As DbDataReader = cmd.ExecuteReader()
@@ -465,6 +465,11 @@ Public Class DB
             End If
             Try
                 _trans = _myConn.BeginTransaction
+                If FlagNuovo Then
+                    _DA.InsertCommand.Transaction = _trans
+                Else
+                    _DA.UpdateCommand.Transaction = _trans
+                End If
                 _DA.ContinueUpdateOnError = False
                 _DA.Update(DT)
                 If FlagNuovo Then
@@ -519,6 +524,7 @@ Public Class DB
 
             Dim _Conn As DbConnection = _myConn
             Trans = _Conn.BeginTransaction
+            Try
             Dim _DA As DbDataAdapter = SIE_CreaaDataAdapter(QuerySelezione)
             _DA.SelectCommand.Transaction = Trans
 
@@ -538,7 +544,6 @@ Public Class DB
 
             End If
 
-            Try
                 _DA.ContinueUpdateOnError = False
 
                 _DA.Update(DT)

@@ -22,6 +22,7 @@ Public Class DBTests
     <Fact>
     Public Sub ConnectionTypeFromStringThenOpenAndClose()
         Assert.Equal(DB.SIE_myConnDBType.SQLite, Db.SIE_myConnType)
+        Assert.Equal("Mono.Data.Sqlite", Db.SIE_myConnTypenAME)
         Assert.Equal(DB.SIE_myConnDBType.SQL, Db(New Mono.Data.Sqlite.SqliteConnection("Data Source=x;Initial Catalog=y;Version=3")))
         Apri()
         Assert.Equal(ConnectionState.Open, Db.SIE_Connection.State)
@@ -123,6 +124,7 @@ Public Class DBTests
         Msg = ""
         Assert.Null(Db.SIE_LeggiCampo("SELECT X FROM NOTABLE", Msg))
         Assert.NotEqual("", Msg)
+        Assert.ThrowsAny(Of Exception)(Function() Db.SIE_Stored("sp_prova", "x"))
         Dim Nuovo As New DB
         Assert.False(Nuovo.SIE_OpenConn(Msg))
         Assert.Equal("Manca selezione tipo DB", Msg)
