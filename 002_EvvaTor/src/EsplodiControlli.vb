@@ -55,7 +55,7 @@ Public Class EsplodiControlli
             For Each CntrlBase As Control In CollCntrl
                 For Each Cntrl As Control In CntrlBase.Controls
                     If Tipo > -1 Then
-                        If TypeOf (Cntrl) Is GroupBox Or TypeOf (Cntrl) Is GroupBox Then
+                        If TypeOf (Cntrl) Is GroupBox Or (TypeOf (Cntrl) Is Panel And Not TypeOf (Cntrl) Is TabPage) Then
                             CollCntrl.Add(Cntrl)
                             If Tipo = TipoControllo.TipoTutti Then
                                 ' Results are keyed by Name. A second control with the same Name
@@ -103,8 +103,9 @@ Public Class EsplodiControlli
                                     End If
                                 Next
                             End If
+                            GoTo Salta
                         ElseIf TypeOf (Cntrl) Is TabPage Then
-                            CollCntrl.Add(Cntrl)
+                            If Not CollCntrl.Cast(Of Control).Contains(Cntrl) Then CollCntrl.Add(Cntrl)
                             If Tipo = TipoControllo.TipoTutti Then
                                 CollCntrlBox.Add(Cntrl, Cntrl.Name)
                             Else
@@ -214,7 +215,7 @@ Salta:
                             End If
                         End If
                     Else
-                        If TypeOf (Cntrl) Is GroupBox Or TypeOf (Cntrl) Is GroupBox Then
+                        If TypeOf (Cntrl) Is GroupBox Or (TypeOf (Cntrl) Is Panel And Not TypeOf (Cntrl) Is TabPage) Then
                             CollCntrl.Add(Cntrl)
                             If Tipo = TipoControllo.TipoTutti Then
                                 CollCntrlBox.Add(Cntrl, Cntrl.Name)

@@ -21,4 +21,24 @@ Public Class EsplodiControlliTests
             Assert.Equal("frm,pag,grp", Nomi(ec.EsplodoControlli(ctl, EvvaTor.EsplodiControlli.TipoControllo.TipoContenitore)))
         End Using
     End Sub
+
+    <Fact>
+    Public Sub EsplodoControlli_PanelsTabControlFilterAndContainerPath()
+        ' Form > Panel (txtC), TabControl > TabPage (txtB)
+        Using f As New Form With {.Name = "frm"}
+            Dim pnl As New Panel With {.Name = "pnl"}
+            pnl.Controls.Add(New TextBox With {.Name = "txtC"})
+            Dim pag As New TabPage With {.Name = "pag"}
+            pag.Controls.Add(New TextBox With {.Name = "txtB"})
+            Dim tab As New TabControl With {.Name = "tab"}
+            tab.TabPages.Add(pag)
+            f.Controls.AddRange({pnl, tab})
+            Dim ec As New EvvaTor.EsplodiControlli
+            Dim ctl As Control = f
+            Assert.Equal("txtC,txtB", Nomi(ec.EsplodoControlli(ctl)))
+            Assert.Equal("txtC,txtB", Nomi(ec.EsplodoControlli(ctl, EvvaTor.EsplodiControlli.TipoControllo.TipoTextBox)))
+            Assert.Equal("tab", Nomi(ec.EsplodoControlli(ctl, EvvaTor.EsplodiControlli.TipoControllo.TipoTabControl)))
+            Assert.Equal("frm,pnl,tab,pag", Nomi(ec.EsplodoControlli(ctl, EvvaTor.EsplodiControlli.TipoControllo.TipoPercorsoContenitori)))
+        End Using
+    End Sub
 End Class
