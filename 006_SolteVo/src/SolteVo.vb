@@ -262,7 +262,7 @@ Partial Public Class SolteVo
     Public Shared Function ZALVIRIOFunra(ByVal V As Object, Lun As Integer, Optional NumeroDecimali As Integer = 0) As String
         Dim Ss As String
         If NumeroDecimali = 0 Then
-            Ss = ResourceStrings.DecodedKeyD.Substring(0, NumeroDecimali)
+            Ss = ResourceStrings.DecodedKeyD.Substring(0, Lun)
         Else
             ' The mask is Lun characters long: for Lun 10 and 2 decimals, St has 3 characters and
             ' 7 padding characters precede it. Lun must exceed NumeroDecimali, or Substring

@@ -9,7 +9,7 @@ char *xOxOOOxOOOOlxlOOxlOOxOOOOlx(void) { return strdup(""); }
 char *xOxOOOxOOOOlxOOOOlxlOOxOOOOlx(void) { return strdup("''"); }
 /* DecodedKeyC: the SolteVo form's Name. */
 char *xOxOOOxOOOOlxxOxOOOxlOOxOOOOlx(void) { return strdup("SolteVo"); }
-/* DecodedKeyD: integer mask of ZALVIRIOFunra (cut to the number of decimals). */
+/* DecodedKeyD: integer mask of ZALVIRIOFunra with no decimals (cut to the field length). */
 char *xOxOOOxOOOOlxlOlxlOOxOOOOlx(void) { return strdup("##############################"); }
 /* DecimalFormatDigits: decimal digits of the ZALVIRIOFunra mask. */
 char *xOxOOOxOOOOlxlllxlOOxOOOOlx(void) { return strdup("000000000000000"); }

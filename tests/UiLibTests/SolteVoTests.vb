@@ -5,6 +5,7 @@ Public Class SolteVoTests
         Threading.Thread.CurrentThread.CurrentCulture = Globalization.CultureInfo.InvariantCulture
         Assert.Equal("   12.50", SolteVo.SolteVo.ZALVIRIOFunra(12.5, 8, 2))
         Assert.Equal("00012.50", SolteVo.SolteVo.ZALVIRIOFunraz(12.5, 8, 2))
+        Assert.Equal("   12", SolteVo.SolteVo.ZALVIRIOFunra(12.4, 5))
         Assert.Equal(1234.56, SolteVo.SolteVo.ZALVIRIOFunViaPunti("1.234,56"))
         Assert.Equal("1,13", SolteVo.SolteVo.ZALVIRIOFunFormattaTotali(1.125))
         Assert.Equal("'l''auto'", SolteVo.SolteVo.ZALVIRIO_fnNormString("l'auto"))
