@@ -32,6 +32,7 @@ Public Class Configuratore
     Public WriteOnly Property SIE_Connessione As DbConnection
         Set(value As DbConnection)
             _mycon = value
+            _strConn = value.ConnectionString
             ' Me.ConnectionType is set by SIE_myConnType, so assign that property first or
             ' Database gets Nothing as its type.
             Database.SIE_myConnType = Me.ConnectionType
@@ -51,6 +52,7 @@ Public Class Configuratore
 
     Private Sub Configuratore_Load(sender As Object, e As EventArgs) Handles Me.Load
         ConfCol = New ConfigurazioneColori
+        ConfCol.ZALVIRIO_myConnType = Me.ConnectionType
         ' Set before SIE_Carica; if SIE_UserID was never assigned it is 0.
         ConfCol.ZALVIRIO_UserID = _UserID
         ConfCol.ZALVIRIO_Carica()

@@ -70,6 +70,7 @@ Public Class ConfigurazioneColori
     Public WriteOnly Property ZALVIRIO_Connessione As Common.DbConnection
         Set(ByVal value As Common.DbConnection)
             AppState._mycon = value
+            AppState._strConn = value.ConnectionString
             AppState.Database.SIE_myConnType = ConnectionType
             AppState.Database.SIE_Connection = AppState._mycon
         End Set
@@ -315,8 +316,12 @@ Public Class ConfigurazioneColori
     Public Sub ZALVIRIO_SalvaColori()
         Dim SQL As String
 
-        ' FlagNuovo is set only by ZALVIRIO_Carica and starts as False. Without a load first,
-        ' the UPDATE is built. After an INSERT it stays True until the next load.
+        ' FlagNuovo is read again from the table, so a save without a load first, or one after
+        ' an INSERT, builds the statement that fits the stored row.
+        OpenConn()
+        Dim RS As DataTable = AppState.Database.SIE_LeggiTab(UiStrings.SqlLeggiColori & CStr(_UserId), "")
+        CloseConn()
+        FlagNuovo = IsNothing(RS) OrElse RS.Rows.Count = 0
         If FlagNuovo Then
             SQL = UiStrings.SqlInsertParte1
             SQL = SQL & UiStrings.SqlInsertParte2
@@ -359,10 +364,10 @@ Public Class ConfigurazioneColori
     'Gestisce l'apertura e la chiusura della connessione al DB
     '**************************************************************************************************************************************************************************************
     Private Sub OpenConn()
-        ' Every load and save selects SQL and opens from AppState._strConn. The
-        ' type and connection given through ZALVIRIO_myConnType and ZALVIRIO_Connessione are
-        ' replaced here and at the next line.
-        AppState.Database.SIE_myConnType = SIE_myConnDBType.SQL
+        ' Every load and save opens from AppState._strConn, the text given through
+        ' ZALVIRIO_ConnectionString or that of ZALVIRIO_Connessione, with the type given through
+        ' ZALVIRIO_myConnType (SQL when none); a text that names its type overrides it at the next line.
+        AppState.Database.SIE_myConnType = If(ConnectionType > SIE_myConnDBType.NonSpecificata, ConnectionType, SIE_myConnDBType.SQL)
         AppState.Database.SIE_ConnectionString = AppState._strConn
         AppState.Database.SIE_OpenConn("", False)
         AppState._mycon = AppState.Database.SIE_Connection

@@ -89,4 +89,34 @@ Public Class RenveZaTests
         Assert.Equal(New RenveZa.ConfigurazioneStandard().ZALVIRIO_TestoButton.ToArgb(), Letta.ZALVIRIO_PallettePersonale.ZALVIRIO_TestoButton.ToArgb())
     End Sub
 
+    <Fact>
+    Public Sub SalvaColori_TwiceWithoutReloadAndWithoutALoad()
+        Dim Cs As String = TestDatabase.Create()
+        Dim Cc As New RenveZa.ConfigurazioneColori With {.ZALVIRIO_ConnectionString = Cs, .ZALVIRIO_UserID = 3}
+        Cc.ZALVIRIO_Carica()
+        Cc.ZALVIRIO_SalvaColori()
+        Cc.ZALVIRIO_TestoButton = Color.Red
+        Cc.ZALVIRIO_SalvaColori()
+        Dim Nuova As New RenveZa.ConfigurazioneColori With {.ZALVIRIO_ConnectionString = Cs, .ZALVIRIO_UserID = 4, .ZALVIRIO_TestoButton = Color.Blue}
+        Nuova.ZALVIRIO_SalvaColori()
+
+        Dim Letta As New RenveZa.ConfigurazioneColori With {.ZALVIRIO_ConnectionString = Cs, .ZALVIRIO_UserID = 3}
+        Assert.Equal(Color.Red.ToArgb(), Letta.ZALVIRIO_PallettePersonale.ZALVIRIO_TestoButton.ToArgb())
+        Letta.ZALVIRIO_UserID = 4
+        Assert.Equal(Color.Blue.ToArgb(), Letta.ZALVIRIO_PallettePersonale.ZALVIRIO_TestoButton.ToArgb())
+    End Sub
+
+    <Fact>
+    Public Sub ConfigurazioneColori_UsesTheConfiguredTypeAndConnection()
+        Dim Cs As String = TestDatabase.Create()
+        ' A SQLite connection text without the Version marker, so only the configured type tells it.
+        Dim Conn As Common.DbConnection = Common.DbProviderFactories.GetFactory("Mono.Data.Sqlite").CreateConnection()
+        Conn.ConnectionString = Cs.Replace("Version=3;", "")
+        Dim Cc As New RenveZa.ConfigurazioneColori With {.ZALVIRIO_myConnType = SieDb.DB.SIE_myConnDBType.SQLite, .ZALVIRIO_Connessione = Conn, .ZALVIRIO_UserID = 6}
+        Cc.ZALVIRIO_Carica()
+        Cc.ZALVIRIO_TestoButton = Color.Red
+        Cc.ZALVIRIO_SalvaColori()
+        Assert.Equal(Color.Red.ToArgb(), CInt(Righe(Cs).Rows(0)("TestoButton")))
+    End Sub
+
 End Class
