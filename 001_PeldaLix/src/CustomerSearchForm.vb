@@ -455,14 +455,14 @@ Partial Class CustomerSearchForm
     Private Sub SearchField_TextChanged(sender As Object, e As EventArgs) Handles searchTextBox.TextChanged
         DV = New DataView(DTCustomSercher)
         Dim Rows() As DataRow = Nothing
-        ' [ ] and * are wildcards of the LIKE pattern: each is put in brackets to stand for itself.
+        ' Quotes are doubled so the typed text stays inside the quoted literal of the Select
+        ' expression. For example, O'Brien becomes O''Brien. Trim drops outer spaces, so they
+        ' never reach the pattern. [ ] and * are wildcards of the LIKE pattern: each is put in
+        ' brackets to stand for itself.
         Dim Testo As String = System.Text.RegularExpressions.Regex.Replace(searchTextBox.Text.Trim.Replace("'", "''"), "[\[\]*]", "[$0]")
         ' Rows is filled only when _SearchColumn is 1 or 2.
         If _SearchColumn = 1 Then
             searchLabel.Text = Translation.SIE_Lettura("SIE_Customer")
-            ' Quotes are doubled so the typed text stays inside the quoted literal of the Select
-            ' expression. For example, O'Brien becomes O''Brien. Trim drops outer spaces, so they
-            ' never reach the pattern.
             Rows = DTCustomSercher.Select("Customer like '%" & Testo & "%'")
         ElseIf _SearchColumn = 2 Then
             searchLabel.Text = Translation.SIE_Lettura("SIE_eMail")
