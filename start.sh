@@ -3,9 +3,9 @@
 # creates the database from the shipped schema when it is missing. Runs inside Xvfb when there is no display.
 set -euo pipefail
 cd "$(dirname "$0")"
-dotnet build 001_PeldaLix/src/PeldaLix.vbproj -nologo -v q
+dotnet build PeldaLix/src/PeldaLix.vbproj -nologo -v q
 dotnet build stubs/LicenseServer/LicenseServer.vbproj -nologo -v q
-app=001_PeldaLix/src/bin/Debug/net48
+app=PeldaLix/src/bin/Debug/net48
 # The stand-in's port (LICENSE_PORT, default 8765) is the one the program's setting names (PeldaLix.exe.config, WebServiceAddressFile).
 port=${LICENSE_PORT:-8765}
 sed -i "s#http://127.0.0.1:[0-9]*/#http://127.0.0.1:$port/#" $app/PeldaLix.exe.config

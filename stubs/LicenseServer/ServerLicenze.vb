@@ -1,4 +1,4 @@
-' Stand-in for the licence server that SellaTra.SieWS (009_SellaTra/src/LicenseWebClient.vb) calls. It listens on
+' Stand-in for the licence server that SellaTra.SieWS (SellaTra/src/LicenseWebClient.vb) calls. It listens on
 ' 127.0.0.1 at the port it is given and ALWAYS refuses: each request (base64 text encrypted with ValvaDor.Crypto key
 ' set 1, the command number in its first tag) gets, as the client reads it (quoted, encrypted with the same key set),
 ' an error number and a message naming the command. At /webservice.txt it serves the file the program's start

@@ -1,5 +1,5 @@
 ' Stand-in for the billing service's gateway (StripeGateway, InvoiceInfo, Payment): only the members that
-' 010_StripePay calls. No network: it makes invoice, payment and customer ids and a pay-now URL on a local
+' StripePay calls. No network: it makes invoice, payment and customer ids and a pay-now URL on a local
 ' host from its input and keeps every payment/link it made in a local tab-separated file (StoreFile), so
 ' that the report exports list them by date. Nothing is ever paid: CheckInvoicePayment answers False and
 ' Pay declines, unless a test's own call to MarkPaid marked the payment paid.

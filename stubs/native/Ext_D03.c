@@ -1,4 +1,4 @@
-/* Stand-in for the native library Ext_D03.dll that 006_SolteVo's ResourceStrings loads.
+/* Stand-in for the native library Ext_D03.dll that SolteVo's ResourceStrings loads.
    The real library can't be had; these values are ours, worked out from what SolteVo does with them. */
 #include <stdlib.h>
 #include <string.h>

@@ -1,6 +1,6 @@
-/* Stand-in for the native library Ext_D05.dll that 007_RenveZa's UiStrings loads.
+/* Stand-in for the native library Ext_D05.dll that RenveZa's UiStrings loads.
    The real library can't be had; these values are ours: the colour table COLORS of the shipped schema
-   (001_PeldaLix/src/PeldaLix.sql) and its columns, and the Tag markers that keep a control out of the colouring. */
+   (PeldaLix/src/PeldaLix.sql) and its columns, and the Tag markers that keep a control out of the colouring. */
 #include <stdlib.h>
 #include <string.h>
 

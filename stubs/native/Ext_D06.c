@@ -1,4 +1,4 @@
-/* Stand-in for Ext_D06.dll, the native library that 009_SellaTra's ResourceStrings reads its strings from.
+/* Stand-in for Ext_D06.dll, the native library that SellaTra's ResourceStrings reads its strings from.
    One entry point per member (entry point name = member name), each returning a stand-in value of ours
    worked out from LicenseWebClient.vb, ConnessioneInternet.vb and SerialNum.vb: the licence protocol's tags,
    its error tags and prefixes, content type, method and credentials, the WMI query halves. */

@@ -1,7 +1,7 @@
-/* Stand-in for the native library Ext_D07 that 001_PeldaLix loads (GotoSwapLoop, the module Costanti,
+/* Stand-in for the native library Ext_D07 that PeldaLix loads (GotoSwapLoop, the module Costanti,
    SIE_LangFont, LFrmPeldaLix, c_Common). The real library can't be had; it exports only the entry points
    the program calls, each named as the member it fills. The values are ours, worked out from the callers:
-   SQL texts, tables and columns of the shipped schema (001_PeldaLix/src/PeldaLix.sql), translation keys
+   SQL texts, tables and columns of the shipped schema (PeldaLix/src/PeldaLix.sql), translation keys
    of the language files (Languages/Italiano.txt, English.txt), designer names, texts and fonts, file names
    and separators, and values shared with other stand-ins (Ext_D05 colour marker, Ext_D11 report file). */
 #include <string.h>

@@ -1,6 +1,6 @@
 ''' <summary>
 ''' Test helper shared by the test projects (linked as ../Common/TestDatabase.vb): makes a fresh SQLite
-''' database file in the temp folder from the schema the program ships (001_PeldaLix/src/PeldaLix.sql)
+''' database file in the temp folder from the schema the program ships (PeldaLix/src/PeldaLix.sql)
 ''' and returns the program's connection string for it.
 ''' </summary>
 Public Module TestDatabase
@@ -27,7 +27,7 @@ Public Module TestDatabase
     Public Function SchemaFile() As String
         Dim Dir As String = IO.Path.GetDirectoryName(New Uri(GetType(TestDatabase).Assembly.CodeBase).LocalPath)
         Do While Dir IsNot Nothing
-            Dim F As String = IO.Path.Combine(Dir, "001_PeldaLix", "src", "PeldaLix.sql")
+            Dim F As String = IO.Path.Combine(Dir, "PeldaLix", "src", "PeldaLix.sql")
             If IO.File.Exists(F) Then Return F
             Dir = IO.Path.GetDirectoryName(Dir)
         Loop
