@@ -112,8 +112,7 @@ Public Class Zip
                     End If
                     ' OpenMode.Output truncates the log, so only the last failure message is kept.
                     FileOpen(77, DirDestinazione & ConfigStrings.LogName, OpenMode.Output, OpenAccess.Write)
-                    Dim msg As String = ex.Message
-                    Write(77, msg)
+                    Write(77, ex.Message)
                     FileClose(77)
                 End Try
             End If
