@@ -208,18 +208,16 @@ Public Class Zip
         ' The password is set before PutNextEntry so that this entry is encrypted.
         Out.Password = ConfigStrings.WriterPassword
         Out.SetLevel(9)
-        Dim ND As String
-        ND = sourceFile
-        Dim f As IO.FileStream = IO.File.OpenRead(ND)
+        Dim f As IO.FileStream = IO.File.OpenRead(sourceFile)
         Dim buffer(CInt(f.Length - 1)) As Byte
         f.Read(buffer, 0, buffer.Length)
         Dim Nome As String
         If IncluseSubDir = False Then
             ' This keeps the text after the last ExtensionSeparator. Without one, the full path is
             ' kept.
-            Nome = Mid(ND, InStrRev(ND, ConfigStrings.ExtensionSeparator) + 1)
+            Nome = Mid(sourceFile, InStrRev(sourceFile, ConfigStrings.ExtensionSeparator) + 1)
         Else
-            Nome = ND
+            Nome = sourceFile
         End If
         Dim e As ZipEntry = New ZipEntry(Nome)
         e.DateTime = Date.Now
