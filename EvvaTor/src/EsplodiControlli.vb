@@ -234,8 +234,8 @@ Salta:
                             Dim IntIs As Integer = 0
                             ' A page is skipped if any queued container already has the same Name,
                             ' so a page reached through its TabControl is not walked twice.
-                            For Each CntrPage As Control In CollCntrl
-                                If CntrPage.Name = Cntrl.Name Then
+                            For Each Contenitore As Control In CollCntrl
+                                If Contenitore.Name = Cntrl.Name Then
                                     IntIs = 1
                                     Exit For
                                 End If
