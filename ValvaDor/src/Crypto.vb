@@ -80,11 +80,11 @@ Public Class Crypto
 
         crKey = mChiaveIV.PadRight(8)
 
-        Dim instr = ""
+        Dim reversedKey = ""
         For i = crKey.Length To 1 Step -1
-            instr &= crKey.Substring(i - 1, 1)
+            reversedKey &= crKey.Substring(i - 1, 1)
         Next
-        IV = Encoding.UTF8.GetBytes(instr.Substring(0, 8))
+        IV = Encoding.UTF8.GetBytes(reversedKey.Substring(0, 8))
 
     End Sub
 
