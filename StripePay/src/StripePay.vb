@@ -95,7 +95,7 @@ Public Class StripePay
             With SIE_PaymentParameters
                 If .SIE_TypePayment <> PaymentParameters.TypePayment.Invoice Then
                     InvoiceId = stripe.SendInvoice(.SIE_Customer_Email, CDec(.SIE_Amount), .SIE_Currency, .SIE_Description, True)
-                ElseIf .SIE_TypePayment = PaymentParameters.TypePayment.Invoice Then
+                Else
                     stripe.CustomerID = .SIE_CustomerID
                     InvoiceId = stripe.SendInvoice(.SIE_CustomerName, .SIE_CustomerAddr1, .SIE_CustomerAddr2, .SIE_CustomerCity, .SIE_CustomerCountry, .SIE_CustomerState, .SIE_CustomerPostalCode, .SIE_CustomerPec, .SIE_CustomerFeCode, .SIE_CustomerFiscalID, .SIE_Customer_Email, .SIE_CustomerTaxIdType, .SIE_CustomerTaxIdValue, .SIE_Amount, .SIE_Currency, .SIE_Description, True)
                 End If
