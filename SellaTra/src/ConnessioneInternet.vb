@@ -143,42 +143,32 @@ Public Class ConnessioneInternet
 
     Private Function IsNetConnectViaLAN() As Boolean
         Dim flags As Long
-        Dim online As Boolean
         InternetGetConnectedState(flags, 0&)
-        online = flags And INTERNET_CONNECTION_LAN
-        Return online
+        Return flags And INTERNET_CONNECTION_LAN
     End Function
 
     Private Function IsNetConnectViaModem() As Boolean
         Dim flags As Long
-        Dim online As Boolean
         InternetGetConnectedState(flags, 0&)
-        online = flags And INTERNET_CONNECTION_MODEM
-        Return online
+        Return flags And INTERNET_CONNECTION_MODEM
     End Function
 
     Private Function IsNetConnectViaProxy() As Boolean
         Dim flags As Long
-        Dim online As Boolean
         InternetGetConnectedState(flags, 0&)
-        online = flags And INTERNET_CONNECTION_PROXY
-        Return online
+        Return flags And INTERNET_CONNECTION_PROXY
     End Function
 
     Private Function IsNetConnectOnline() As Boolean
         Dim flags As Long = 0
-        Dim online As Boolean
         ' Any nonzero return counts as online.
-        online = InternetGetConnectedState(flags, 0&)
-        Return online
+        Return InternetGetConnectedState(flags, 0&)
     End Function
 
     Private Function IsNetRASInstalled() As Boolean
         Dim flags As Long
-        Dim online As Boolean
         InternetGetConnectedState(flags, 0&)
-        online = flags And INTERNET_RAS_INSTALLED
-        Return online
+        Return flags And INTERNET_RAS_INSTALLED
     End Function
 
 #End Region
