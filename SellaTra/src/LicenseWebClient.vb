@@ -1745,8 +1745,7 @@ Public Class SieWS
         Dim response As HttpWebResponse = CType(request.GetResponse(), HttpWebResponse)
 
         Using responseReader As StreamReader = New StreamReader(response.GetResponseStream())
-            Dim responseData As String = responseReader.ReadToEnd()
-            Return responseData
+            Return responseReader.ReadToEnd()
 
         End Using
 
@@ -1754,9 +1753,7 @@ Public Class SieWS
 
     Private Function CreaRiga(ByVal Contenuto As String, ByVal Nomecampo As String) As String
     ' ----------------------------------------------------- concatena la riga
-        Dim StampaFormat As String
-        StampaFormat = ResourceStrings.abk
-        Return String.Format(StampaFormat, Nomecampo, Contenuto)
+        Return String.Format(ResourceStrings.abk, Nomecampo, Contenuto)
     End Function
 
     Private Function DecodCampo(ByVal Stringa As String, ByVal NomeCampo As String) As String
