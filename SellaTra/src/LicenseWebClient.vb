@@ -1703,11 +1703,11 @@ Public Class SieWS
         Dim ris As String = ""
 
         Try
-            Dim VV = SI_HttpPOST(_WebServiceUrl, cmd)
+            Dim Risposta = SI_HttpPOST(_WebServiceUrl, cmd)
 
-            VV = VV.Substring(1, VV.Length - 2)
+            Risposta = Risposta.Substring(1, Risposta.Length - 2)
 
-            Return (New ValvaDor.Crypto With {.Tipo = 1}).SIE_DecryptText(VV)
+            Return (New ValvaDor.Crypto With {.Tipo = 1}).SIE_DecryptText(Risposta)
 
         Catch ex As Exception
             ris = ResourceStrings.aay
