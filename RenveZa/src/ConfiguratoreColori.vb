@@ -1,5 +1,5 @@
-Imports ZALVIRIO_Translator.TY
-Imports EvvaTor.EX
+Imports SIE_Translator
+Imports EvvaTor
 Imports SieDb.DB
 
 ''' <summary>
