@@ -223,22 +223,22 @@ Public Class ConfigurazioneColori
     '**************************************************************************************************************************************************************************************
     Public Sub ZALVIRIO_ColoraForm(ByRef Contenitore As Control)
         'Lista delle sotto maschere MDI
-        Dim DontChange As Collection = AppState.EXPL.EsplodoControlli(Contenitore, EvvaTor.EsplodiControlli.TipoControllo.TipoContenitore)
+        Dim ListaContenitori As Collection = AppState.EXPL.EsplodoControlli(Contenitore, EvvaTor.EsplodiControlli.TipoControllo.TipoContenitore)
         'Lista dei radiobutton, checkbox (cambiano in automatico)
         Dim ListaAutoChange As Collection = AppState.EXPL.EsplodoControlli(Contenitore)
-        'Lista delle label in frame (da differenziare)
-        Dim LabelForFrame As Collection = AppState.EXPL.EsplodoControlli(Contenitore, EvvaTor.EsplodiControlli.TipoControllo.TipoButton)
+        'Lista dei button (da differenziare)
+        Dim ListaButton As Collection = AppState.EXPL.EsplodoControlli(Contenitore, EvvaTor.EsplodiControlli.TipoControllo.TipoButton)
         ' After the merge, the controls from both type lists are recoloured by the same rules
         ' as the rest.
-        For Each c As Control In LabelForFrame
+        For Each c As Control In ListaButton
             ' Collection keys must be unique, ignoring case. Two controls with the same Name
             ' across these lists make Add throw, and nothing here catches it.
             ListaAutoChange.Add(c, c.Name)
         Next
-        For Each c As Control In DontChange
+        For Each c As Control In ListaContenitori
             ListaAutoChange.Add(c, c.Name)
         Next
-        LabelForFrame = Nothing
+        ListaButton = Nothing
 
         'Cambia il colore  di sfondo e di testo del form
         Try
