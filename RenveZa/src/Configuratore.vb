@@ -53,7 +53,7 @@ Public Class Configuratore
     Private Sub Configuratore_Load(sender As Object, e As EventArgs) Handles Me.Load
         ConfCol = New ConfigurazioneColori
         ConfCol.ZALVIRIO_myConnType = Me.ConnectionType
-        ' Set before SIE_Carica; if SIE_UserID was never assigned it is 0.
+        ' Set before ZALVIRIO_Carica; if SIE_UserID was never assigned it is 0.
         ConfCol.ZALVIRIO_UserID = _UserID
         ConfCol.ZALVIRIO_Carica()
 
@@ -72,7 +72,7 @@ Public Class Configuratore
     ''' Shared handler for all six color buttons, told apart by Name: a button renamed in the
     ''' designer must be renamed in the Case list too, or its pick is dropped.
     ''' </summary>
-    Private Sub Btn1_Click(sender As Object, e As EventArgs) Handles BtnSfondoMaschera.Click, BtnTestoMaschera.Click,
+    Private Sub BtnColore_Click(sender As Object, e As EventArgs) Handles BtnSfondoMaschera.Click, BtnTestoMaschera.Click,
         BtnSfondoButton.Click, btnTestoButton.Click, btnInputGriglia.Click, BtnIpertesti.Click
         Dim COL = New ColorDialog
 
