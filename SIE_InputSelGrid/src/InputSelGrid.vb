@@ -143,7 +143,7 @@ Public Class InputSelGrid
                 ' is flattened.
                 RecordCopy.Add(myItems.Rows(R).Item(0))
                 Dim TStr As String = myItems.Rows(R).Item(0)
-                TStr = TStr.Replace(Chr(13), " ")
+                TStr = TStr.Replace(vbCr, " ")
                 Me.Data.Items.Add(TStr)
             Next
 
