@@ -184,19 +184,14 @@ Public Class DB
     ''' _myConn to be open already.
     ''' </summary>
     Function SIE_ScriviTab(ByVal QuerySelezione As String, ByRef DT As DataTable, ByRef Messaggio As String) As Boolean
-        Dim flib As New SieFormLib.FormLib
         If providerName = "" Then
             Messaggio = "Manca selezione tipo DB"
             Return False
         End If
 
-        Dim sqlini As String
         Dim _DA As DbDataAdapter
-        Dim _Conn As DbConnection = _myConn
 
-
-        sqlini = QuerySelezione
-        _DA = SIE_CreaaDataAdapter(sqlini)
+        _DA = SIE_CreaaDataAdapter(QuerySelezione)
 
         Dim cb As DbCommandBuilder = DbProviderFactories.GetFactory(providerName).CreateCommandBuilder()
         cb.DataAdapter = _DA
@@ -210,7 +205,7 @@ Public Class DB
             ' SQLite runs without a transaction here, so each row is written on its own. Rows
             ' saved before a failing row stay saved.
             If _myConnType <> SIE_myConnDBType.SQLite Then
-                _trans = _Conn.BeginTransaction()
+                _trans = _myConn.BeginTransaction()
             End If
             ' associate the commands with the transaction
             _DA.InsertCommand.Transaction = _trans
@@ -245,7 +240,6 @@ Public Class DB
     Public Function SIE_LeggiMultiTab(ByVal TestoQuery As String, ByVal Key As String, Optional ByRef Messaggio As String = "") As DataTable
         Dim DT As New DataTable
         Dim da As DbDataAdapter
-        Dim dt1 As DataTable
         Try
             Try
                 CollDA.Remove(Key)
@@ -253,15 +247,14 @@ Public Class DB
 
             End Try
             da = SIE_CreaaDataAdapter(TestoQuery, Messaggio)
-            dt1 = New DataTable
-            da.Fill(dt1)
+            da.Fill(DT)
             CollDA.Add(Key, da)
         Catch ex As Exception
             Messaggio = ex.Message
             Return Nothing
 
         End Try
-        Return dt1
+        Return DT
 
     End Function
     ''' <summary>
@@ -299,8 +292,6 @@ Public Class DB
 
             End If
             cmd.ExecuteNonQuery()
-            Dim da As DbDataAdapter = provider.CreateDataAdapter
-            da.SelectCommand = cmd
         Catch ex As Exception
             Messaggio = ex.Message
             Return False
@@ -390,8 +381,7 @@ Public Class DB
         Try
             cmd.CommandText = TestoQuery
             cmd.Connection = _myConn
-            Dim Rs As DbDataReader = cmd.ExecuteReader()
-            Return Rs
+            Return cmd.ExecuteReader()
         Catch ex As Exception
             Messaggio = ex.Message
             Return Nothing
@@ -429,7 +419,6 @@ Public Class DB
     ''' </summary>
     Public Function SIE_SalvaDatiCornice(ByRef DT As DataTable, ByVal Key As String, CntrlGen As Control, ByVal FlagNuovo As Boolean, NomeIDTabella As String, Optional ByRef Messaggio As String = "") As Boolean
         Dim econtrl As New EsplodiControlli
-        Dim rw As DataRow = Nothing
         If providerName = "" Then
             Messaggio = "Manca selezione tipo DB"
             Return False
@@ -448,7 +437,6 @@ Public Class DB
 
 
             End With
-            Dim _Conn As DbConnection = _myConn
 
             Try
                 _DA = CollDA(Key)
@@ -495,7 +483,6 @@ Public Class DB
                 Messaggio = ex.Message
                 Return False
             End Try
-            rw = Nothing
         End With
         Return True
 
@@ -522,8 +509,7 @@ Public Class DB
 
             End With
 
-            Dim _Conn As DbConnection = _myConn
-            Trans = _Conn.BeginTransaction
+            Trans = _myConn.BeginTransaction
             Try
             Dim _DA As DbDataAdapter = SIE_CreaaDataAdapter(QuerySelezione)
             _DA.SelectCommand.Transaction = Trans
@@ -586,9 +572,6 @@ Public Class DB
 
         With New SieFormLib.FormLib
             .CaricaValoriCampidInDataTable(DT, CntrlGen, FlagNuovo)
-
-            Dim _Conn As DbConnection = _myConn
-
 
             Dim _DA As DbDataAdapter = SIE_CreaaDataAdapter(QuerySelezione)
 
