@@ -29,8 +29,8 @@ Public Class DB
     WriteOnly Property SIE_ConnectionString As String
         Set(value As String)
             _ConnectionString = value
-            getConnectionType(_ConnectionString)
-            providerName = SetProviderName()
+            DetectConnectionType(_ConnectionString)
+            providerName = GetProviderName()
             factory = DbProviderFactories.GetFactory(providerName)
 
         End Set
@@ -42,8 +42,8 @@ Public Class DB
         Set(value As DbConnection)
             _myConn = value
             _ConnectionString = _myConn.ConnectionString
-            getConnectionType(_ConnectionString)
-            providerName = SetProviderName()
+            DetectConnectionType(_ConnectionString)
+            providerName = GetProviderName()
             factory = DbProviderFactories.GetFactory(providerName)
 
         End Set
@@ -54,7 +54,7 @@ Public Class DB
     ''' </summary>
     Default ReadOnly Property SIE_ConnectionType(Connessione As DbConnection) As SIE_myConnDBType
         Get
-            getConnectionType(Connessione.ConnectionString)
+            DetectConnectionType(Connessione.ConnectionString)
             Return _myConnType
         End Get
     End Property
@@ -68,7 +68,7 @@ Public Class DB
         End Get
         Set(value As SIE_myConnDBType)
             _myConnType = value
-            providerName = SetProviderName()
+            providerName = GetProviderName()
 
         End Set
     End Property
@@ -653,7 +653,7 @@ Public Class DB
     ''' NonSpecificata maps to "", and every public method treats an empty provider name as "Manca
     ''' selezione tipo DB".
     ''' </summary>
-    Private Function SetProviderName() As String
+    Private Function GetProviderName() As String
         Select Case _myConnType
             Case SIE_myConnDBType.Access
                 Return NativeStrings.SettingText13
@@ -674,7 +674,7 @@ Public Class DB
     ''' test. If no marker matches, _myConnType keeps its previous value, which is NonSpecificata on
     ''' a new instance.
     ''' </summary>
-    Private Sub getConnectionType(ConnectionString As String)
+    Private Sub DetectConnectionType(ConnectionString As String)
         If InStr(ConnectionString, NativeStrings.SettingText17) > 0 Then
             _myConnType = SIE_myConnDBType.SQL
             Return
