@@ -1,4 +1,4 @@
-Imports evvaTor
+Imports EvvaTor
 
 Imports SieDb.DB.SIE_myConnDBType
 Imports System.Data.Common
@@ -10,7 +10,7 @@ Public Class DB
     Private _myConnType As SIE_myConnDBType
     Private _IDAzienda As Long = 0
     Private _IDUtente As Long = 0
-    Private _ConnectionString
+    Private _ConnectionString As String
 
     Private factory As DbProviderFactory
     Private providerName As String = ""
@@ -406,7 +406,7 @@ Public Class DB
             cmd.Connection = _myConn
             da = provider.CreateDataAdapter()
             da.SelectCommand = cmd
-         Catch ex As Exception
+        Catch ex As Exception
             Messaggio = ex.Message
             Return Nothing
         End Try
@@ -511,24 +511,24 @@ Public Class DB
 
             Trans = _myConn.BeginTransaction
             Try
-            Dim _DA As DbDataAdapter = SIE_CreaaDataAdapter(QuerySelezione)
-            _DA.SelectCommand.Transaction = Trans
+                Dim _DA As DbDataAdapter = SIE_CreaaDataAdapter(QuerySelezione)
+                _DA.SelectCommand.Transaction = Trans
 
 
-            Dim cb As DbCommandBuilder = DbProviderFactories.GetFactory(providerName).CreateCommandBuilder()
-            cb.DataAdapter = _DA
+                Dim cb As DbCommandBuilder = DbProviderFactories.GetFactory(providerName).CreateCommandBuilder()
+                cb.DataAdapter = _DA
 
-            If FlagNuovo Then
-                _DA.InsertCommand = cb.GetInsertCommand()
-                _DA.InsertCommand.Transaction = Trans
+                If FlagNuovo Then
+                    _DA.InsertCommand = cb.GetInsertCommand()
+                    _DA.InsertCommand.Transaction = Trans
 
-            Else
-                _DA.UpdateCommand = cb.GetUpdateCommand()
-                _DA.UpdateCommand.Transaction = Trans
-                _DA.DeleteCommand = cb.GetDeleteCommand()
-                _DA.DeleteCommand.Transaction = Trans
+                Else
+                    _DA.UpdateCommand = cb.GetUpdateCommand()
+                    _DA.UpdateCommand.Transaction = Trans
+                    _DA.DeleteCommand = cb.GetDeleteCommand()
+                    _DA.DeleteCommand.Transaction = Trans
 
-            End If
+                End If
 
                 _DA.ContinueUpdateOnError = False
 
