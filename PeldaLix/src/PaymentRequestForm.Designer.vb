@@ -39,11 +39,11 @@ Partial Class PaymentRequestForm
         Me.MainMenu = New System.Windows.Forms.MenuStrip()
         Me.OptionsMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ConfigurationMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ActivationMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.LanguageMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ColoursMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.LicenseMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.StatisticsMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.UsersMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.PasswordMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.DisclaimerMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ReportMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.OpenTransactionsReportMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.HtmlTransactionsReportMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -274,7 +274,7 @@ Partial Class PaymentRequestForm
         '
         'OptionsMenuItem
         '
-        Me.OptionsMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ConfigurationMenuItem, Me.ActivationMenuItem, Me.LanguageMenuItem, Me.UsersMenuItem, Me.PasswordMenuItem, Me.DisclaimerMenuItem})
+        Me.OptionsMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ConfigurationMenuItem, Me.ColoursMenuItem, Me.LicenseMenuItem, Me.StatisticsMenuItem, Me.UsersMenuItem, Me.PasswordMenuItem})
         Me.OptionsMenuItem.Name = "OptionsMenuItem"
         Me.OptionsMenuItem.Size = New System.Drawing.Size(60, 20)
         Me.OptionsMenuItem.Text = ""
@@ -285,17 +285,23 @@ Partial Class PaymentRequestForm
         Me.ConfigurationMenuItem.Size = New System.Drawing.Size(252, 22)
         Me.ConfigurationMenuItem.Text = ""
         '
-        'ActivationMenuItem
+        'ColoursMenuItem
         '
-        Me.ActivationMenuItem.Name = "ActivationMenuItem"
-        Me.ActivationMenuItem.Size = New System.Drawing.Size(252, 22)
-        Me.ActivationMenuItem.Text = ""
+        Me.ColoursMenuItem.Name = "ColoursMenuItem"
+        Me.ColoursMenuItem.Size = New System.Drawing.Size(252, 22)
+        Me.ColoursMenuItem.Text = ""
         '
-        'LanguageMenuItem
+        'LicenseMenuItem
         '
-        Me.LanguageMenuItem.Name = "LanguageMenuItem"
-        Me.LanguageMenuItem.Size = New System.Drawing.Size(252, 22)
-        Me.LanguageMenuItem.Text = ""
+        Me.LicenseMenuItem.Name = "LicenseMenuItem"
+        Me.LicenseMenuItem.Size = New System.Drawing.Size(252, 22)
+        Me.LicenseMenuItem.Text = ""
+        '
+        'StatisticsMenuItem
+        '
+        Me.StatisticsMenuItem.Name = "StatisticsMenuItem"
+        Me.StatisticsMenuItem.Size = New System.Drawing.Size(252, 22)
+        Me.StatisticsMenuItem.Text = ""
         '
         'UsersMenuItem
         '
@@ -308,12 +314,6 @@ Partial Class PaymentRequestForm
         Me.PasswordMenuItem.Name = "PasswordMenuItem"
         Me.PasswordMenuItem.Size = New System.Drawing.Size(252, 22)
         Me.PasswordMenuItem.Text = ""
-        '
-        'DisclaimerMenuItem
-        '
-        Me.DisclaimerMenuItem.Name = "DisclaimerMenuItem"
-        Me.DisclaimerMenuItem.Size = New System.Drawing.Size(252, 22)
-        Me.DisclaimerMenuItem.Text = ""
         '
         'ReportMenuItem
         '
@@ -880,7 +880,7 @@ Partial Class PaymentRequestForm
     Friend WithEvents ReconciliationMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents LanguageLabel As System.Windows.Forms.Label
     Friend WithEvents LanguageComboBox As System.Windows.Forms.ComboBox
-    Friend WithEvents LanguageMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LicenseMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents HtmlTransactionsReportMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents MessageLabel As System.Windows.Forms.Label
     Friend WithEvents DisclaimerButton As System.Windows.Forms.Button
@@ -912,14 +912,14 @@ Partial Class PaymentRequestForm
     Friend WithEvents DocumentationMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents HelpSeparator As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents PeldaLixMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents UsersMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ActivationMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents StatisticsMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ColoursMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ActivationButton As System.Windows.Forms.Button
     Friend WithEvents StripeKeyComboBox As System.Windows.Forms.ComboBox
     Friend WithEvents StripeKeyLabel As System.Windows.Forms.Label
     Friend WithEvents StripeStatusLabel As System.Windows.Forms.Label
+    Friend WithEvents UsersMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents PasswordMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents DisclaimerMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents CountryComboBox As System.Windows.Forms.ComboBox
     Friend WithEvents RapidInput As SIE_InputSelGrid.InputSelGrid
     Friend WithEvents chkMNDescriptionRapidIn As System.Windows.Forms.CheckBox

@@ -71,16 +71,16 @@ Public Class PaymentRequestForm
             'Traduzione Menu
             Me.OptionsMenuItem.Text = Translation.SIE_Lettura(GotoSwapLoop.MenuOptionsKey)
             Me.ConfigurationMenuItem.Text = Translation.SIE_Lettura(GotoSwapLoop.MenuConfigurationKey)
-            Me.LanguageMenuItem.Text = Translation.SIE_Lettura(GotoSwapLoop.MenuLicenseKey)
-            Me.UsersMenuItem.Text = Translation.SIE_Lettura(GotoSwapLoop.MenuStatisticsKey)
+            Me.LicenseMenuItem.Text = Translation.SIE_Lettura(GotoSwapLoop.MenuLicenseKey)
+            Me.StatisticsMenuItem.Text = Translation.SIE_Lettura(GotoSwapLoop.MenuStatisticsKey)
             Me.ReportMenuItem.Text = Translation.SIE_Lettura(GotoSwapLoop.MenuReportKey)
             Me.OpenTransactionsReportMenuItem.Text = Translation.SIE_Lettura(GotoSwapLoop.MenuTransactionsReportKey)
             Me.HtmlTransactionsReportMenuItem.Text = Translation.SIE_Lettura(GotoSwapLoop.MenuHtmlReportKey)
             Me.ReconciliationMenuItem.Text = Translation.SIE_Lettura(GotoSwapLoop.MenuReconciliationKey)
             Me.DocumentationMenuItem.Text = Translation.SIE_Lettura(GotoSwapLoop.MenuDocumentationKey)
-            Me.ActivationMenuItem.Text = Translation.SIE_Lettura(GotoSwapLoop.MenuColoursKey)
-            Me.PasswordMenuItem.Text = Translation.SIE_Lettura(GotoSwapLoop.MenuUsersKey)
-            Me.DisclaimerMenuItem.Text = Translation.SIE_Lettura(GotoSwapLoop.MenuPasswordKey)
+            Me.ColoursMenuItem.Text = Translation.SIE_Lettura(GotoSwapLoop.MenuColoursKey)
+            Me.UsersMenuItem.Text = Translation.SIE_Lettura(GotoSwapLoop.MenuUsersKey)
+            Me.PasswordMenuItem.Text = Translation.SIE_Lettura(GotoSwapLoop.MenuPasswordKey)
 
 5:
             Definitions()
@@ -1259,7 +1259,7 @@ Public Class PaymentRequestForm
 
     End Sub
 
-    Private Sub AcquistoToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LanguageMenuItem.Click
+    Private Sub AcquistoToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LicenseMenuItem.Click
 
         If Not SolteVo.SolteVo.SIE_IsAdmin Then
             MsgNoAdmin()
@@ -1395,7 +1395,7 @@ Public Class PaymentRequestForm
         About.ShowDialog()
     End Sub
 
-    Private Sub StatisticheOrdiniDiPagamentoToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UsersMenuItem.Click
+    Private Sub StatisticheOrdiniDiPagamentoToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StatisticsMenuItem.Click
 
         If Not SolteVo.SolteVo.SIE_IsAdmin Then
             MsgNoAdmin()
@@ -1417,7 +1417,7 @@ Public Class PaymentRequestForm
         SIE_OpenWithSystem(GotoSwapLoop.DocumentationUrl)
     End Sub
 
-    Private Sub ConfiguratoreColoriToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ActivationMenuItem.Click
+    Private Sub ConfiguratoreColoriToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ColoursMenuItem.Click
         Dim Config As New RenveZa.Configuratore
 
         Config.SIE_ConnectionString = DefaultDatabasePath
@@ -1485,7 +1485,7 @@ Public Class PaymentRequestForm
 
     End Sub
 
-    Private Sub GestioneUtentiToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PasswordMenuItem.Click
+    Private Sub GestioneUtentiToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UsersMenuItem.Click
 
         If Not SolteVo.SolteVo.SIE_IsAdmin Then
             MsgNoAdmin()
@@ -1497,7 +1497,7 @@ Public Class PaymentRequestForm
 
     End Sub
 
-    Private Sub CambioPasswordToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DisclaimerMenuItem.Click
+    Private Sub CambioPasswordToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PasswordMenuItem.Click
 
         Dim WindPWD As New PasswordChangeForm
         Dim Query As String = GotoSwapLoop.UserPasswordQuery & SolteVo.SolteVo.SIE_UserID

@@ -96,9 +96,9 @@ Public Class LicenseTests
         PeldaLix.Translation = New SIE_Translator.Traslation(CStr(PeldaLix.ImageResources.ResourceManager.GetObject(PeldaLix._NomeFileLingua)))
         Dim Main As New PeldaLix.PaymentRequestForm
         SolteVo.SolteVo.SIE_IsAdmin = False
-        Assert.Equal({PeldaLix.Translation.SIE_Lettura(PeldaLix.GotoSwapLoop.NotAdminKey)}, Dialogs.Answering(Sub() Main.LanguageMenuItem.PerformClick()))
+        Assert.Equal({PeldaLix.Translation.SIE_Lettura(PeldaLix.GotoSwapLoop.NotAdminKey)}, Dialogs.Answering(Sub() Main.LicenseMenuItem.PerformClick()))
         SolteVo.SolteVo.SIE_IsAdmin = True
-        Assert.Contains(Rifiuto(105), Dialogs.Answering(Sub() Main.LanguageMenuItem.PerformClick()))
+        Assert.Contains(Rifiuto(105), Dialogs.Answering(Sub() Main.LicenseMenuItem.PerformClick()))
     End Sub
 
     <Fact>

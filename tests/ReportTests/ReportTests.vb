@@ -115,7 +115,7 @@ Public Class ReportTests
     Public Sub Statistics_RefusedWithoutTrialOrLicenceDate()
         SolteVo.SolteVo.SIE_IsAdmin = True
         License = New LicenseInfo
-        Assert.Equal({Translation.SIE_Lettura("M_000070")}, Menu(F.UsersMenuItem, Nothing))
+        Assert.Equal({Translation.SIE_Lettura("M_000070")}, Menu(F.StatisticsMenuItem, Nothing))
     End Sub
 
     <Fact>

@@ -101,7 +101,7 @@ Public Class UserTests
         Dim Io As Long = Utente("io", "vecchia99")
         SolteVo.SolteVo.SIE_UserID = Io
         Dim Main As New PeldaLix.PaymentRequestForm
-        Dialogs.Answering(Sub() Main.DisclaimerMenuItem.PerformClick(), DialogResult.Cancel,
+        Dialogs.Answering(Sub() Main.PasswordMenuItem.PerformClick(), DialogResult.Cancel,
                           Sub(F)
                               Dim P = CType(F, PeldaLix.PasswordChangeForm)
                               P.txtVecchiaPWD.Text = "vecchia99"
@@ -148,7 +148,7 @@ Public Class UserTests
     Sub Palette_PickedSavedAndMainWindowRecoloured()
         Dim Main As New PeldaLix.PaymentRequestForm
         Dim Scelta As Color
-        Dialogs.Answering(Sub() Main.ActivationMenuItem.PerformClick(), DialogResult.Cancel,
+        Dialogs.Answering(Sub() Main.ColoursMenuItem.PerformClick(), DialogResult.Cancel,
                           Sub(F)
                               ' The colour dialog, answered OK by a timer of the test, gives its own colour (black).
                               Dim T As New Timer With {.Interval = 100}
