@@ -85,7 +85,7 @@ Partial Module AppGlobals
     ''' Index of the grid row whose cell in column Colonna holds Valore (a key or a text), -1 when
     ''' none does.
     ''' </summary>
-    Public Function dsg(Grid As DataGridView, Colonna As Integer, Valore As Object) As Integer
+    Public Function SIE_GetRowFromID(Grid As DataGridView, Colonna As Integer, Valore As Object) As Integer
         For Each R As DataGridViewRow In Grid.Rows
             If Convert.ToString(R.Cells(Colonna).Value) = Convert.ToString(Valore) Then Return R.Index
         Next
@@ -96,7 +96,7 @@ Partial Module AppGlobals
     ''' Index, in the DataTable bound to the grid, of the row shown at grid row Riga (the grid may be
     ''' sorted), found through the key in column Colonna; -1 when Riga is no row.
     ''' </summary>
-    Public Function dsf(Grid As DataGridView, Riga As Integer, Colonna As Integer) As Integer
+    Public Function SIE_GetRowFromRowIndex(Grid As DataGridView, Riga As Integer, Colonna As Integer) As Integer
         If Riga < 0 OrElse Riga >= Grid.Rows.Count Then Return -1
         Dim Tabella As DataTable = Grid.DataSource
         Dim Chiave As Object = Grid.Rows(Riga).Cells(Colonna).Value

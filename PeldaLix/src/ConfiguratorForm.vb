@@ -466,7 +466,7 @@ SI:
         dgCFCompanies.ClearSelection()
         Try
             ' Any exception from the search or the row lookup is ignored, leaving no row selected.
-            Dim newRow As Integer = dsg(dgCFCompanies, 1, _Description)
+            Dim newRow As Integer = SIE_GetRowFromID(dgCFCompanies, 1, _Description)
             dgCFCompanies.Rows(newRow).Selected = True
         Catch ex As Exception
         End Try
@@ -576,7 +576,7 @@ SI:
     Private Sub btnCFDelete_Click(sender As Object, e As EventArgs) Handles btnCFDelete.Click
         Dim ris As DialogResult = MessageBox.Show(Translation.SIE_Lettura(GotoSwapLoop.arx), "", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2)
         If ris = DialogResult.Yes Then
-            Dim riga As Integer = dsf(dgCFCompanies, Rig, 1)
+            Dim riga As Integer = SIE_GetRowFromRowIndex(dgCFCompanies, Rig, 1)
             If riga = -1 Then
                 If AppGlobals.License.NumeroChiavi = 1 Then
                     riga = 0

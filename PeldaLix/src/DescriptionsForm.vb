@@ -296,7 +296,7 @@ Public Class DescriptionsForm
         dgDSDescriptions.ClearSelection()
         ' The row is found again by ID, not by index, because sorting may have moved it; with idD
         ' at -1 nothing is selected.
-        Dim rowToSelect As Integer = dsg(dgDSDescriptions, 0, idD)
+        Dim rowToSelect As Integer = SIE_GetRowFromID(dgDSDescriptions, 0, idD)
         If rowToSelect > -1 Then
             dgDSDescriptions.Rows(rowToSelect).Selected = True
         End If
@@ -326,7 +326,7 @@ Public Class DescriptionsForm
             End If
 
             ' Converts the sorted grid index into the matching DataTable row before deleting.
-            Dim row As Integer = dsf(dgDSDescriptions, rig, 0)
+            Dim row As Integer = SIE_GetRowFromRowIndex(dgDSDescriptions, rig, 0)
             ' With no row in the list there is nothing to delete.
             If row = -1 Then Exit Sub
 

@@ -216,7 +216,7 @@ Public Class DisclaimersForm
         '
         dgDCDisclaimer.ClearSelection()
         '
-        Dim N_Row As Integer = AppGlobals.dsg(dgDCDisclaimer, 0, ID)
+        Dim N_Row As Integer = AppGlobals.SIE_GetRowFromID(dgDCDisclaimer, 0, ID)
         If N_Row > -1 Then
             dgDCDisclaimer.Rows(N_Row).Selected = True
         End If
@@ -243,7 +243,7 @@ Public Class DisclaimersForm
                        MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = DialogResult.Yes Then
 
             ' Maps the sorted grid row to its table row through the key column.
-            Dim n_row As Integer = AppGlobals.dsf(dgDCDisclaimer, rig, 0)
+            Dim n_row As Integer = AppGlobals.SIE_GetRowFromRowIndex(dgDCDisclaimer, rig, 0)
             ' With no row in the list or none chosen there is nothing to delete.
             If n_row = -1 Then Exit Sub
             Disclaimers.Rows(n_row).Delete()

@@ -133,7 +133,7 @@ Public Class UserManagementForm
 
     Private Sub btnUTDelete_Click(sender As Object, e As EventArgs) Handles btnUTDelete.Click
         Dim iRowRel As Integer
-        iRowRel = AppGlobals.dsf(dgUtUtenti, rig, 0) ' indice rel. che indica la riga delle DtUtenti, poiché il grid non è ordinato in modo crescente come la promary key dei DtUtenti
+        iRowRel = AppGlobals.SIE_GetRowFromRowIndex(dgUtUtenti, rig, 0) ' indice rel. che indica la riga delle DtUtenti, poiché il grid non è ordinato in modo crescente come la promary key dei DtUtenti
 
         ' SE SI TENTA DI CANCELLARE UNO PSW SENZA USERNAME
         If DtUtenti.Rows(iRowRel)(_bit_WithPsw) = True Then
@@ -188,7 +188,7 @@ Public Class UserManagementForm
     Private Sub btnUTModify_Click(sender As Object, e As EventArgs) Handles btnUTModify.Click
         Dim iRowRel As Integer
 
-        iRowRel = AppGlobals.dsf(dgUtUtenti, rig, 0)
+        iRowRel = AppGlobals.SIE_GetRowFromRowIndex(dgUtUtenti, rig, 0)
 
         ' SE SI TENTA DI MODIFICARE LA PSW DI DEFAULT
         If DtUtenti.Rows(iRowRel)(_bit_WithPsw) = True Then
@@ -253,7 +253,7 @@ Public Class UserManagementForm
             ' Rows are found again by ID, not by position, because sorting may have moved the
             ' edited or new row.
             dgUtUtenti.ClearSelection()
-            Dim irow As Integer = AppGlobals.dsg(dgUtUtenti, 0, nId)
+            Dim irow As Integer = AppGlobals.SIE_GetRowFromID(dgUtUtenti, 0, nId)
 
             If irow = -1 Then
                 irow = 0
@@ -275,7 +275,7 @@ Public Class UserManagementForm
         If MessageBox.Show(AppGlobals.Translation.SIE_Lettura(_UTAzzeraPassword), "", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = DialogResult.Yes Then
 
             Dim iRowRel As Integer
-            iRowRel = AppGlobals.dsf(dgUtUtenti, rig, 0)
+            iRowRel = AppGlobals.SIE_GetRowFromRowIndex(dgUtUtenti, rig, 0)
 
             ' Only DtUtenti changes here; the Save below writes it to the database.
             DtUtenti.Rows(iRowRel)(_PasswordCrittata) = AppGlobals.definizioneCryptazione(_Password, "")
