@@ -24,7 +24,7 @@ Public Class ConfiguratorForm
     ''' </summary>
     Private Sub btnExit_Click(sender As Object, e As EventArgs) Handles btnCFExit.Click
         If Pwd = GotoSwapLoop.alu Then
-            MessageBox.Show(CStr(Translation.SIE_Lettura(GotoSwapLoop.alw)))
+            MessageBox.Show(Translation.SIE_Lettura(GotoSwapLoop.alw))
             Exit Sub
         Else
             If Save() Then Me.Close()
@@ -35,7 +35,7 @@ Public Class ConfiguratorForm
         SolteVo.SolteVo.SIE_NomeFileLingua = _NomeFileLingua
         Translation = New SIE_Translator.Traslation(CStr(ImageResources.ResourceManager.GetObject(SolteVo.SolteVo.SIE_NomeFileLingua)))
         Translation.SIE_TraslationForm(Me)
-        Me.Text = CStr(Translation.SIE_Lettura(GotoSwapLoop.aly))
+        Me.Text = Translation.SIE_Lettura(GotoSwapLoop.aly)
         Dim xLicenza As New SellaTra.SerialNum()
         If My.Computer.Name = GotoSwapLoop.ama And xLicenza.SerialNumber = GotoSwapLoop.amc Then
             Button1.Visible = False
@@ -80,12 +80,12 @@ Public Class ConfiguratorForm
             ckCFCustomer2Description.Checked = True
             ckCFEmail2Description.Checked = True
             ckCFCustomersSave.Checked = True
-            cbCFMemoDescrizioni.Text = CStr(Translation.SIE_Lettura(GotoSwapLoop.amk))
+            cbCFMemoDescrizioni.Text = Translation.SIE_Lettura(GotoSwapLoop.amk)
             ckCFSelezioneRapidaDescrizioni.Checked = True
             If LicenseCode = GotoSwapLoop.amm Then
                 cbCFCurrency_.Text = "EUR"
             End If
-            MessageBox.Show(CStr(Translation.SIE_Lettura("M_000001")))
+            MessageBox.Show(Translation.SIE_Lettura("M_000001"))
 
 SI:
             Dim xPassword As New PasswordChangeForm
@@ -100,7 +100,7 @@ SI:
                     btnCFNew.PerformClick()
                 End If
             Else
-                MessageBox.Show(CStr(Translation.SIE_Lettura("M_000001")))
+                MessageBox.Show(Translation.SIE_Lettura("M_000001"))
                 GoTo SI
             End If
         End If
@@ -108,7 +108,7 @@ SI:
         ' Also reached right after the first-run block, since Pwd has changed by then; if the
         ' new-company dialog was cancelled there, it is offered again here.
         If Pwd <> "12345678" And dgCFCompanies.Rows.Count = 0 Then
-            MessageBox.Show(CStr(Translation.SIE_Lettura("M_000056")))
+            MessageBox.Show(Translation.SIE_Lettura("M_000056"))
             btnCFNew.PerformClick()
         End If
 
@@ -130,7 +130,7 @@ SI:
                 EnableButtons()
             End If
         Else
-            MessageBox.Show(CStr(Translation.SIE_Lettura(GotoSwapLoop.amo)), "", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            MessageBox.Show(Translation.SIE_Lettura(GotoSwapLoop.amo), "", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End If
     End Sub
 
@@ -144,7 +144,7 @@ SI:
         For xNumRiga = 0 To dgCFCompanies.Rows.Count - 1
             If dgCFCompanies(GotoSwapLoop.amq, xNumRiga).Value Is DBNull.Value Then
                 Translation.SIE_ParametriAdd = CStr(dgCFCompanies("Description", xNumRiga).Value)
-                MessageBox.Show(CStr(Translation.SIE_Lettura(GotoSwapLoop.ams)), "", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show(Translation.SIE_Lettura(GotoSwapLoop.ams), "", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Continue For
             End If
             ' With GotoSwapLoop.amu DBNull the key is compared against "", so any non-empty key is
@@ -321,11 +321,11 @@ SI:
             ckRadarSecurity.Checked = CBool(Configuration.Rows(0)(GotoSwapLoop.apz))
             If Configuration.Rows(0)(GotoSwapLoop.aqb) IsNot DBNull.Value Then
                 If Configuration.Rows(0)(GotoSwapLoop.aqd) = 0 Then
-                    cbCFMemoDescrizioni.Text = CStr(Translation.SIE_Lettura("D_000085"))
+                    cbCFMemoDescrizioni.Text = Translation.SIE_Lettura("D_000085")
                 ElseIf Configuration.Rows(0)("MemoDescrizioni") = 1 Then
-                    cbCFMemoDescrizioni.Text = CStr(Translation.SIE_Lettura("D_000086"))
+                    cbCFMemoDescrizioni.Text = Translation.SIE_Lettura("D_000086")
                 ElseIf Configuration.Rows(0)("MemoDescrizioni") = 2 Then
-                    cbCFMemoDescrizioni.Text = CStr(Translation.SIE_Lettura("D_000087"))
+                    cbCFMemoDescrizioni.Text = Translation.SIE_Lettura("D_000087")
                 End If
             Else
                 cbCFMemoDescrizioni.Text = ""
@@ -373,7 +373,7 @@ SI:
         dgCFCompanies.Columns.Add(IDRC)
 
         DescrizioneC.DataPropertyName = GotoSwapLoop.aql
-        DescrizioneC.HeaderText = CStr(Translation.SIE_Lettura(GotoSwapLoop.aqn))
+        DescrizioneC.HeaderText = Translation.SIE_Lettura(GotoSwapLoop.aqn)
         DescrizioneC.Name = GotoSwapLoop.aqp
         If Pwd = txCFPassw.Text Then
             DescrizioneC.Width = 150
@@ -756,7 +756,7 @@ SI:
     End Sub
 
     Private Sub btnCFRadar_Click(sender As Object, e As EventArgs) Handles btnCFRadar.Click
-        SIE_OpenWithSystem(CStr(Translation.SIE_Lettura("D_000081")))
+        SIE_OpenWithSystem(Translation.SIE_Lettura("D_000081"))
     End Sub
 
     ''' <summary>

@@ -101,7 +101,7 @@ Public Class DescriptionsForm
         Translation = New SIE_Translator.Traslation(CStr(objResourceManager.GetObject(SolteVo.SolteVo.SIE_NomeFileLingua)))
         'metodo per traduzine GUI della Form
         Translation.SIE_TraslationForm(Me)
-        Me.Text = CStr(Translation.SIE_Lettura("D_000018"))
+        Me.Text = Translation.SIE_Lettura("D_000018")
 
         DefGrid()
         btnEnabled()
@@ -171,19 +171,19 @@ Public Class DescriptionsForm
         dgDSDescriptions.Columns.Add(c)
 
         cA.DataPropertyName = Description_
-        cA.HeaderText = CStr(Translation.SIE_Lettura(c_Common.Description))
+        cA.HeaderText = Translation.SIE_Lettura(c_Common.Description)
         cA.Name = Description_
         cA.AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
         dgDSDescriptions.Columns.Add(cA)
 
         cColor.DataPropertyName = Currency
-        cColor.HeaderText = CStr(Translation.SIE_Lettura(Currency))
+        cColor.HeaderText = Translation.SIE_Lettura(Currency)
         cColor.Name = Currency
         cColor.AutoSizeMode = DataGridViewAutoSizeColumnMode.AllCells
         dgDSDescriptions.Columns.Add(cColor)
 
         cCurrency.DataPropertyName = Amount
-        cCurrency.HeaderText = CStr(Translation.SIE_Lettura(Amount))
+        cCurrency.HeaderText = Translation.SIE_Lettura(Amount)
         cCurrency.Name = Amount
         cCurrency.AutoSizeMode = DataGridViewAutoSizeColumnMode.AllCells
         dgDSDescriptions.Columns.Add(cCurrency)
@@ -196,7 +196,7 @@ Public Class DescriptionsForm
         dgDSDescriptions.Columns.Add(cAmount)
 
         cSign.DataPropertyName = S_Description
-        cSign.HeaderText = CStr(Translation.SIE_Lettura(S_Description))
+        cSign.HeaderText = Translation.SIE_Lettura(S_Description)
         cSign.Name = S_Description
         cSign.AutoSizeMode = DataGridViewAutoSizeColumnMode.AllCells
         dgDSDescriptions.Columns.Add(cSign)
@@ -316,7 +316,7 @@ Public Class DescriptionsForm
 
     Private Sub btnElimina_Click(sender As Object, e As EventArgs) Handles btnDSDelete.Click
         ' No is the default button, so pressing Enter does not delete.
-        If MessageBox.Show(CStr(Translation.SIE_Lettura(D_000020)), "",
+        If MessageBox.Show(Translation.SIE_Lettura(D_000020), "",
                     MessageBoxButtons.YesNo, MessageBoxIcon.Question,
                     MessageBoxDefaultButton.Button2) = Windows.Forms.DialogResult.Yes Then
 

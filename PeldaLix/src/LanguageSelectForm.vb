@@ -21,7 +21,7 @@ Public Class LanguageSelectForm
         Translation.SIE_TraslationForm(Me)   'va a tradurre i campi del form(Me)
 
         'text
-        Me.Text = CStr(Translation.SIE_Lettura("M_000001"))
+        Me.Text = Translation.SIE_Lettura("M_000001")
 
         'vede quale dalla versione installata (per impostazione standard)
         Dim ci As CultureInfo = My.Computer.Info.InstalledUICulture

@@ -110,7 +110,7 @@ Partial Public Class ReconciliationForm
         ' Today's date in the current culture's short format.
         Translation.SIE_ParametriAdd = Now.Date.ToShortDateString
 
-        lDataGridToHTML.mFolderName = CStr(Translation.SIE_Lettura("SIE_Estrazioni")) 'directory
+        lDataGridToHTML.mFolderName = Translation.SIE_Lettura("SIE_Estrazioni") 'directory
         lDataGridToHTML.SaveToHTML()
 
     End Sub
@@ -123,7 +123,7 @@ Partial Public Class ReconciliationForm
         'SET CURRENT FORM AND TRANSLATE XML TAGS
         Translation.SIE_TraslationForm(Me)
         ' TITOLO APPLICATIVO
-        Me.Text = CStr(Translation.SIE_Lettura(SIE_brsTesto1))
+        Me.Text = Translation.SIE_Lettura(SIE_brsTesto1)
         'BRAVO TITLE TRASLATION
         _Common.ZALVIRIO_ColoraForm(Me)
 

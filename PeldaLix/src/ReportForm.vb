@@ -139,7 +139,7 @@ Partial Public Class ReportForm
         'SET CURRENT FORM AND TRANSLATE XML TAGS
         Translation.SIE_TraslationForm(Me)
         ' TITOLO APPLICATIVO
-        Me.Text = CStr(Translation.SIE_Lettura(SIE_strTitle1))
+        Me.Text = Translation.SIE_Lettura(SIE_strTitle1)
         If _Titolo <> "" Then Me.Text = _Titolo
         'BRAVO TITLE TRASLATION
         _Common.ZALVIRIO_ColoraForm(Me)

@@ -8,7 +8,7 @@ Public Class SummaryForm2
 
         Translation = New SIE_Translator.Traslation(CStr(ImageResources.ResourceManager.GetObject(SIE_NomeFileLingua)))
         Translation.SIE_TraslationForm(Me)
-        Me.Text = CStr(Translation.SIE_Lettura("bcSM_MessTitolo"))
+        Me.Text = Translation.SIE_Lettura("bcSM_MessTitolo")
         _Common.ZALVIRIO_ColoraForm(Me)
 
 

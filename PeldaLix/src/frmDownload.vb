@@ -10,7 +10,7 @@ Public Class frmDownload
         Translation = New SIE_Translator.Traslation(CStr(objResourceManager.GetObject(SolteVo.SolteVo.SIE_NomeFileLingua)))
         'metodo per traduzine GUI della Form
         Translation.SIE_TraslationForm(Me)
-        Me.Text = CStr(Translation.SIE_Lettura("D_000076"))
+        Me.Text = Translation.SIE_Lettura("D_000076")
         _Common.ZALVIRIO_ColoraForm(Me)
 
     End Sub
