@@ -1,4 +1,4 @@
-' The licence jobs (issue 13) against the refusing licence-server stand-in, each in a fresh database and folder.
+' The licence jobs against the refusing licence-server stand-in, each in a fresh database and folder.
 Public Class LicenseTests
     Implements IDisposable
 

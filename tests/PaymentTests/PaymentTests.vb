@@ -1,4 +1,4 @@
-' The main window's payment jobs (issue 10): sending a request by e-mail link, checking it, customers,
+' The main window's payment jobs: sending a request by e-mail link, checking it, customers,
 ' descriptions and disclaimers. The window is made as the start makes it (Definitions, ChargeFromCfg,
 ' DefStripeKeyCbo) on a fresh database in a temp folder; buttons are clicked through their Click event and
 ' the modal windows are answered by Dialogs.Answering. The licence is the one a fresh database has, except

@@ -1,4 +1,4 @@
-' The main window's report jobs (issue 11): transactions report as CSV and HTML, reconciliation, payment
+' The main window's report jobs: transactions report as CSV and HTML, reconciliation, payment
 ' statistics. Two payment requests are made through StripePay on the billing stand-in (its file in a temp
 ' folder) with the key the main window holds; the menu items are clicked and the modal windows (ReportForm,
 ' ReconciliationForm, message boxes) are answered by Dialogs.Answering.

@@ -1,4 +1,4 @@
-' The program's start and its configuration (issue 9), each in a fresh database and folder, against the refusing
+' The program's start and its configuration, each in a fresh database and folder, against the refusing
 ' licence-server stand-in (the settings' address file pointed at it).
 Public Class StartTests
     Implements IDisposable
