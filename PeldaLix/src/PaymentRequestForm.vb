@@ -237,18 +237,18 @@ Public Class PaymentRequestForm
 
         'Prelevamento Release DB corrente
         SIE_OpenConnection(False)
-        Dim PDB12 As String = Database.SIE_LeggiCampo(Query, ErrMsg)
+        Dim DbRelease As String = Database.SIE_LeggiCampo(Query, ErrMsg)
         SIE_CloseConnection()
 
-        If PDB12 <> _Release Then
+        If DbRelease <> _Release Then
             Dim convDB As New DatabaseUpgrader
 
-            convDB.dbRelease = PDB12
+            convDB.dbRelease = DbRelease
             convDB.Convert()
-            PDB12 = convDB.dbRelease
+            DbRelease = convDB.dbRelease
         End If
 
-        SolteVo.SolteVo.SIE_Release = PDB12
+        SolteVo.SolteVo.SIE_Release = DbRelease
 
     End Sub
 
@@ -1504,11 +1504,11 @@ Public Class PaymentRequestForm
         Dim ErrMsg As String = ""
 
         SIE_OpenConnection(False)
-        Dim PDB13 As String = Database.SIE_LeggiCampo(Query, ErrMsg)
+        Dim UserPassword As String = Database.SIE_LeggiCampo(Query, ErrMsg)
         SIE_CloseConnection()
-        PDB13 = SIE_DeCrypter(PDB13, "")
+        UserPassword = SIE_DeCrypter(UserPassword, "")
 
-        WindPWD.SIE_PasswEl = PDB13
+        WindPWD.SIE_PasswEl = UserPassword
         WindPWD.ShowDialog()
 
     End Sub
