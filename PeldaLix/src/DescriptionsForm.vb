@@ -156,10 +156,10 @@ Public Class DescriptionsForm
         c = New DataGridViewTextBoxColumn
         Dim cA As New DataGridViewTextBoxColumn
 
-        Dim cColor As New DataGridViewTextBoxColumn
         Dim cCurrency As New DataGridViewTextBoxColumn
         Dim cAmount As New DataGridViewTextBoxColumn
-        Dim cSign As New DataGridViewTextBoxColumn
+        Dim cKeyID As New DataGridViewTextBoxColumn
+        Dim cCompany As New DataGridViewTextBoxColumn
 
         ' Column order is relied on elsewhere: 0 is Id, 1 description, 2 currency, 3 amount. The
         ' SIE_Rapid properties and RowGestion read cells by these indexes.
@@ -176,30 +176,30 @@ Public Class DescriptionsForm
         cA.AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
         dgDSDescriptions.Columns.Add(cA)
 
-        cColor.DataPropertyName = Currency
-        cColor.HeaderText = Translation.SIE_Lettura(Currency)
-        cColor.Name = Currency
-        cColor.AutoSizeMode = DataGridViewAutoSizeColumnMode.AllCells
-        dgDSDescriptions.Columns.Add(cColor)
-
-        cCurrency.DataPropertyName = Amount
-        cCurrency.HeaderText = Translation.SIE_Lettura(Amount)
-        cCurrency.Name = Amount
+        cCurrency.DataPropertyName = Currency
+        cCurrency.HeaderText = Translation.SIE_Lettura(Currency)
+        cCurrency.Name = Currency
         cCurrency.AutoSizeMode = DataGridViewAutoSizeColumnMode.AllCells
         dgDSDescriptions.Columns.Add(cCurrency)
 
-        cAmount.DataPropertyName = stripeKeyID
-        cAmount.HeaderText = stripeKeyID
-        cAmount.Name = stripeKeyID
-        cAmount.AutoSizeMode = DataGridViewAutoSizeColumnMode.None
-        cAmount.Visible = False
+        cAmount.DataPropertyName = Amount
+        cAmount.HeaderText = Translation.SIE_Lettura(Amount)
+        cAmount.Name = Amount
+        cAmount.AutoSizeMode = DataGridViewAutoSizeColumnMode.AllCells
         dgDSDescriptions.Columns.Add(cAmount)
 
-        cSign.DataPropertyName = S_Description
-        cSign.HeaderText = Translation.SIE_Lettura(S_Description)
-        cSign.Name = S_Description
-        cSign.AutoSizeMode = DataGridViewAutoSizeColumnMode.AllCells
-        dgDSDescriptions.Columns.Add(cSign)
+        cKeyID.DataPropertyName = stripeKeyID
+        cKeyID.HeaderText = stripeKeyID
+        cKeyID.Name = stripeKeyID
+        cKeyID.AutoSizeMode = DataGridViewAutoSizeColumnMode.None
+        cKeyID.Visible = False
+        dgDSDescriptions.Columns.Add(cKeyID)
+
+        cCompany.DataPropertyName = S_Description
+        cCompany.HeaderText = Translation.SIE_Lettura(S_Description)
+        cCompany.Name = S_Description
+        cCompany.AutoSizeMode = DataGridViewAutoSizeColumnMode.AllCells
+        dgDSDescriptions.Columns.Add(cCompany)
 
         ' The grid is sorted by description, so grid row indexes differ from DataTable row
         ' indexes; delete maps between them before touching the table.
