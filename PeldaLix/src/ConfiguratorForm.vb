@@ -435,8 +435,8 @@ SI:
         End If
 
 
-        Dim frmDescriptions As New NewRowForm
-        With frmDescriptions
+        Dim frmCompany As New NewRowForm
+        With frmCompany
             .Newitem = _New
             .modality = NewRowForm.RowKind.Configuration
             .DtGrid = dgCFCompanies
