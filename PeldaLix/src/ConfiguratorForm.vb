@@ -533,7 +533,6 @@ SI:
                 .SIE_Language = PaymentParameters.SIE_Languages.English
             End If
         End With
-        Dim xSuccess As String = Payment.SIE_Errors.SIE_Error
 
         If File.Exists(Path.GetTempPath() & GotoSwapLoop.arp) Then Kill(Path.GetTempPath() & GotoSwapLoop.arr)
         If Not Payment.SIE_GetReport Then

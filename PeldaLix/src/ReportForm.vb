@@ -118,9 +118,6 @@ Partial Public Class ReportForm
             If LicenseCode = SIE_Italiano Then .SIE_Language = StripePay.PaymentParameters.SIE_Languages.Italiano Else .SIE_Language = StripePay.PaymentParameters.SIE_Languages.English
         End With
 
-
-        Dim ReportErrors As String = Report.SIE_Errors.SIE_Error
-
         If Report.SIE_GetReport() = False Then
             MessageBox.Show(Report.SIE_Errors.SIE_Error)
             _Result = False
