@@ -469,8 +469,6 @@ Public Class PaymentRequestForm
         Dim frmChk As New SummaryForm
 
         'aggiornamento form
-        Dim cAux As SummaryForm = frmChk
-
         For Each _Control As Control In Me.Controls
             If TypeOf _Control Is TextBox Or TypeOf _Control Is ComboBox Then
                 If _Control.Text <> "" Then
@@ -484,17 +482,16 @@ Public Class PaymentRequestForm
         Next
 
         If CurrencyComboBox.Text <> "" Then
-            cAux.cbMNCurrency.Text = CurrencyComboBox.Text
+            frmChk.cbMNCurrency.Text = CurrencyComboBox.Text
         End If
 
         If LanguageComboBox.Text <> "" Then
-            cAux.cbMNLanguage.Text = LanguageComboBox.Text
+            frmChk.cbMNLanguage.Text = LanguageComboBox.Text
         End If
 
         If frmChk.ShowDialog = DialogResult.Cancel Then
             ChkData = False
         Else
-            cAux = Nothing
             ChkData = True
         End If
 
