@@ -69,28 +69,28 @@ Public Class frmMemoDescription
 
         'ESTRAE ARGOMENTI DI RICERCA            
         dico = New Collection()
-        For knk_3 As Integer = 0 To words.Count - 1
+        For i As Integer = 0 To words.Count - 1
             Try
                 ' A word is dropped when it is a whole entry of the exclusion list, so the list must
                 ' end each entry with a comma.
-                If InStr("," & Esc, "," & words(knk_3).ToUpper & ",") = 0 Then
+                If InStr("," & Esc, "," & words(i).ToUpper & ",") = 0 Then
                     ' The word is also the key, so a repeated word throws on Add and the empty
                     ' Catch drops it. Each search word is counted once.
-                    dico.Add(words(knk_3), words(knk_3))
+                    dico.Add(words(i), words(i))
                 End If
             Catch ex As Exception
             End Try
-        Next knk_3
+        Next i
 
         'sui dati legge, conta e imposta rating
         Rating = 0
         _PercentRating = 0
-        For knk_3 As Integer = 0 To Descriptions.Rows.Count - 1
+        For i As Integer = 0 To Descriptions.Rows.Count - 1
 
             Dim Punteggio As Integer = 0
 
             ' Column 1 is Description_ because of the column order in QuerySelezione.
-            Dim Descr As String = CStr(Descriptions.Rows(knk_3).Item(1))
+            Dim Descr As String = CStr(Descriptions.Rows(i).Item(1))
             Descr = Descr.ToUpper
 
             For Each par As String In dico
@@ -99,12 +99,12 @@ Public Class frmMemoDescription
                 If InStr(Descr, par) > 0 Then Punteggio += 1
             Next
 
-            Descriptions.Rows(knk_3).Item("Rating") = Punteggio
+            Descriptions.Rows(i).Item("Rating") = Punteggio
 
             ' The best row score drives both the percentage and the display threshold.
             If Punteggio > Rating Then Rating = Punteggio
 
-        Next knk_3
+        Next i
 
         'CALCOLA PUNTEGGIO RIPETIZIONI
         If Rating > 0 Then
@@ -138,13 +138,13 @@ Public Class frmMemoDescription
         dgMemoDescriptions.SelectionMode = DataGridViewSelectionMode.FullRowSelect
 
         'SISTEMA CAMPO DA VISUALIZZARE                
-        For knk As Integer = 0 To Descriptions.Rows.Count - 1
+        For i As Integer = 0 To Descriptions.Rows.Count - 1
             ' Key 0 rows get the shared label and skip the lookup. Keys not found in SKEYS keep an
             ' empty label.
-            If Descriptions.Rows(knk).Item("IDKEY") = 0 Then Descriptions.Rows(knk).Item("DecodIDKey") = "Per tutte" : GoTo Avanti
-            For kn7 As Integer = 0 To DescrDT.Rows.Count - 1
-                If Descriptions.Rows(knk).Item("IDKEY") = DescrDT.Rows(kn7).Item("ID") Then
-                    Descriptions.Rows(knk).Item("DecodIDKey") = DescrDT.Rows(kn7).Item("Description")
+            If Descriptions.Rows(i).Item("IDKEY") = 0 Then Descriptions.Rows(i).Item("DecodIDKey") = "Per tutte" : GoTo Avanti
+            For j As Integer = 0 To DescrDT.Rows.Count - 1
+                If Descriptions.Rows(i).Item("IDKEY") = DescrDT.Rows(j).Item("ID") Then
+                    Descriptions.Rows(i).Item("DecodIDKey") = DescrDT.Rows(j).Item("Description")
                     Exit For
                 End If
             Next
@@ -216,11 +216,11 @@ Avanti:
         ' every row passes.
         Dim MinRating As Integer = Int(Rating / 2 + 0.5)        'di norma l'argomento piu centrato dovrebbe avere Rating = dico.Count
 
-        For knk As Integer = 0 To Descriptions.Rows.Count - 1
-            If Descriptions.Rows(knk).Item("Rating") >= MinRating Then
+        For i As Integer = 0 To Descriptions.Rows.Count - 1
+            If Descriptions.Rows(i).Item("Rating") >= MinRating Then
                 Dim NR As DataRow = DTR.NewRow
-                For kn8 As Integer = 0 To Descriptions.Columns.Count - 1
-                    NR(kn8) = Descriptions.Rows(knk).Item(kn8)
+                For j As Integer = 0 To Descriptions.Columns.Count - 1
+                    NR(j) = Descriptions.Rows(i).Item(j)
                 Next
                 DTR.Rows.Add(NR)
             End If
