@@ -173,16 +173,16 @@ Public Class DisclaimersForm
         '
         ' apre maschera permettendo la modifica del record
         '
-        Dim F_PaP As New NewRowForm
-        F_PaP.Newitem = _New
-        F_PaP.modality = NewRowForm.RowKind.Disclaimer
-        F_PaP.DtGrid = dgDCDisclaimer
-        F_PaP.rowid = rig
-        F_PaP.FormLoad()
+        Dim frmRow As New NewRowForm
+        frmRow.Newitem = _New
+        frmRow.modality = NewRowForm.RowKind.Disclaimer
+        frmRow.DtGrid = dgDCDisclaimer
+        frmRow.rowid = rig
+        frmRow.FormLoad()
 
-        If F_PaP.ShowDialog() = Windows.Forms.DialogResult.OK Then
+        If frmRow.ShowDialog() = Windows.Forms.DialogResult.OK Then
             ' The dialog edits the grid's data source, so this picks up those edits before saving.
-            Disclaimers = F_PaP.DtGrid.DataSource
+            Disclaimers = frmRow.DtGrid.DataSource
             '
             ' Verifica se è una riga nuova
             '
