@@ -298,8 +298,7 @@ Partial Class CustomerSearchForm
         If gridCustomers.Rows.Count > 0 Then
             ' Cells is indexed by grid column position, counted from 0 in the order DefGrid adds
             ' them. Customer is at 0 and Email at 1.
-            Dim oCell As DataGridViewCell = gridCustomers.Rows(0).Cells(_SearchColumn)
-            gridCustomers.CurrentCell = oCell
+            gridCustomers.CurrentCell = gridCustomers.Rows(0).Cells(_SearchColumn)
         End If
         ' Starting the timer rebuilds the grid once more after load.
         refreshTimer.Enabled = True
