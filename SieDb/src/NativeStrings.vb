@@ -61,7 +61,7 @@ Public Class NativeStrings
     Private Shared Function ReadSettingText20() As String : End Function
 
     ''' <summary>
-    ''' Stand-in: the decoding is not reproduced here, so the value passes through unchanged.
+    ''' The strings of Ext_D04.dll are used as they come: nothing is decoded here.
     ''' </summary>
     Private Shared Function Decodifica(ByVal Testo As String) As String
         Return Testo
